@@ -1,0 +1,112 @@
+''' <summary>
+''' Program-wide state and the plain functions that every form shares.
+''' </summary>
+Module Module_Public
+
+    ' Interface language: "English", "Korean", "Spanish", "Chinese", "Deutsch", "French",
+    ' "Portuguese", "Polish", "Italian" or "Malaysian".
+    Public pbs_Language As String = "English"
+    ' The user's data folder; the readings and User_DB.dba lie under its "\Data\".
+    Public pbs_StartPath As String = ""
+
+    ' The current member's record: 0 name, 1 gender, 2 birth, 3 device/file id, 4 unit
+    ' (0 mg/dL, 1 mmol/L), 5 visit interval, 7-8 password, 9-11 meal periods, 12-16 targets and
+    ' hypo, 17 table, 18 chart, 19 meter model.
+    Public pbs_Datas(30) As String
+    ' The member's readings, newest first: 0 date, 1 result, 2 event, 3 time, 4 input A/M.
+    Public pbs_gluc_T_data(5000, 10) As String
+    Public pbs_Last_data_cnt As Integer
+    ' Lower and upper target of the statistics.
+    Public pbs_Total_T(5) As String
+    ' Number of records that the meter holds.
+    Public pbs_Total_cnt As Integer
+    Public pbs_AGM_Model As String = ""
+    Public pbs_Devcie_ID As String = ""
+    Public pbs_UserID As String = ""
+    ' A new member's User_DB.dba row (0) and its parts.
+    Public pbs_Memb_Datas(20) As String
+    ' The memo file of the logbook row being edited, and the memo text Form_memo hands back.
+    Public pbs_spread_Memo As String = ""
+    Public pbs_spread_M_Str As String = ""
+
+    Public pbb_Member_page_flag As Boolean
+    Public pbb_Conn_Device_flag As Boolean
+    Public pbb_chkDevice_flag As Boolean
+    Public pbb_chk_Conn_Div_Flag As Boolean
+    Public pbb_DvID_Cng_Flag As Boolean
+    Public pbb_admin_flag(1) As Boolean
+
+    Public pbi_N_cnt As Integer
+    ' Step of the meter sequence, 0 to 6.
+    Public pvi_cnt_Step As Integer
+    Public pvi_member_cnt As Integer
+    Public pvi_change_Spread As Integer
+    ' Event names of the logbook, by event code.
+    Public pvs_meal_event(10) As String
+    ' 0 for the meter with one byte a report, 1 for the one that sends a whole frame.
+    Public checkNewMeter As Integer
+
+    ''' <summary>
+    ''' Creates the data folder under pbs_StartPath.
+    ''' </summary>
+    Public Sub Create_User_Data_Directory()
+        My.Computer.FileSystem.CreateDirectory(pbs_StartPath & "\Data")
+    End Sub
+
+    ''' <summary>
+    ''' Creates an empty member list User_DB.dba when there is none.
+    ''' </summary>
+    Public Sub Create_User_Data_file()
+        If Not My.Computer.FileSystem.FileExists(pbs_StartPath & "\Data\User_DB.dba") Then
+            My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\User_DB.dba", "", False, System.Text.Encoding.UTF8)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the chosen interface language into pbs_Language; the main window's texts follow it.
+    ''' </summary>
+    Public Sub Chk_Lanuage()
+        pbs_Language = Interaction.GetSetting("LinkDr20", "Setting", "Language", "English")
+        Form_main.Cnv_Eng_Korea()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the meter work before the program exits.
+    ''' </summary>
+    Public Sub Read_Data_kill()
+        pvi_cnt_Step = 0
+        Form_main.Tm_Auto_Detector.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Loads a member's readings file (date, result, event, time, input a line, newest first) into
+    ''' pbs_gluc_T_data and counts them in pbs_Last_data_cnt.
+    ''' </summary>
+    Public Sub show_Glucose_Data(ByVal path As String)
+        pbs_Last_data_cnt = 0
+        If Not My.Computer.FileSystem.FileExists(path) Then Exit Sub
+        For Each line As String In My.Computer.FileSystem.ReadAllText(path, System.Text.Encoding.UTF8).Split(vbLf)
+            Dim cells() As String = line.TrimEnd(vbCr).Split(","c)
+            If cells.Length < 4 OrElse pbs_Last_data_cnt > pbs_gluc_T_data.GetUpperBound(0) Then Continue For
+            For i As Integer = 0 To Math.Min(cells.Length, 5) - 1
+                pbs_gluc_T_data(pbs_Last_data_cnt, i) = cells(i)
+            Next
+            pbs_Last_data_cnt += 1
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' One hexadecimal digit as four bits of text: "B" gives "1011".
+    ''' </summary>
+    Public Function Hex_bin_CV(ByVal hex_digit As String) As String
+        Return Convert.ToString(Convert.ToInt32(hex_digit, 16), 2).PadLeft(4, "0"c)
+    End Function
+
+    ''' <summary>
+    ''' Bits written as a decimal number back to their value: 1011 gives 11.
+    ''' </summary>
+    Public Function Bin_Hex_CV(ByVal bits As Long) As Long
+        Return Convert.ToInt64(CStr(bits), 2)
+    End Function
+
+End Module

@@ -1,0 +1,2 @@
+Namespace FarPoint.Win.Spread
+End Namespace

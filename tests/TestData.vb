@@ -1,0 +1,23 @@
+''' <summary>
+''' Points the program's user folder at a new temporary folder and makes its data files.
+''' </summary>
+Public Module TestData
+
+    ''' <summary>
+    ''' A fresh pbs_StartPath with an empty Data folder; returns it.
+    ''' </summary>
+    Public Function NewStartPath() As String
+        pbs_StartPath = Path.Combine(Path.GetTempPath(), "linkdr20-" & Guid.NewGuid().ToString("N"))
+        Create_User_Data_Directory()
+        Create_User_Data_file()
+        Return pbs_StartPath
+    End Function
+
+    ''' <summary>
+    ''' Writes a member's readings file (lines "date,result,event,time,A|M", newest first).
+    ''' </summary>
+    Public Sub WriteReadings(ByVal fileId As String, ByVal ParamArray lines() As String)
+        File.WriteAllText(pbs_StartPath & "\Data\" & fileId & ".dba", String.Join(vbCrLf, lines) & vbCrLf)
+    End Sub
+
+End Module

@@ -63,6 +63,7 @@ Partial Public Class Form_main
 
                 With frm_Prog
                     pvs_incom_data = ""
+                    pvs_Last_data = ""
 
 
                     .ProgressBar1.Maximum = pbs_Total_cnt

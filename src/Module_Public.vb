@@ -109,4 +109,48 @@ Module Module_Public
         Return Convert.ToInt64(CStr(bits), 2)
     End Function
 
+    ''' <summary>
+    ''' One frame for the meter: &H80, the length n, 255 - n, the command and its n - 1 data bytes,
+    ''' then the 16-bit sum of all the bytes before it, high byte first. The data: the clock now
+    ''' (year - 2000, month, day, hour, minute, second) for &H04, a number (a record index) high
+    ''' byte first, or the first characters of a text (a device id).
+    ''' </summary>
+    Public Function Protocol_Data(ByVal cmd As String, ByVal n As Integer, ByVal data As Object) As Byte()
+        Dim frame(n + 4) As Byte
+        Dim sum As Integer = 0
+        frame(0) = &H80
+        frame(1) = n
+        frame(2) = 255 - n
+        frame(3) = CInt(cmd)
+        If frame(3) = &H4 Then
+            data = New Byte() {Now.Year - 2000, Now.Month, Now.Day, Now.Hour, Now.Minute, Now.Second}
+        ElseIf TypeOf data Is String Then
+            data = System.Text.Encoding.ASCII.GetBytes(CStr(data))
+        Else
+            data = BitConverter.GetBytes(CLng(data)).Take(n - 1).Reverse().ToArray()
+        End If
+        For i As Integer = 0 To Math.Min(n - 1, data.Length) - 1
+            frame(4 + i) = data(i)
+        Next
+        For i As Integer = 0 To n + 2
+            sum += frame(i)
+        Next
+        frame(n + 3) = (sum >> 8) And &HFF
+        frame(n + 4) = sum And &HFF
+        Return frame
+    End Function
+
+    ''' <summary>
+    ''' True when a frame's last two bytes are not the 16-bit sum of the bytes before them (as
+    ''' Protocol_Data makes it), or the frame is shorter than its length byte says.
+    ''' </summary>
+    Public Function Check_checkSum(ByVal frame() As Byte) As Boolean
+        Dim sum As Integer = 0
+        If frame.Length < 5 OrElse frame.Length < frame(1) + 5 Then Return True
+        For i As Integer = 0 To frame(1) + 2
+            sum += frame(i)
+        Next
+        Return (sum And &HFFFF) <> frame(frame(1) + 3) * 256 + frame(frame(1) + 4)
+    End Function
+
 End Module

@@ -25,16 +25,16 @@ Partial Class frm_Prog
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(12, 15)
+        Me.ProgressBar1.Location = New System.Drawing.Point(12, 10)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.ProgressBar1.Size = New System.Drawing.Size(396, 25)
+        Me.ProgressBar1.Size = New System.Drawing.Size(396, 22)
         Me.ProgressBar1.TabIndex = 0
         '
         'LabelProgress2
         '
-        Me.LabelProgress2.Location = New System.Drawing.Point(12, 48)
+        Me.LabelProgress2.Location = New System.Drawing.Point(12, 36)
         Me.LabelProgress2.Name = "LabelProgress2"
-        Me.LabelProgress2.Size = New System.Drawing.Size(396, 20)
+        Me.LabelProgress2.Size = New System.Drawing.Size(396, 18)
         Me.LabelProgress2.TabIndex = 1
         Me.LabelProgress2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -42,7 +42,7 @@ Partial Class frm_Prog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(420, 80)
+        Me.ClientSize = New System.Drawing.Size(420, 84)
         Me.ControlBox = False
         Me.Controls.Add(Me.LabelProgress2)
         Me.Controls.Add(Me.ProgressBar1)

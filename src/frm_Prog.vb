@@ -4,4 +4,9 @@
 ''' </summary>
 Public Class frm_Prog
 
+    ' The download loop does not give the window time to paint, so the count paints itself.
+    Private Sub LabelProgress2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelProgress2.TextChanged
+        LabelProgress2.Update()
+    End Sub
+
 End Class

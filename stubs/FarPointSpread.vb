@@ -1,0 +1,317 @@
+' Stand-in for the FarPoint Spread grid library: the FpSpread control, which paints its active sheet,
+' scrolls it with the mouse wheel and raises CellClick.
+Imports System.ComponentModel
+
+Namespace FarPoint.Win.Spread
+
+    Public Class CellClickEventArgs
+        Inherits EventArgs
+        Public Sub New(row As Integer, column As Integer, button As MouseButtons, columnHeader As Boolean, rowHeader As Boolean)
+            Me.Row = row : Me.Column = column : Me.Button = button : Me.ColumnHeader = columnHeader : Me.RowHeader = rowHeader
+        End Sub
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
+        Public ReadOnly Property Button As MouseButtons
+        Public ReadOnly Property ColumnHeader As Boolean
+        Public ReadOnly Property RowHeader As Boolean
+    End Class
+
+    ''' <summary>The sheets of an FpSpread.</summary>
+    Public Class SheetViewCollection
+        Inherits System.Collections.ObjectModel.Collection(Of SheetView)
+        Private ReadOnly _owner As FpSpread
+        Friend Sub New(owner As FpSpread)
+            _owner = owner
+        End Sub
+        Public Sub AddRange(sheets() As SheetView)
+            For Each s In sheets
+                Add(s)
+            Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As SheetView)
+            item.Owner = _owner
+            MyBase.InsertItem(index, item)
+            _owner.Invalidate()
+        End Sub
+    End Class
+
+    ''' <summary>The grid control.</summary>
+    Public Class FpSpread
+        Inherits Control
+        Implements ISupportInitialize
+
+        Private _activeSheetIndex As Integer
+        Private _borderStyle As BorderStyle = BorderStyle.Fixed3D
+        Private _topRow As Integer
+
+        Public Event CellClick As EventHandler(Of CellClickEventArgs)
+
+        Public Sub New()
+            Sheets = New SheetViewCollection(Me)
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
+            BackColor = SystemColors.Control
+        End Sub
+
+        Public ReadOnly Property Sheets As SheetViewCollection
+        Public ReadOnly Property NamedStyles As New List(Of NamedStyle)
+        Public Property Skin As SpreadSkin
+        Public Property FocusRenderer As IFocusIndicatorRenderer
+        Public ReadOnly Property HorizontalScrollBar As New FpScrollBar
+        Public ReadOnly Property VerticalScrollBar As New FpScrollBar
+        Public Property HorizontalScrollBarPolicy As ScrollBarPolicy
+        Public Property VerticalScrollBarPolicy As ScrollBarPolicy
+
+        Public Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(v As BorderStyle)
+                _borderStyle = v : Invalidate()
+            End Set
+        End Property
+
+        Public Property ActiveSheetIndex As Integer
+            Get
+                Return _activeSheetIndex
+            End Get
+            Set(v As Integer)
+                _activeSheetIndex = v : _topRow = 0 : Invalidate()
+            End Set
+        End Property
+
+        Public Property ActiveSheet As SheetView
+            Get
+                If Sheets.Count = 0 Then Sheets.Add(New SheetView)
+                Return Sheets(Math.Min(_activeSheetIndex, Sheets.Count - 1))
+            End Get
+            Set(v As SheetView)
+                ActiveSheetIndex = Sheets.IndexOf(v)
+            End Set
+        End Property
+
+        Public Sub SetActiveViewport(level As Integer, row As Integer, column As Integer)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ' ---- layout: x of each column edge and y of each row edge, in pixels ----
+
+        Private Function ColumnEdges(sheet As SheetView) As Single()
+            Dim xs(sheet.ColumnCount) As Single
+            xs(0) = If(sheet.RowHeader.Visible, HeaderWidth(sheet), 0)
+            For c As Integer = 0 To sheet.ColumnCount - 1
+                xs(c + 1) = xs(c) + sheet.Columns.Width(c)
+            Next
+            Return xs
+        End Function
+
+        Private Function RowEdges(sheet As SheetView) As Single()
+            Dim ys(sheet.RowCount) As Single
+            ys(0) = If(sheet.ColumnHeader.Visible, HeaderHeight(sheet), 0)
+            For r As Integer = 0 To _topRow - 1
+                ys(0) -= sheet.Rows.Height(r)
+            Next
+            For r As Integer = 0 To sheet.RowCount - 1
+                ys(r + 1) = ys(r) + sheet.Rows.Height(r)
+            Next
+            Return ys
+        End Function
+
+        Private Shared Function HeaderWidth(sheet As SheetView) As Single
+            Dim w As Single = 0
+            For c As Integer = 0 To sheet.RowHeader.ColumnCount - 1
+                w += sheet.RowHeader.Columns.Width(c)
+            Next
+            Return w
+        End Function
+
+        Private Shared Function HeaderHeight(sheet As SheetView) As Single
+            Dim h As Single = 0
+            For r As Integer = 0 To sheet.ColumnHeader.RowCount - 1
+                h += sheet.ColumnHeader.Rows.Height(r)
+            Next
+            Return h
+        End Function
+
+        Private Shared Function Edges(count As Integer, start As Single, size As Func(Of Integer, Single)) As Single()
+            Dim e(count) As Single
+            e(0) = start
+            For i As Integer = 0 To count - 1
+                e(i + 1) = e(i) + size(i)
+            Next
+            Return e
+        End Function
+
+        ' ---- painting ----
+
+        Private Function StyleColor(style As NamedStyle, back As Boolean, fallback As Color) As Color
+            Dim s As NamedStyle = style
+            Do While s IsNot Nothing
+                Dim c As Color = If(back, s.BackColor, s.ForeColor)
+                If Not c.IsEmpty Then Return c
+                Dim parentName As String = s.Parent
+                s = NamedStyles.FirstOrDefault(Function(n) parentName IsNot Nothing AndAlso n.Name = parentName)
+            Loop
+            Return fallback
+        End Function
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim g As Graphics = e.Graphics
+            If Sheets.Count = 0 Then Return
+            Dim sheet As SheetView = ActiveSheet
+            Dim xs() As Single = ColumnEdges(sheet)
+            Dim ys() As Single = RowEdges(sheet)
+            Dim top As Single = If(sheet.ColumnHeader.Visible, HeaderHeight(sheet), 0)
+            Dim left As Single = If(sheet.RowHeader.Visible, HeaderWidth(sheet), 0)
+            Dim headerBack As Color = StyleColor(sheet.ColumnHeader.DefaultStyle, True, SystemColors.Control)
+            Dim headerFore As Color = StyleColor(sheet.ColumnHeader.DefaultStyle, False, SystemColors.ControlText)
+            Dim rowHeaderBack As Color = StyleColor(sheet.RowHeader.DefaultStyle, True, SystemColors.Control)
+            Dim rowHeaderFore As Color = StyleColor(sheet.RowHeader.DefaultStyle, False, SystemColors.ControlText)
+            Dim dataBack As Color = StyleColor(sheet.DefaultStyle, True, SystemColors.Window)
+            Dim dataFore As Color = StyleColor(sheet.DefaultStyle, False, SystemColors.WindowText)
+
+            ' data area
+            g.SetClip(New RectangleF(left, top, Width - left, Height - top))
+            PaintArea(g, sheet, sheet.Cells, sheet.RowCount, sheet.ColumnCount, xs, ys, False, dataBack, dataFore, Color.LightGray,
+                      Function(r, c) "")
+            ' column header
+            If sheet.ColumnHeader.Visible Then
+                g.SetClip(New RectangleF(left, 0, Width - left, top))
+                Dim hys() As Single = Edges(sheet.ColumnHeader.RowCount, 0, Function(r) sheet.ColumnHeader.Rows.Height(r))
+                Dim lastRow As Integer = sheet.ColumnHeader.RowCount - 1
+                PaintArea(g, sheet, sheet.ColumnHeader.Cells, sheet.ColumnHeader.RowCount, sheet.ColumnCount, xs, hys, True, headerBack, headerFore, Color.DarkGray,
+                          Function(r, c) If(r = lastRow, ColumnLetters(c), ""))
+            End If
+            ' row header
+            If sheet.RowHeader.Visible Then
+                g.SetClip(New RectangleF(0, top, left, Height - top))
+                Dim hxs() As Single = Edges(sheet.RowHeader.ColumnCount, 0, Function(c) sheet.RowHeader.Columns.Width(c))
+                Dim lastColumn As Integer = sheet.RowHeader.ColumnCount - 1
+                PaintArea(g, sheet, sheet.RowHeader.Cells, sheet.RowCount, sheet.RowHeader.ColumnCount, hxs, ys, True, rowHeaderBack, rowHeaderFore, Color.DarkGray,
+                          Function(r, c) If(c = lastColumn, CStr(r + 1), ""))
+            End If
+            g.ResetClip()
+            If sheet.ColumnHeader.Visible AndAlso sheet.RowHeader.Visible Then
+                Using b As New SolidBrush(StyleColor(sheet.SheetCornerStyle, True, headerBack))
+                    g.FillRectangle(b, 0, 0, left, top)
+                End Using
+                g.DrawRectangle(Pens.DarkGray, 0, 0, left - 1, top - 1)
+            End If
+            Select Case _borderStyle
+                Case BorderStyle.FixedSingle : ControlPaint.DrawBorder(g, ClientRectangle, Color.Black, ButtonBorderStyle.Solid)
+                Case BorderStyle.Fixed3D : ControlPaint.DrawBorder3D(g, ClientRectangle, Border3DStyle.Sunken)
+            End Select
+        End Sub
+
+        Private Shared Function ColumnLetters(c As Integer) As String
+            Dim s As String = ""
+            c += 1
+            Do While c > 0
+                s = ChrW(AscW("A"c) + (c - 1) Mod 26) & s
+                c = (c - 1) \ 26
+            Loop
+            Return s
+        End Function
+
+        ' Paints one area's cells; spans cover the cells they join, autoText gives a header's default label.
+        Private Sub PaintArea(g As Graphics, sheet As SheetView, cells As Cells, rowCount As Integer, columnCount As Integer,
+                              xs() As Single, ys() As Single, isHeader As Boolean, back As Color, fore As Color, grid As Color,
+                              autoText As Func(Of Integer, Integer, String))
+            Dim covered As New HashSet(Of Long)
+            For r As Integer = 0 To rowCount - 1
+                For c As Integer = 0 To columnCount - 1
+                    Dim cell As Cell = cells.Find(r, c)
+                    If cell Is Nothing OrElse (cell.RowSpan = 1 AndAlso cell.ColumnSpan = 1) Then Continue For
+                    For rr As Integer = r To Math.Min(rowCount, r + cell.RowSpan) - 1
+                        For cc As Integer = c To Math.Min(columnCount, c + cell.ColumnSpan) - 1
+                            If rr <> r OrElse cc <> c Then covered.Add(CLng(rr) << 32 Or cc)
+                        Next
+                    Next
+                Next
+            Next
+            Dim clip As RectangleF = g.ClipBounds
+            For r As Integer = 0 To rowCount - 1
+                If ys(r) > clip.Bottom Then Exit For
+                For c As Integer = 0 To columnCount - 1
+                    If xs(c) > clip.Right Then Exit For
+                    If covered.Contains(CLng(r) << 32 Or c) Then Continue For
+                    Dim cell As Cell = cells.Find(r, c)
+                    Dim r2 As Integer = Math.Min(rowCount, r + If(cell Is Nothing, 1, cell.RowSpan))
+                    Dim c2 As Integer = Math.Min(columnCount, c + If(cell Is Nothing, 1, cell.ColumnSpan))
+                    Dim rect As New RectangleF(xs(c), ys(r), xs(c2) - xs(c), ys(r2) - ys(r))
+                    If rect.Bottom < clip.Top OrElse rect.Right < clip.Left OrElse rect.Width <= 0 OrElse rect.Height <= 0 Then Continue For
+                    Dim row As Row = If(isHeader, Nothing, sheet.Rows.Find(r))
+                    Dim column As Column = If(isHeader, Nothing, sheet.Columns.Find(c))
+                    Dim cellBack As Color = back
+                    If column IsNot Nothing AndAlso Not column.BackColor.IsEmpty Then cellBack = column.BackColor
+                    If row IsNot Nothing AndAlso Not row.BackColor.IsEmpty Then cellBack = row.BackColor
+                    If cell IsNot Nothing AndAlso Not cell.BackColor.IsEmpty Then cellBack = cell.BackColor
+                    Using b As New SolidBrush(cellBack)
+                        g.FillRectangle(b, rect)
+                    End Using
+                    Using p As New Pen(grid)
+                        g.DrawRectangle(p, rect.X, rect.Y, rect.Width - 1, rect.Height - 1)
+                    End Using
+                    Dim text As String = If(cell Is Nothing, "", cell.Text)
+                    If text = "" Then text = autoText(r, c)
+                    If text = "" Then Continue For
+                    Dim h As CellHorizontalAlignment = If(cell Is Nothing, CellHorizontalAlignment.General, cell.HorizontalAlignment)
+                    If h = CellHorizontalAlignment.General AndAlso column IsNot Nothing Then h = column.HorizontalAlignment
+                    If h = CellHorizontalAlignment.General AndAlso Not isHeader Then h = sheet.DefaultStyle.HorizontalAlignment
+                    If h = CellHorizontalAlignment.General Then h = If(isHeader, CellHorizontalAlignment.Center, If(IsNumeric(text), CellHorizontalAlignment.Right, CellHorizontalAlignment.Left))
+                    Dim v As CellVerticalAlignment = If(cell Is Nothing, CellVerticalAlignment.General, cell.VerticalAlignment)
+                    If v = CellVerticalAlignment.General AndAlso row IsNot Nothing Then v = row.VerticalAlignment
+                    Dim cellFore As Color = If(cell Is Nothing OrElse cell.ForeColor.IsEmpty, fore, cell.ForeColor)
+                    Using sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter}
+                        If Not isHeader Then sf.FormatFlags = StringFormatFlags.NoWrap
+                        sf.Alignment = If(h = CellHorizontalAlignment.Left, StringAlignment.Near, If(h = CellHorizontalAlignment.Right, StringAlignment.Far, StringAlignment.Center))
+                        sf.LineAlignment = If(v = CellVerticalAlignment.Top, StringAlignment.Near, If(v = CellVerticalAlignment.Bottom, StringAlignment.Far, StringAlignment.Center))
+                        Using b As New SolidBrush(cellFore)
+                            g.DrawString(text, If(cell Is Nothing OrElse cell.Font Is Nothing, Font, cell.Font), b, RectangleF.Inflate(rect, -2, -1), sf)
+                        End Using
+                    End Using
+                Next
+            Next
+        End Sub
+
+        ' ---- mouse ----
+
+        Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+            MyBase.OnMouseWheel(e)
+            If Sheets.Count = 0 Then Return
+            _topRow = Math.Max(0, Math.Min(ActiveSheet.RowCount - 1, _topRow - Math.Sign(e.Delta) * 3))
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Focus()
+            If Sheets.Count = 0 Then Return
+            Dim sheet As SheetView = ActiveSheet
+            Dim xs() As Single = ColumnEdges(sheet)
+            Dim ys() As Single = RowEdges(sheet)
+            Dim inColumnHeader As Boolean = sheet.ColumnHeader.Visible AndAlso e.Y < HeaderHeight(sheet)
+            Dim inRowHeader As Boolean = e.X < xs(0)
+            Dim column As Integer = If(inRowHeader, Find(Edges(sheet.RowHeader.ColumnCount, 0, Function(c) sheet.RowHeader.Columns.Width(c)), e.X), Find(xs, e.X))
+            Dim row As Integer = If(inColumnHeader, Find(Edges(sheet.ColumnHeader.RowCount, 0, Function(r) sheet.ColumnHeader.Rows.Height(r)), e.Y), Find(ys, e.Y))
+            If row < 0 OrElse column < 0 OrElse (inColumnHeader AndAlso inRowHeader) Then Return
+            If Not inColumnHeader AndAlso Not inRowHeader Then
+                sheet.ActiveRowIndex = row
+                sheet.ActiveColumnIndex = column
+            End If
+            RaiseEvent CellClick(Me, New CellClickEventArgs(row, column, e.Button, inColumnHeader, inRowHeader))
+        End Sub
+
+        Private Shared Function Find(edges() As Single, p As Single) As Integer
+            For i As Integer = 0 To edges.Length - 2
+                If p >= edges(i) AndAlso p < edges(i + 1) Then Return i
+            Next
+            Return -1
+        End Function
+    End Class
+End Namespace

@@ -46,8 +46,11 @@ Namespace FarPoint.Win.Spread
 
         Public Event CellClick As EventHandler(Of CellClickEventArgs)
 
+        Private WithEvents _vScroll As New VScrollBar With {.Dock = DockStyle.Right, .Visible = False}
+
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
+            Controls.Add(_vScroll)
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
             BackColor = SystemColors.Control
         End Sub
@@ -148,15 +151,27 @@ Namespace FarPoint.Win.Spread
 
         ' ---- painting ----
 
-        Private Function StyleColor(style As NamedStyle, back As Boolean, fallback As Color) As Color
+        ' A style's setting, else its Parent named style's, else the skin style's, else fallback.
+        Private Function Resolve(Of T)(style As NamedStyle, skinStyle As NamedStyle, getter As Func(Of NamedStyle, T), isSet As Func(Of T, Boolean), fallback As T) As T
             Dim s As NamedStyle = style
             Do While s IsNot Nothing
-                Dim c As Color = If(back, s.BackColor, s.ForeColor)
-                If Not c.IsEmpty Then Return c
+                If isSet(getter(s)) Then Return getter(s)
                 Dim parentName As String = s.Parent
-                s = NamedStyles.FirstOrDefault(Function(n) parentName IsNot Nothing AndAlso n.Name = parentName)
+                s = If(parentName Is Nothing, Nothing, NamedStyles.FirstOrDefault(Function(n) n.Name = parentName))
             Loop
+            If skinStyle IsNot Nothing AndAlso isSet(getter(skinStyle)) Then Return getter(skinStyle)
             Return fallback
+        End Function
+
+        ' The colours, font and alignments an area paints with.
+        Private Function Look(style As NamedStyle, skinStyle As NamedStyle, back As Color, fore As Color) As NamedStyle
+            Dim colorSet As Func(Of Color, Boolean) = Function(c) Not c.IsEmpty
+            Return New NamedStyle With {
+                .BackColor = Resolve(style, skinStyle, Function(n) n.BackColor, colorSet, back),
+                .ForeColor = Resolve(style, skinStyle, Function(n) n.ForeColor, colorSet, fore),
+                .Font = Resolve(style, skinStyle, Function(n) n.Font, Function(f) f IsNot Nothing, Font),
+                .HorizontalAlignment = Resolve(style, skinStyle, Function(n) n.HorizontalAlignment, Function(a) a <> CellHorizontalAlignment.General, CellHorizontalAlignment.General),
+                .VerticalAlignment = Resolve(style, skinStyle, Function(n) n.VerticalAlignment, Function(a) a <> CellVerticalAlignment.General, CellVerticalAlignment.General)}
         End Function
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -168,23 +183,28 @@ Namespace FarPoint.Win.Spread
             Dim ys() As Single = RowEdges(sheet)
             Dim top As Single = If(sheet.ColumnHeader.Visible, HeaderHeight(sheet), 0)
             Dim left As Single = If(sheet.RowHeader.Visible, HeaderWidth(sheet), 0)
-            Dim headerBack As Color = StyleColor(sheet.ColumnHeader.DefaultStyle, True, SystemColors.Control)
-            Dim headerFore As Color = StyleColor(sheet.ColumnHeader.DefaultStyle, False, SystemColors.ControlText)
-            Dim rowHeaderBack As Color = StyleColor(sheet.RowHeader.DefaultStyle, True, SystemColors.Control)
-            Dim rowHeaderFore As Color = StyleColor(sheet.RowHeader.DefaultStyle, False, SystemColors.ControlText)
-            Dim dataBack As Color = StyleColor(sheet.DefaultStyle, True, SystemColors.Window)
-            Dim dataFore As Color = StyleColor(sheet.DefaultStyle, False, SystemColors.WindowText)
+            Dim right As Single = UpdateScrollBar(sheet, ys)
+            Dim skin As SpreadSkin = If(Me.Skin, New SpreadSkin)
+            Dim headerLook As NamedStyle = Look(sheet.ColumnHeader.DefaultStyle, skin.ColumnHeaderDefaultStyle, SystemColors.Control, SystemColors.ControlText)
+            Dim rowHeaderLook As NamedStyle = Look(sheet.RowHeader.DefaultStyle, skin.RowHeaderDefaultStyle, SystemColors.Control, SystemColors.ControlText)
+            Dim dataLook As NamedStyle = Look(sheet.DefaultStyle, skin.DefaultStyle, SystemColors.Window, SystemColors.WindowText)
+            Dim cornerLook As NamedStyle = Look(sheet.SheetCornerStyle, skin.CornerDefaultStyle, headerLook.BackColor, headerLook.ForeColor)
 
             ' data area
-            g.SetClip(New RectangleF(left, top, Width - left, Height - top))
-            PaintArea(g, sheet, sheet.Cells, sheet.RowCount, sheet.ColumnCount, xs, ys, False, dataBack, dataFore, Color.LightGray,
+            g.SetClip(New RectangleF(left, top, right - left, Height - top))
+            PaintArea(g, sheet, sheet.Cells, sheet.RowCount, sheet.ColumnCount, xs, ys, False, dataLook, Color.LightGray,
                       Function(r, c) "")
+            If sheet.ActiveRowIndex >= 0 AndAlso sheet.ActiveRowIndex < sheet.RowCount AndAlso sheet.ActiveColumnIndex >= 0 AndAlso sheet.ActiveColumnIndex < sheet.ColumnCount AndAlso Focused Then
+                Using p As New Pen(Color.Black, 2)
+                    g.DrawRectangle(p, xs(sheet.ActiveColumnIndex) + 1, ys(sheet.ActiveRowIndex) + 1, xs(sheet.ActiveColumnIndex + 1) - xs(sheet.ActiveColumnIndex) - 2, ys(sheet.ActiveRowIndex + 1) - ys(sheet.ActiveRowIndex) - 2)
+                End Using
+            End If
             ' column header
             If sheet.ColumnHeader.Visible Then
-                g.SetClip(New RectangleF(left, 0, Width - left, top))
+                g.SetClip(New RectangleF(left, 0, right - left, top))
                 Dim hys() As Single = Edges(sheet.ColumnHeader.RowCount, 0, Function(r) sheet.ColumnHeader.Rows.Height(r))
                 Dim lastRow As Integer = sheet.ColumnHeader.RowCount - 1
-                PaintArea(g, sheet, sheet.ColumnHeader.Cells, sheet.ColumnHeader.RowCount, sheet.ColumnCount, xs, hys, True, headerBack, headerFore, Color.DarkGray,
+                PaintArea(g, sheet, sheet.ColumnHeader.Cells, sheet.ColumnHeader.RowCount, sheet.ColumnCount, xs, hys, True, headerLook, Color.DarkGray,
                           Function(r, c) If(r = lastRow, ColumnLetters(c), ""))
             End If
             ' row header
@@ -192,12 +212,12 @@ Namespace FarPoint.Win.Spread
                 g.SetClip(New RectangleF(0, top, left, Height - top))
                 Dim hxs() As Single = Edges(sheet.RowHeader.ColumnCount, 0, Function(c) sheet.RowHeader.Columns.Width(c))
                 Dim lastColumn As Integer = sheet.RowHeader.ColumnCount - 1
-                PaintArea(g, sheet, sheet.RowHeader.Cells, sheet.RowCount, sheet.RowHeader.ColumnCount, hxs, ys, True, rowHeaderBack, rowHeaderFore, Color.DarkGray,
+                PaintArea(g, sheet, sheet.RowHeader.Cells, sheet.RowCount, sheet.RowHeader.ColumnCount, hxs, ys, True, rowHeaderLook, Color.DarkGray,
                           Function(r, c) If(c = lastColumn, CStr(r + 1), ""))
             End If
             g.ResetClip()
             If sheet.ColumnHeader.Visible AndAlso sheet.RowHeader.Visible Then
-                Using b As New SolidBrush(StyleColor(sheet.SheetCornerStyle, True, headerBack))
+                Using b As New SolidBrush(cornerLook.BackColor)
                     g.FillRectangle(b, 0, 0, left, top)
                 End Using
                 g.DrawRectangle(Pens.DarkGray, 0, 0, left - 1, top - 1)
@@ -220,7 +240,7 @@ Namespace FarPoint.Win.Spread
 
         ' Paints one area's cells; spans cover the cells they join, autoText gives a header's default label.
         Private Sub PaintArea(g As Graphics, sheet As SheetView, cells As Cells, rowCount As Integer, columnCount As Integer,
-                              xs() As Single, ys() As Single, isHeader As Boolean, back As Color, fore As Color, grid As Color,
+                              xs() As Single, ys() As Single, isHeader As Boolean, look As NamedStyle, grid As Color,
                               autoText As Func(Of Integer, Integer, String))
             Dim covered As New HashSet(Of Long)
             For r As Integer = 0 To rowCount - 1
@@ -247,7 +267,7 @@ Namespace FarPoint.Win.Spread
                     If rect.Bottom < clip.Top OrElse rect.Right < clip.Left OrElse rect.Width <= 0 OrElse rect.Height <= 0 Then Continue For
                     Dim row As Row = If(isHeader, Nothing, sheet.Rows.Find(r))
                     Dim column As Column = If(isHeader, Nothing, sheet.Columns.Find(c))
-                    Dim cellBack As Color = back
+                    Dim cellBack As Color = look.BackColor
                     If column IsNot Nothing AndAlso Not column.BackColor.IsEmpty Then cellBack = column.BackColor
                     If row IsNot Nothing AndAlso Not row.BackColor.IsEmpty Then cellBack = row.BackColor
                     If cell IsNot Nothing AndAlso Not cell.BackColor.IsEmpty Then cellBack = cell.BackColor
@@ -255,28 +275,49 @@ Namespace FarPoint.Win.Spread
                         g.FillRectangle(b, rect)
                     End Using
                     Using p As New Pen(grid)
-                        g.DrawRectangle(p, rect.X, rect.Y, rect.Width - 1, rect.Height - 1)
+                        g.DrawLine(p, rect.Right - 1, rect.Top, rect.Right - 1, rect.Bottom - 1)
+                        g.DrawLine(p, rect.Left, rect.Bottom - 1, rect.Right - 1, rect.Bottom - 1)
                     End Using
                     Dim text As String = If(cell Is Nothing, "", cell.Text)
                     If text = "" Then text = autoText(r, c)
                     If text = "" Then Continue For
                     Dim h As CellHorizontalAlignment = If(cell Is Nothing, CellHorizontalAlignment.General, cell.HorizontalAlignment)
                     If h = CellHorizontalAlignment.General AndAlso column IsNot Nothing Then h = column.HorizontalAlignment
-                    If h = CellHorizontalAlignment.General AndAlso Not isHeader Then h = sheet.DefaultStyle.HorizontalAlignment
+                    If h = CellHorizontalAlignment.General Then h = look.HorizontalAlignment
                     If h = CellHorizontalAlignment.General Then h = If(isHeader, CellHorizontalAlignment.Center, If(IsNumeric(text), CellHorizontalAlignment.Right, CellHorizontalAlignment.Left))
                     Dim v As CellVerticalAlignment = If(cell Is Nothing, CellVerticalAlignment.General, cell.VerticalAlignment)
                     If v = CellVerticalAlignment.General AndAlso row IsNot Nothing Then v = row.VerticalAlignment
-                    Dim cellFore As Color = If(cell Is Nothing OrElse cell.ForeColor.IsEmpty, fore, cell.ForeColor)
+                    If v = CellVerticalAlignment.General Then v = look.VerticalAlignment
+                    Dim cellFore As Color = If(cell Is Nothing OrElse cell.ForeColor.IsEmpty, look.ForeColor, cell.ForeColor)
                     Using sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter}
                         If Not isHeader Then sf.FormatFlags = StringFormatFlags.NoWrap
                         sf.Alignment = If(h = CellHorizontalAlignment.Left, StringAlignment.Near, If(h = CellHorizontalAlignment.Right, StringAlignment.Far, StringAlignment.Center))
                         sf.LineAlignment = If(v = CellVerticalAlignment.Top, StringAlignment.Near, If(v = CellVerticalAlignment.Bottom, StringAlignment.Far, StringAlignment.Center))
                         Using b As New SolidBrush(cellFore)
-                            g.DrawString(text, If(cell Is Nothing OrElse cell.Font Is Nothing, Font, cell.Font), b, RectangleF.Inflate(rect, -2, -1), sf)
+                            g.DrawString(text, If(cell Is Nothing OrElse cell.Font Is Nothing, look.Font, cell.Font), b, RectangleF.Inflate(rect, -2, -1), sf)
                         End Using
                     End Using
                 Next
             Next
+        End Sub
+
+        ' Shows the vertical scroll bar when the rows pass the bottom (unless the policy is Never); returns the data area's right edge.
+        Private Function UpdateScrollBar(sheet As SheetView, ys() As Single) As Single
+            Dim rowsHeight As Single = ys(sheet.RowCount) - ys(_topRow)
+            Dim need As Boolean = VerticalScrollBarPolicy = ScrollBarPolicy.Always OrElse
+                (VerticalScrollBarPolicy = ScrollBarPolicy.AsNeeded AndAlso (_topRow > 0 OrElse ys(0) + rowsHeight > ClientSize.Height))
+            If _vScroll.Visible <> need Then _vScroll.Visible = need
+            If need Then
+                _vScroll.Maximum = Math.Max(0, sheet.RowCount - 1)
+                _vScroll.LargeChange = Math.Max(1, CInt((ClientSize.Height - If(sheet.ColumnHeader.Visible, HeaderHeight(sheet), 0)) / sheet.Rows.Default.Height))
+                _vScroll.Value = Math.Min(_topRow, _vScroll.Maximum)
+            End If
+            Return ClientSize.Width - If(need, _vScroll.Width, 0)
+        End Function
+
+        Private Sub _vScroll_Scroll(sender As Object, e As ScrollEventArgs) Handles _vScroll.Scroll
+            _topRow = e.NewValue
+            Invalidate()
         End Sub
 
         ' ---- mouse ----

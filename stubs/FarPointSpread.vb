@@ -51,7 +51,7 @@ Namespace FarPoint.Win.Spread
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
             Controls.Add(_vScroll)
-            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint Or ControlStyles.SupportsTransparentBackColor, True)
             BackColor = SystemColors.Control
         End Sub
 

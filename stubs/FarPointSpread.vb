@@ -341,11 +341,24 @@ Namespace FarPoint.Win.Spread
             Dim column As Integer = If(inRowHeader, Find(Edges(sheet.RowHeader.ColumnCount, 0, Function(c) sheet.RowHeader.Columns.Width(c)), e.X), Find(xs, e.X))
             Dim row As Integer = If(inColumnHeader, Find(Edges(sheet.ColumnHeader.RowCount, 0, Function(r) sheet.ColumnHeader.Rows.Height(r)), e.Y), Find(ys, e.Y))
             If row < 0 OrElse column < 0 OrElse (inColumnHeader AndAlso inRowHeader) Then Return
+            Anchor(If(inColumnHeader, sheet.ColumnHeader.Cells, If(inRowHeader, sheet.RowHeader.Cells, sheet.Cells)), row, column)
             If Not inColumnHeader AndAlso Not inRowHeader Then
                 sheet.ActiveRowIndex = row
                 sheet.ActiveColumnIndex = column
             End If
             RaiseEvent CellClick(Me, New CellClickEventArgs(row, column, e.Button, inColumnHeader, inRowHeader))
+        End Sub
+
+        ' Moves row and column to the first cell of a span that covers them.
+        Private Shared Sub Anchor(cells As Cells, ByRef row As Integer, ByRef column As Integer)
+            For r As Integer = row To 0 Step -1
+                For c As Integer = column To 0 Step -1
+                    Dim cell As Cell = cells.Find(r, c)
+                    If cell IsNot Nothing AndAlso r + cell.RowSpan > row AndAlso c + cell.ColumnSpan > column AndAlso (r <> row OrElse c <> column) Then
+                        row = r : column = c : Return
+                    End If
+                Next
+            Next
         End Sub
 
         Private Shared Function Find(edges() As Single, p As Single) As Integer

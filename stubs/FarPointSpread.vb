@@ -216,7 +216,7 @@ Namespace FarPoint.Win.Spread
                           Function(r, c) If(c = lastColumn, CStr(r + 1), ""))
             End If
             g.ResetClip()
-            If sheet.ColumnHeader.Visible AndAlso sheet.RowHeader.Visible Then
+            If left > 0 AndAlso top > 0 Then
                 Using b As New SolidBrush(cornerLook.BackColor)
                     g.FillRectangle(b, 0, 0, left, top)
                 End Using

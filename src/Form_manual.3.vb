@@ -14,7 +14,7 @@ Partial Public Class Form_manual
 		' Reads the readings file named by pbs_Datas(3) under the data folder. Rows are split on
 		' LF and cells on commas, the file is decoded as UTF-8, and no header row is read from it.
 		' The columns are date, glucose value, event code, time and input flag, in that order.
-		sheet.LoadTextFile(pbs_StartPath & "\data\" & pbs_Datas(3) & ".dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
+		sheet.LoadTextFile(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
 		Try
 			' An empty first cell is treated as "no data". The dialog then stays open: headers and
 			' the combo are still set up, and the rows are cleared further down.
@@ -219,7 +219,7 @@ Partial Public Class Form_manual
 			ElseIf pbs_Language = "Spanish" Then
 				ComboBox1.Items.Add("Normal")
 				ComboBox1.Items.Add("Después de comer")
-				ComboBox1.Items.Add("Ejercicio físico físico")
+				ComboBox1.Items.Add("Ejercicio físico")
 				ComboBox1.Items.Add("estrés")
 				ComboBox1.Items.Add("Atención")
 			ElseIf pbs_Language = "Chinese" Then
@@ -244,7 +244,7 @@ Partial Public Class Form_manual
 				ComboBox1.Items.Add("Normal")
 				ComboBox1.Items.Add("Após a Refeição")
 				ComboBox1.Items.Add("Exercício")
-				ComboBox1.Items.Add("Estresse")
+				ComboBox1.Items.Add("estresse")
 				ComboBox1.Items.Add("Atenção")
 			ElseIf pbs_Language = "Polish" Then
 				ComboBox1.Items.Add("nie Wybrany")
@@ -357,7 +357,7 @@ Partial Public Class Form_manual
 					ElseIf pbs_Language = "Polish" Then
 						sheet.Cells(i, 4).Text = "podręcznik"
 					ElseIf pbs_Language = "Italian" Then
-						sheet.Cells(i, 4).Text = "Manuale"
+						sheet.Cells(i, 4).Text = "manuale"
 					ElseIf pbs_Language = "Malaysian" Then
 						sheet.Cells(i, 4).Text = "Manual"
 					Else
@@ -379,7 +379,7 @@ Partial Public Class Form_manual
 					ElseIf pbs_Language = "Polish" Then
 						sheet.Cells(i, 4).Text = "automatyczny"
 					ElseIf pbs_Language = "Italian" Then
-						sheet.Cells(i, 4).Text = "Auto"
+						sheet.Cells(i, 4).Text = "automatico"
 					ElseIf pbs_Language = "Malaysian" Then
 						sheet.Cells(i, 4).Text = "Auto"
 					Else
@@ -697,7 +697,7 @@ Partial Public Class Form_manual
 							Case 1
 								sheet.Cells(i, 2).Text = "Después de comer"
 							Case 3
-								sheet.Cells(i, 2).Text = "Ejercicio físico físico"
+								sheet.Cells(i, 2).Text = "Ejercicio físico"
 							Case 4
 								sheet.Cells(i, 2).Text = "estrés"
 							Case 5

@@ -31,7 +31,7 @@ Partial Public Class Form_manual
 				' The date is rebuilt as year, month and day joined by hyphens with no zero
 				' padding, so month 5 and day 3 end in "-5-3". CDate parses the same cell text
 				' three times using the current culture and throws if the text is not a date.
-				.Cells(malSheetrow, 0).Text = Year(CDate(.Cells(malSheetrow, 0).Text)) & "-" & Month(CDate(.Cells(malSheetrow, 0).Text)) & "-" & Day(CDate(.Cells(malSheetrow, 0).Text))
+				.Cells(malSheetrow, 0).Text = Year(CDate(.Cells(malSheetrow, 0).Text)) & "-" & Month(CDate(.Cells(malSheetrow, 0).Text)) & "-" & DateAndTime.Day(CDate(.Cells(malSheetrow, 0).Text))
 
                 ' pbs_Datas(19) is converted with CInt on every row. Only the values 4000, 513 and
                 ' 3000 change column 2, and any other value leaves the column as it was entered.
@@ -83,7 +83,7 @@ Partial Public Class Form_manual
                     ElseIf pbs_Language = "Malaysian" Then
                         li_S(0) = "Tidak Dipilih" '위 "Not Chosen"
                         li_S(1) = "Sebelum makan" '전 "PreMeal"
-                        li_S(2) = "Selepas makan" '후 "PostMeal"
+                        li_S(2) = "Makan post" '후 "PostMeal"
                         li_S(3) = "Perhatian"
                     Else
                         li_S(0) = "Not Chosen" '위 "Not Chosen"
@@ -159,7 +159,7 @@ Partial Public Class Form_manual
                     ElseIf pbs_Language = "Malaysian" Then
                         li_S(0) = "Tidak Dipilih" '위 "Not Chosen"
                         li_S(1) = "Sebelum makan" '전 "PreMeal"
-                        li_S(2) = "Selepas makan" '후 "PostMeal"
+                        li_S(2) = "Makan post" '후 "PostMeal"
                         li_S(3) = "C/S"
                     Else
                         li_S(0) = "Not Chosen" '위 "Not Chosen"
@@ -214,7 +214,7 @@ Partial Public Class Form_manual
                         li_S(5) = "Plazma"
                     ElseIf pbs_Language = "Deutsch" Then
                         li_S(0) = "Normal" '위 "Not Chosen"
-                        li_S(1) = "Después de comeren"
+                        li_S(1) = "Nach dem Essen"
                         li_S(2) = "Bewegung"
                         li_S(3) = "Stress"
                         li_S(4) = "Achtung"
@@ -243,7 +243,7 @@ Partial Public Class Form_manual
                     ElseIf pbs_Language = "Italian" Then
                         li_S(0) = "Non Scelto" '위 "Not Chosen"
                         li_S(1) = "Dopo il pasto"
-                        li_S(2) = "Attività fisicae"
+                        li_S(2) = "Attività fisica"
                         li_S(3) = "Stress"
                         li_S(4) = "Attenzione"
                         li_S(5) = "Plazma"
@@ -340,7 +340,7 @@ Partial Public Class Form_manual
 			' grid goes back to labels only afterwards. All rows and columns are written
 			' comma-separated, without headers and in UTF-8, to a file named from pbs_Datas(3) in
 			' the data folder under pbs_StartPath.
-			.SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\data\" & pbs_Datas(3) & ".dba", TextFileFlags.None, Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.UTF8)
+			.SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", TextFileFlags.None, Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.UTF8)
 			
 			' This pass runs only after the save. What the user sees goes back to translated
 			' labels, while the file keeps the codes and letters.
@@ -512,7 +512,7 @@ Partial Public Class Form_manual
                             Case CStr(1)
                                 .Cells(malSheetrow, 2).Text = "Sebelum makan"
                             Case CStr(2)
-                                .Cells(malSheetrow, 2).Text = "Selepas makan"
+                                .Cells(malSheetrow, 2).Text = "Makan post"
                             Case CStr(3)
                                 .Cells(malSheetrow, 2).Text = "Perhatian"
                             Case Else
@@ -595,7 +595,7 @@ Partial Public Class Form_manual
                             Case CStr(0)
                                 .Cells(malSheetrow, 2).Text = "Normal"
                             Case CStr(1)
-                                .Cells(malSheetrow, 2).Text = "Después de comeren"
+                                .Cells(malSheetrow, 2).Text = "Nach dem Essen"
                             Case CStr(3)
                                 .Cells(malSheetrow, 2).Text = "Bewegung"
                             Case CStr(4)
@@ -665,7 +665,7 @@ Partial Public Class Form_manual
                             Case CStr(1)
                                 .Cells(malSheetrow, 2).Text = "Dopo il pasto"
                             Case CStr(3)
-                                .Cells(malSheetrow, 2).Text = "Attività fisicae"
+                                .Cells(malSheetrow, 2).Text = "Attività fisica"
                             Case CStr(4)
                                 .Cells(malSheetrow, 2).Text = "Stress"
                             Case CStr(5)

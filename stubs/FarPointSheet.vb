@@ -139,6 +139,17 @@ Namespace FarPoint.Win.Spread
         Friend Sub Clear()
             _cells.Clear()
         End Sub
+
+        ''' <summary>Moves the cells of rows from row on by the given number of rows; moving up drops the rows it covers.</summary>
+        Friend Sub MoveRows(row As Integer, by As Integer)
+            Dim moved = _cells.Where(Function(p) (p.Key >> 32) >= row + Math.Min(by, 0)).ToList()
+            For Each p In moved
+                _cells.Remove(p.Key)
+            Next
+            For Each p In moved.Where(Function(m) (m.Key >> 32) >= row)
+                _cells(((p.Key >> 32) + by) << 32 Or (p.Key And &HFFFFFFFFL)) = p.Value
+            Next
+        End Sub
     End Class
 
     ''' <summary>A row's settings.</summary>
@@ -400,6 +411,18 @@ Namespace FarPoint.Win.Spread
         Public Sub AddColumnHeaderSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
             ColumnHeader.Cells(row, column).RowSpan = rowCount
             ColumnHeader.Cells(row, column).ColumnSpan = columnCount
+        End Sub
+
+        ''' <summary>Inserts count empty rows before row.</summary>
+        Public Sub AddRows(row As Integer, count As Integer)
+            Cells.MoveRows(row, count)
+            _rowCount += count : Changed()
+        End Sub
+
+        ''' <summary>Removes count rows from row on; the rows below move up.</summary>
+        Public Sub RemoveRows(row As Integer, count As Integer)
+            Cells.MoveRows(row + count, -count)
+            _rowCount -= count : Changed()
         End Sub
 
         ''' <summary>Replaces the data cells by a text file: rows split on rowDelimiter (a CR before it is dropped),

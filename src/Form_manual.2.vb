@@ -31,40 +31,7 @@ Partial Public Class Form_manual
 				If CDate(.Cells(i, 0).Text & " " & .Cells(i, 3).Text) < DateTimePicker1.Value.Date + DateTimePicker2.Value.TimeOfDay Then Exit For
 			Next
 			.AddRows(i, 1)
-		End With
-		Call Set_Row(i)
-	End Sub
-
-	Private Sub Btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Edit.Click
-		If FpSpread1.ActiveSheet.ActiveRowIndex >= 0 And FpSpread1.ActiveSheet.ActiveRowIndex < FpSpread1.ActiveSheet.RowCount Then
-			Call Set_Row(FpSpread1.ActiveSheet.ActiveRowIndex)
-		End If
-	End Sub
-
-	Private Sub Btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Delete.Click
-		If FpSpread1.ActiveSheet.ActiveRowIndex >= 0 And FpSpread1.ActiveSheet.ActiveRowIndex < FpSpread1.ActiveSheet.RowCount Then
-			FpSpread1.ActiveSheet.RemoveRows(FpSpread1.ActiveSheet.ActiveRowIndex, 1)
-		End If
-	End Sub
-
-	Private Sub Btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_OK.Click
-		Call Accept_Action()
-		Me.DialogResult = Windows.Forms.DialogResult.OK
-		Me.Close()
-	End Sub
-
-	Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cancel.Click
-		Me.DialogResult = Windows.Forms.DialogResult.Cancel
-		Me.Close()
-	End Sub
-
-	''' <summary>
-	''' Writes the reading of the entry controls into row i as Show_Data shows a row: the short
-	''' date, the value (entered in mg/dL, as Label5 says) in the member's unit, the event label,
-	''' the time and the manual label.
-	''' </summary>
-	Private Sub Set_Row(ByVal i As Integer)
-		With FpSpread1.ActiveSheet
+			' The row is written as Show_Data shows one; the value is entered in mg/dL, as Label5 says.
 			.Cells(i, 0).Text = DateTimePicker1.Value.ToShortDateString
 			If CDbl(pbs_Datas(4)) = 1 Then		'1 mmol/L, 0 mg/dL
 				.Cells(i, 1).Text = Format(NumericUpDown1.Value / 18, "0.00")
@@ -89,5 +56,30 @@ Partial Public Class Form_manual
 				.Cells(i, 4).Text = "Manual"
 			End If
 		End With
+	End Sub
+
+	Private Sub Btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Edit.Click
+		' The selected reading is replaced: deleted, then added again where its new date puts it.
+		If FpSpread1.ActiveSheet.ActiveRowIndex >= 0 And FpSpread1.ActiveSheet.ActiveRowIndex < FpSpread1.ActiveSheet.RowCount Then
+			Call Btn_Delete_Click(sender, e)
+			Call Btn_Add_Click(sender, e)
+		End If
+	End Sub
+
+	Private Sub Btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Delete.Click
+		If FpSpread1.ActiveSheet.ActiveRowIndex >= 0 And FpSpread1.ActiveSheet.ActiveRowIndex < FpSpread1.ActiveSheet.RowCount Then
+			FpSpread1.ActiveSheet.RemoveRows(FpSpread1.ActiveSheet.ActiveRowIndex, 1)
+		End If
+	End Sub
+
+	Private Sub Btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_OK.Click
+		Call Accept_Action()
+		Me.DialogResult = Windows.Forms.DialogResult.OK
+		Me.Close()
+	End Sub
+
+	Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cancel.Click
+		Me.DialogResult = Windows.Forms.DialogResult.Cancel
+		Me.Close()
 	End Sub
 End Class

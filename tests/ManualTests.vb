@@ -36,17 +36,18 @@ Public Class ManualTests
         f.NumericUpDown1.Value = 144 : f.ComboBox1.SelectedIndex = 2
         Click(f.Btn_Add)
         Assert.Equal({"8.00", "식후", "수동"}, {s.Cells(2, 1).Text, s.Cells(2, 2).Text, s.Cells(2, 4).Text})
-        ' Edited: row 0 becomes 108 mg/dL, attention, 12-15 09:30; deleted: the 12-13 21:30 row.
+        ' Edited: the 12-12 row becomes 108 mg/dL, attention, 12-15 09:30 and moves to the top;
+        ' deleted: the 12-13 21:30 row.
         f.DateTimePicker1.Value = New Date(2026, 12, 15) : f.DateTimePicker2.Value = New Date(2026, 12, 15, 9, 30, 0)
         f.NumericUpDown1.Value = 108 : f.ComboBox1.SelectedIndex = 3
-        s.ActiveRowIndex = 0 : Click(f.Btn_Edit)
-        s.ActiveRowIndex = 1 : Click(f.Btn_Delete)
+        s.ActiveRowIndex = 3 : Click(f.Btn_Edit)
+        s.ActiveRowIndex = 2 : Click(f.Btn_Delete)
         Click(f.Btn_OK)
         Assert.Equal(DialogResult.OK, f.DialogResult)
         show_Glucose_Data(pbs_StartPath & "\Data\M1.dba")
         Assert.Equal(3, pbs_Last_data_cnt)
         Dim rows = Enumerable.Range(0, 3).Select(Function(r) String.Join(",", Enumerable.Range(0, 5).Select(Function(c) pbs_gluc_T_data(r, c)))).ToArray()
-        Assert.Equal({"2026-12-15,108.00,3,09:30,M", "2026-12-13,144.00,2,07:00,M", "2026-12-12,180.00,3,12:00,A"}, rows)
+        Assert.Equal({"2026-12-15,108.00,3,09:30,M", "2026-12-14,126.00,1,08:05,A", "2026-12-13,144.00,2,07:00,M"}, rows)
     End Sub
 
     <Fact>

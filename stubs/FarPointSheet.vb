@@ -445,7 +445,7 @@ Namespace FarPoint.Win.Spread
                 Next
             Next
             _rowCount = lines.Count
-            _columnCount = maxColumns
+            If lines.Count > 0 Then _columnCount = maxColumns ' an empty file keeps the columns (and their headers)
             Changed()
         End Sub
 

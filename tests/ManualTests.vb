@@ -51,7 +51,7 @@ Public Class ManualTests
     End Sub
 
     <Fact>
-    Public Sub Empty_file_opens_an_empty_list()
+    Public Sub Empty_file_opens_an_empty_list_that_takes_a_reading()
         ' Show_Data says "No data" in a message box; this timer answers it.
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(w) Not TypeOf w Is Form_manual).ToList().ForEach(Sub(w) w.Close())
@@ -60,7 +60,8 @@ Public Class ManualTests
         t.Stop()
         Assert.True(f.Visible)
         Assert.Equal(0, f.FpSpread1.ActiveSheet.RowCount)
-        f.Close()
+        f.NumericUpDown1.Value = 126 : Click(f.Btn_Add) : Click(f.Btn_OK)
+        Assert.Matches("^\d+-\d+-\d+,126,0,\d\d:\d\d,M\n$", Saved())
     End Sub
 
     <Fact>

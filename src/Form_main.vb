@@ -294,7 +294,7 @@ Partial Public Class Form_main
 
     End Sub
 
-    Private Sub Form_main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form_main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The normal close is always cancelled. Close_Form then ends the process itself, so every
         ' close reason passes through Read_Data_kill.
         e.Cancel = 1
@@ -304,7 +304,7 @@ Partial Public Class Form_main
 
     End Sub
 
-    Private Sub Form_main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' pbs_StartPath is assigned before the data directory and file are created, and both
         ' create calls follow it.
         pbs_StartPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Velnonia")
@@ -326,7 +326,7 @@ Partial Public Class Form_main
         Me.Update()
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.Click, Lab_admin_bt.Click, Lab_usb_bt.Click
         ' One handler serves several labels and picks the action by comparing sender. The help and
         ' exit labels have no branch here.
         If sender Is Lab_Report_bt Then
@@ -353,7 +353,7 @@ Partial Public Class Form_main
     ''' Pressing or hovering shows the highlighted image. MouseLeave and MouseUp put back the normal
     ''' image.
     ''' </summary>
-    Private Sub Lab_Report_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Lab_Report_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lab_Report_bt.MouseDown, Lab_admin_bt.MouseDown, Lab_help_bt.MouseDown, Lab_exit_bt.MouseDown, Lab_usb_bt.MouseDown
         If sender Is Lab_Report_bt Then
             Lab_Report_bt.Image = My.Resources.report_1
         ElseIf sender Is Lab_admin_bt Then
@@ -370,7 +370,7 @@ Partial Public Class Form_main
         End If
     End Sub
 
-    Private Sub Lab_Report_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Lab_Report_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.MouseEnter, Lab_admin_bt.MouseEnter, Lab_help_bt.MouseEnter, Lab_exit_bt.MouseEnter, Lab_usb_bt.MouseEnter
         If sender Is Lab_Report_bt Then
             Lab_Report_bt.Image = My.Resources.report_1
         ElseIf sender Is Lab_admin_bt Then
@@ -387,7 +387,7 @@ Partial Public Class Form_main
         End If
     End Sub
 
-    Private Sub Lab_Report_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Lab_Report_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.MouseLeave, Lab_admin_bt.MouseLeave, Lab_help_bt.MouseLeave, Lab_exit_bt.MouseLeave, Lab_usb_bt.MouseLeave
         If sender Is Lab_Report_bt Then
             Lab_Report_bt.Image = My.Resources.report
         ElseIf sender Is Lab_admin_bt Then
@@ -405,7 +405,7 @@ Partial Public Class Form_main
         End If
     End Sub
 
-    Private Sub Lab_Report_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Lab_Report_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lab_Report_bt.MouseUp, Lab_admin_bt.MouseUp, Lab_help_bt.MouseUp, Lab_exit_bt.MouseUp, Lab_usb_bt.MouseUp
         If sender Is Lab_Report_bt Then
             Lab_Report_bt.Image = My.Resources.report
         ElseIf sender Is Lab_admin_bt Then
@@ -430,7 +430,7 @@ Partial Public Class Form_main
     End Sub
 
 
-    Private Sub Lab_exit_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Lab_exit_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
         Call Close_Form()
     End Sub
 
@@ -447,7 +447,7 @@ Partial Public Class Form_main
         pbb_chkDevice_flag = False
     End Sub
 
-    Private Sub NotifyIcon1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NotifyIcon1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseClick
         ' A middle click exits without the End statement that Close_Form uses. Any other button
         ' hides the tray icon and restores the window.
         If e.Button = Windows.Forms.MouseButtons.Middle Then
@@ -570,7 +570,7 @@ Partial Public Class Form_main
 
     End Function
 
-    Private Sub Tm_Auto_Detector_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tm_Auto_Detector_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tm_Auto_Detector.Tick
         ' The timer is stopped for the length of the tick and restarted at the end, so no new tick
         ' fires while Auto_Dector_Regist_2 is still running.
         Tm_Auto_Detector.Stop()

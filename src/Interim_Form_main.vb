@@ -1,7 +1,0 @@
-' TEMPORARY scaffolding until Form_main joins the build (issue 5); delete then.
-Partial Public Class Form_main
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Tm_Auto_Detector As New System.Windows.Forms.Timer
-    Public Sub Cnv_Eng_Korea()
-    End Sub
-End Class

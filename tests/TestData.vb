@@ -7,6 +7,7 @@ Public Module TestData
     ''' A fresh pbs_StartPath with an empty Data folder; returns it.
     ''' </summary>
     Public Function NewStartPath() As String
+        pbs_Language = "English"
         pbs_StartPath = Path.Combine(Path.GetTempPath(), "linkdr20-" & Guid.NewGuid().ToString("N"))
         Create_User_Data_Directory()
         Create_User_Data_file()

@@ -44,7 +44,7 @@ Public Class Form_infor
         Cnv_Eng_Korea()
 
         With Me.FpSpread1.ActiveSheet
-            .LoadTextFile(pbs_StartPath & "\data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.GetEncoding("Korean"))
+            .LoadTextFile(pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.GetEncoding("Korean"))
         End With
         If Me.FpSpread1.ActiveSheet.Cells(0, 3).Text = "" Then
             pvi_member_cnt = Hex(1)
@@ -72,7 +72,7 @@ Public Class Form_infor
             .DateTimePicker3.Value = DateTime.Now.ToShortDateString & " 18:00"
             .DateTimePicker4.Value = DateTime.Now.ToShortDateString & " 21:00"
             .DateTimePicker5.Value = DateTime.Now.ToShortDateString & " 23:00"
-            If pbs_Language = "Korea" Then
+            If pbs_Language = "Korean" Then
                 .TBox_Period1.Text = "아침식사"
                 .TBox_Period2.Text = "점심식사"
                 .TBox_Period3.Text = "저녁식사"
@@ -227,7 +227,7 @@ Public Class Form_infor
 
     Public Sub Cnv_Eng_Korea()
         Me.Lab_Name_Warning.Text = ""
-        If pbs_Language = "Korea" Then
+        If pbs_Language = "Korean" Then
             Me.Text = "정보"
             Me.TabPage1.Text = "기본"
             Me.TabPage2.Text = "비밀번호"
@@ -419,7 +419,7 @@ Public Class Form_infor
         Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Try
-            If pbs_Language = "Korea" Then
+            If pbs_Language = "Korean" Then
 
                 Label4.Font = New System.Drawing.Font("HY헤드라인M", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
                 Label5.Font = New System.Drawing.Font("HY헤드라인M", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -633,7 +633,7 @@ Public Class Form_infor
             If .Text.IndexOf(",") = -1 Then
 
             Else
-                If pbs_Language = "Korea" Then
+                If pbs_Language = "Korean" Then
                     Lab_Name_Warning.Text = " "",""는 사용 할수 없습니다."
                 ElseIf pbs_Language = "Spanish" Then
                     Lab_Name_Warning.Text = "No puede usar  "","")."
@@ -656,7 +656,7 @@ Public Class Form_infor
 
             If .Text = "" Then
                 Me.Tbx_Name.Focus()
-                If pbs_Language = "Korea" Then
+                If pbs_Language = "Korean" Then
                     Lab_Name_Warning.Text = "이름을 입력 하세요."
                 ElseIf pbs_Language = "Spanish" Then
                     Lab_Name_Warning.Text = "Ingrese su nombre."
@@ -678,7 +678,7 @@ Public Class Form_infor
             If .Text.IndexOf(",") = -1 Then
 
             Else
-                If pbs_Language = "Korea" Then
+                If pbs_Language = "Korean" Then
                     Lab_Name_Warning.Text = " "",""는 사용 할수 없습니다."
                 ElseIf pbs_Language = "Spanish" Then
                     Lab_Name_Warning.Text = "No puede usar  "",""."
@@ -734,7 +734,7 @@ Public Class Form_infor
                 End If
             Next
             .Cells(vi_cnt, 0).Text = Me.Tbx_Name.Text        '--[0]
-            .SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.None, FarPoint.Win.Spread.Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.GetEncoding("Korean"))
+            .SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.None, FarPoint.Win.Spread.Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.GetEncoding("Korean"))
 
             For i As Integer = 0 To 20
                 pbs_Datas(i) = .Cells(vi_cnt, i).Text

@@ -39,7 +39,7 @@ Module Module_Public
     Public pbi_N_cnt As Integer
     ' Step of the meter sequence, 0 to 6.
     Public pvi_cnt_Step As Integer
-    Public pvi_member_cnt As Integer
+    Public pvi_member_cnt As String
     Public pvi_change_Spread As Integer
     ' Event names of the logbook, by event code.
     Public pvs_meal_event(10) As String

@@ -39,12 +39,12 @@ Public Class Form_infor
         End If
         If My.Computer.FileSystem.FileExists(pbs_StartPath & "\Data\User_DB.dba") = True Then
         Else
-            My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\User_DB.dba", "", True, System.Text.Encoding.GetEncoding("Korean"))
+            My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\User_DB.dba", "", True, System.Text.Encoding.UTF8)
         End If
         Cnv_Eng_Korea()
 
         With Me.FpSpread1.ActiveSheet
-            .LoadTextFile(pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.GetEncoding("Korean"))
+            .LoadTextFile(pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
         End With
         If Me.FpSpread1.ActiveSheet.Cells(0, 3).Text = "" Then
             pvi_member_cnt = Hex(1)
@@ -517,8 +517,8 @@ Public Class Form_infor
 
             vs_temp = vs_temp & vbCrLf
             Try
-                My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\User_DB.dba", vs_temp, True, System.Text.Encoding.GetEncoding("Korean"))
-                My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", "", True, System.Text.Encoding.GetEncoding("Korean"))
+                My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\User_DB.dba", vs_temp, True, System.Text.Encoding.UTF8)
+                My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", "", True, System.Text.Encoding.UTF8)
 
             Catch ex As Exception
 
@@ -734,7 +734,7 @@ Public Class Form_infor
                 End If
             Next
             .Cells(vi_cnt, 0).Text = Me.Tbx_Name.Text        '--[0]
-            .SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.None, FarPoint.Win.Spread.Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.GetEncoding("Korean"))
+            .SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.None, FarPoint.Win.Spread.Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.UTF8)
 
             For i As Integer = 0 To 20
                 pbs_Datas(i) = .Cells(vi_cnt, i).Text

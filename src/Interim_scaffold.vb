@@ -2,7 +2,6 @@
 ' reach main; delete this file when they land.
 Public Class Form_meals
     Inherits Form
-End Class
-Public Class Form_infor
-    Inherits Form
+    Public Sub Main_Load()
+    End Sub
 End Class

@@ -228,7 +228,7 @@ Partial Public Class Form_meals
                 .ColumnHeader.Cells(0, 2 + 2 * i).Text = vs_name(i) & " (" & vs_meal(i) & ")"
                 .ColumnHeader.Cells(1, 2 + 2 * i).Text = pvs_head(3)
                 .ColumnHeader.Cells(1, 3 + 2 * i).Text = pvs_head(4)
-                .Columns(2 + 2 * i).Width = CSng((FpSpread1.Width - 260) / (2 * vi_n))
+                .Columns(2 + 2 * i).Width = CSng((Panel1.Width - 260) / (2 * vi_n))
                 .Columns(3 + 2 * i).Width = .Columns(2 + 2 * i).Width
             Next
             .ColumnHeader.Cells(0, 2 * vi_n + 2).ColumnSpan = 1

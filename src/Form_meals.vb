@@ -331,9 +331,16 @@ Partial Public Class Form_meals
         sender.ImageIndex = 1
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Lab_manual Then
+            ' The readings that manual entry saved are read again, as Form_main reads them.
+            If Form_manual.ShowDialog() = DialogResult.OK Then
+                ReDim pbs_gluc_T_data(5000, 10)
+                show_Glucose_Data(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba")
+                Main_Load()
+            End If
         End If
     End Sub
 #End Region

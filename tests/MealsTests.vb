@@ -4,6 +4,7 @@ Public Class MealsTests
     ' given, targets 80~130 before and 80~180 after a meal, hypo 70; readings newest first.
     Private Function Open_Meals(ByVal unit As String, ByVal model As String, ByVal meals As String, ByVal times As String, ByVal ParamArray lines() As String) As Form_meals
         NewStartPath()
+        pbs_Language = "English"
         Dim datas() As String = {"Kim", "0", "1976-1-1", "T01", unit, "0", "", "", "", CStr(meals.Split("/"c).Length), meals, times, "80", "130", "80", "180", "70", "0", "0", model}
         datas.CopyTo(pbs_Datas, 0)
         If lines.Length = 0 Then File.WriteAllText(pbs_StartPath & "\Data\T01.dba", "") Else WriteReadings("T01", lines)

@@ -65,7 +65,7 @@ Partial Public Class Form_Line_chart
             End If
             ' With "4000" rows flagged 3 are excluded; otherwise rows flagged 5 are, and here a
             ' non-numeric flag is also skipped.
-            If pbs_Datas(17).Equals("4000") Then
+            If pbs_Datas(19).Equals("4000") Then
                 If CInt(pbs_gluc_T_data(idx, 2)) = 3 Then
                     Continue For
                 End If
@@ -87,7 +87,7 @@ Partial Public Class Form_Line_chart
         ReDim pvi_Taget_R(3)
 
         For idx = 0 To pbs_Last_data_cnt - 1
-            If pbs_Datas(17).Equals("4000") Then
+            If pbs_Datas(19).Equals("4000") Then
                 If CInt(pbs_gluc_T_data(idx, 2)) <> 3 Then
                     If pvdate_show_date(0) > CDate(pbs_gluc_T_data(idx, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(idx, 0)) Then
                     Else
@@ -270,11 +270,11 @@ Partial Public Class Form_Line_chart
     ''' <summary>
     ''' The call is late-bound on sender, so the control raising it must expose ImageIndex.
     ''' </summary>
-    Private Sub Label_chart_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_table.MouseEnter, Lab_Pinter.MouseEnter, Lab_infor.MouseEnter, Lab_manual.MouseEnter, Lab_Summ.MouseEnter, Lab_admin_bt.MouseEnter, Lab_Report_bt.MouseEnter, Lab_help_bt.MouseEnter, Lab_exit_bt.MouseEnter, Button6.MouseEnter, Button5.MouseEnter, Button4.MouseEnter
         sender.ImageIndex = 0
     End Sub
 
-    Private Sub Label_chart_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_table.MouseLeave, Lab_Pinter.MouseLeave, Lab_infor.MouseLeave, Lab_manual.MouseLeave, Lab_Summ.MouseLeave, Lab_admin_bt.MouseLeave, Lab_Report_bt.MouseLeave, Lab_help_bt.MouseLeave, Lab_exit_bt.MouseLeave, Button6.MouseLeave, Button5.MouseLeave, Button4.MouseLeave
         sender.ImageIndex = 1
     End Sub
 End Class

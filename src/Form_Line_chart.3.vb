@@ -529,4 +529,188 @@ M_Next2:
 
     End Sub
 
+    ''' <summary>
+    ''' The trend chart (Button6): each reading of the period at its date and time, as show_Chart3
+    ''' draws them, with the bands that CheckBox1-3 ask for.
+    ''' </summary>
+    Private Sub Show_chart()
+        Dim MyChart As New Steema.TeeChart.TChart
+        Dim Series1 As New Steema.TeeChart.Styles.Line
+
+        Panel9.Controls.Clear()
+        Panel9.Controls.Add(MyChart)
+
+        With MyChart
+            .Dock = DockStyle.Fill
+            .Aspect.View3D = ChkB_3D.Checked
+            .Panel.Pen.Visible = True
+            .Series.Add(Series1)
+            .Legend.Visible = True
+            .Legend.CheckBoxes = True
+            If pbs_Language = "Korean" Then
+                .Text = "검사추이"
+            ElseIf pbs_Language = "Spanish" Then
+                .Text = "Tendencia de pruebas"
+            ElseIf pbs_Language = "Chinese" Then
+                .Text = "检查趋势"
+            ElseIf pbs_Language = "French" Then
+                .Text = "Bilan d’analyse"
+            ElseIf pbs_Language = "Portuguese" Then
+                .Text = "Progresso da inspeção"
+            ElseIf pbs_Language = "Italian" Then
+                .Text = "Tendenza"
+            Else
+                .Text = "Trend"
+            End If
+            With .Axes.Left
+                .AutomaticMaximum = True
+                .AutomaticMinimum = False
+                .Minimum = 0
+                .Increment = 1
+            End With
+        End With
+
+        Dim MarksTip1 As New Steema.TeeChart.Tools.MarksTip(MyChart.Chart)
+        MarksTip1.Active = True
+        MarksTip1.MouseDelay = 0
+
+        Dim k As Integer
+        Dim xx As DateTime
+        With Series1
+            .Clear()
+            .Pointer.Visible = True
+            .Pointer.Draw3D = True
+            .Pointer.Style = Steema.TeeChart.Styles.PointerStyles.Circle
+            If ChkB_3D.Checked Then .LinePen.Width = 2 Else .LinePen.Width = 5
+            .XValues.DateTime = True
+            For k = 0 To pbs_Last_data_cnt - 1
+                If pbs_gluc_T_data(k, 0) = "" Then Exit For
+                If pvdate_show_date(0) > CDate(pbs_gluc_T_data(k, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(k, 0)) Then Continue For
+                ' The same readings as show_Chart3: 4000 and 513 leave out event 3, 3000 event 5.
+                If (CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513) And pbs_gluc_T_data(k, 2) = 3 Then Continue For
+                If CInt(pbs_Datas(19)) = 3000 And pbs_gluc_T_data(k, 2) = 5 Then Continue For
+                If CInt(pbs_Datas(19)) <> 4000 And CInt(pbs_Datas(19)) <> 513 And CInt(pbs_Datas(19)) <> 3000 Then Continue For
+                xx = CDate(pbs_gluc_T_data(k, 0)).Date.Add(CDate(pbs_gluc_T_data(k, 3)).TimeOfDay)
+                If pbs_Datas(4) = 0 Then
+                    .Add(xx, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
+                Else
+                    .Add(xx, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
+                End If
+            Next
+            If pbs_Language = "Korean" Then
+                .Title = "혈당값"
+            ElseIf pbs_Language = "Spanish" Or pbs_Language = "Portuguese" Then
+                .Title = "resultado"
+            ElseIf pbs_Language = "Chinese" Then
+                .Title = "结果"
+            ElseIf pbs_Language = "Deutsch" Then
+                .Title = "Ergebnis"
+            ElseIf pbs_Language = "French" Then
+                .Title = "résultat"
+            ElseIf pbs_Language = "Polish" Then
+                .Title = "Wynik"
+            ElseIf pbs_Language = "Italian" Then
+                .Title = "Risultato"
+            ElseIf pbs_Language = "Malaysian" Then
+                .Title = "Keputusan"
+            Else
+                .Title = "Result"
+            End If
+        End With
+
+        ' The bands of show_Chart3: target (CheckBox2), above target (CheckBox1) and low (CheckBox3).
+        Dim v_Unit As Double = 1
+        If pbs_Datas(4) <> 0 Then v_Unit = 18
+        Dim v_Top As Double = Math.Max(CInt(pbs_Datas(13)), CInt(pbs_Datas(15))) / v_Unit
+        Dim v_Hypo As Double = CDbl(pbs_Datas(16)) / v_Unit
+        Dim v_Bottom As Double = v_Hypo
+        If v_Unit <> 1 Then v_Bottom = Math.Min(CInt(pbs_Datas(12)), CInt(pbs_Datas(14))) / v_Unit
+        If CheckBox2.Checked Then show_Band(MyChart, v_Bottom, v_Top, Color.SkyBlue)
+        If CheckBox1.Checked Then show_Band(MyChart, v_Top, 900 / v_Unit, Color.OrangeRed)
+        If CheckBox3.Checked Then show_Band(MyChart, v_Hypo, 0, Color.GreenYellow)
+
+        print_chart("Chart1", MyChart)
+    End Sub
+
+    Private Sub show_Band(ByVal MyChart As Steema.TeeChart.TChart, ByVal v_Start As Double, ByVal v_End As Double, ByVal v_Color As Color)
+        Dim configBand As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
+        With configBand
+            .Active = True
+            .Axis = MyChart.Axes.Left
+            .Transparency = 90
+            .Start = CDbl(Format(v_Start, "0.00"))
+            .End = CDbl(Format(v_End, "0.00"))
+            .DrawBehind = True
+            .Color = v_Color
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The target range chart (Button5): how many readings of the period fell below, within and
+    ''' above the target, as Change_Report_View counted them in pvi_Taget_R.
+    ''' </summary>
+    Private Sub show_Chart2()
+        Dim MyChart As New Steema.TeeChart.TChart
+        Dim Series1 As New Steema.TeeChart.Styles.Histogram
+        Dim vs_Names() As String
+
+        Panel9.Controls.Clear()
+        Panel9.Controls.Add(MyChart)
+
+        If pbs_Language = "Korean" Then
+            MyChart.Text = "목표 성과도"
+            vs_Names = New String() {"목표치 미만", "목표치 내", "목표치 초과"}
+        ElseIf pbs_Language = "Spanish" Then
+            MyChart.Text = "Rango objetivo"
+            vs_Names = New String() {"Bajo el objetivo", "Dentro del objetivo", "Sobre el objetivo"}
+        ElseIf pbs_Language = "Chinese" Then
+            MyChart.Text = "目标范围"
+            vs_Names = New String() {"低于目标值", "目标值范围内", "高于目标值"}
+        ElseIf pbs_Language = "Deutsch" Then
+            MyChart.Text = "Zielbereich"
+            vs_Names = New String() {"Unter dem Zielwert", "Innerhalb der Zielvorgabe", "Über dem Zielwert"}
+        ElseIf pbs_Language = "French" Then
+            MyChart.Text = "Plage cible"
+            vs_Names = New String() {"Sous l’objectif", "Dans l’objectif", "Au-dessus de l’objectif"}
+        ElseIf pbs_Language = "Portuguese" Then
+            MyChart.Text = "Faixa alvo"
+            vs_Names = New String() {"Abaixo da meta", "Na meta", "Acima da meta"}
+        ElseIf pbs_Language = "Polish" Then
+            MyChart.Text = "Zakres docelowy"
+            vs_Names = New String() {"Poniżej zakresu", "W zakresie docelowym", "Powyżej zakresu"}
+        ElseIf pbs_Language = "Italian" Then
+            MyChart.Text = "Intervallo obiettivo"
+            vs_Names = New String() {"Sotto l’obiettivo", "Nell’obiettivo", "Sopra l’obiettivo"}
+        ElseIf pbs_Language = "Malaysian" Then
+            MyChart.Text = "Julat sasaran"
+            vs_Names = New String() {"Bawah sasaran", "Dalam sasaran", "Atas sasaran"}
+        Else
+            MyChart.Text = "Target Range"
+            vs_Names = New String() {"Below target", "Within target", "Above target"}
+        End If
+
+        With MyChart
+            .Dock = DockStyle.Fill
+            .Aspect.View3D = ChkB_3D.Checked
+            .Panel.Pen.Visible = True
+            .Series.Add(Series1)
+            .Legend.Visible = False
+            .Axes.Left.AutomaticMinimum = False
+            .Axes.Left.Minimum = 0
+            .Axes.Left.Increment = 1
+        End With
+
+        Dim MarksTip1 As New Steema.TeeChart.Tools.MarksTip(MyChart.Chart)
+        MarksTip1.Active = True
+        MarksTip1.MouseDelay = 0
+
+        ' pvi_Taget_R: 0 below, 2 within, 1 above the target.
+        Series1.Clear()
+        Series1.Add(pvi_Taget_R(0), vs_Names(0) & " (" & pvi_Taget_R(0) & ")", Color.GreenYellow)
+        Series1.Add(pvi_Taget_R(2), vs_Names(1) & " (" & pvi_Taget_R(2) & ")", Color.SkyBlue)
+        Series1.Add(pvi_Taget_R(1), vs_Names(2) & " (" & pvi_Taget_R(1) & ")", Color.OrangeRed)
+
+        print_chart("Chart2", MyChart)
+    End Sub
+
 End Class

@@ -11,7 +11,7 @@ Partial Public Class Form_Line_chart
     ''' </summary>
     Private pvi_Serise_Num As Integer
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         pvi_Serise_Num = 10
         Call Change_Show_Date()
         Call Change_Report_View()
@@ -19,14 +19,14 @@ Partial Public Class Form_Line_chart
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         pvi_Serise_Num = 11
         Call Change_Show_Date()
         Call Change_Report_View()
         Call show_Chart2()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         pvi_Serise_Num = 12
         Call Change_Show_Date()
         Call Change_Report_View()
@@ -52,17 +52,152 @@ Partial Public Class Form_Line_chart
 
     End Sub
 
-    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_Lower.ValueChanged
         Timer1.Start()
     End Sub
 
-    Private Sub DTP_Upper_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DTP_Upper_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_Upper.ValueChanged
         Timer1.Start()
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ' Any other step value keeps the window open, and the check runs again on the next tick.
         If pvi_cnt_Step = 1 Then Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The charts' pictures by name ("Chart1", "Chart2", "Chart3", "Chart3_1"), kept by print_chart
+    ''' for the printed report.
+    ''' </summary>
+    Public pvimg_Chart As New Dictionary(Of String, Image)
+
+    Private Sub Form_Line_chart_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Call Main_Load()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the screen for the current member: name, texts, the period (Cmb_Date_Inter from
+    ''' pbs_Datas(5) sets the pickers), the statistics and the trend chart.
+    ''' </summary>
+    Public Sub Main_Load()
+        ReDim pvi_statc(15)
+        ReDim pvs_Over_Date(10)
+        ReDim pvs_Over_Time(10)
+        ReDim pvs_Over_Value(10)
+        ReDim pvs_Low_Date(10)
+        ReDim pvs_Low_Time(10)
+        ReDim pvs_Low_Value(10)
+
+        Lab_Name.Text = "(" & pbs_Datas(0) & ") " & pbs_Datas(2)
+
+        ' CheckBox1 above-target band, CheckBox2 target band, CheckBox3 low band.
+        If pbs_Language = "Korean" Then
+            CheckBox1.Text = "목표치 이상" : CheckBox2.Text = "목표치" : CheckBox3.Text = "저혈당"
+        ElseIf pbs_Language = "Spanish" Then
+            CheckBox1.Text = "Sobre el objetivo" : CheckBox2.Text = "Valor objetivo" : CheckBox3.Text = "Hipoglucemia"
+        ElseIf pbs_Language = "Chinese" Then
+            CheckBox1.Text = "高于目标值" : CheckBox2.Text = "目标值" : CheckBox3.Text = "低血糖"
+        ElseIf pbs_Language = "Deutsch" Then
+            CheckBox1.Text = "Über dem Zielwert" : CheckBox2.Text = "Zielvorgabe" : CheckBox3.Text = "niedrige Blut -Glykose"
+        ElseIf pbs_Language = "French" Then
+            CheckBox1.Text = "Au-dessus de l’objectif" : CheckBox2.Text = "Objectif" : CheckBox3.Text = "Hypoglycémie"
+        ElseIf pbs_Language = "Portuguese" Then
+            CheckBox1.Text = "Acima da meta" : CheckBox2.Text = "Meta" : CheckBox3.Text = "Hipoglicemia"
+        ElseIf pbs_Language = "Polish" Then
+            CheckBox1.Text = "Powyżej zakresu" : CheckBox2.Text = "Zakres docelowy" : CheckBox3.Text = "Hipoglikemia"
+        ElseIf pbs_Language = "Italian" Then
+            CheckBox1.Text = "Sopra l’obiettivo" : CheckBox2.Text = "Obiettivo" : CheckBox3.Text = "Ipoglicemia"
+        ElseIf pbs_Language = "Malaysian" Then
+            CheckBox1.Text = "Atas sasaran" : CheckBox2.Text = "Sasaran" : CheckBox3.Text = "Gula darah yang rendah"
+        Else
+            CheckBox1.Text = "Above target" : CheckBox2.Text = "Target" : CheckBox3.Text = "Low blood glucose"
+        End If
+
+        ' The period choices of the member settings (Form_infor), in the same order.
+        Cmb_Date_Inter.Items.Clear()
+        If pbs_Language = "Korean" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"})
+        ElseIf pbs_Language = "Spanish" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"})
+        ElseIf pbs_Language = "Chinese" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"})
+        ElseIf pbs_Language = "Deutsch" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"})
+        ElseIf pbs_Language = "French" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"})
+        ElseIf pbs_Language = "Portuguese" Then
+            Cmb_Date_Inter.Items.AddRange(New Object() {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"})
+        Else
+            Cmb_Date_Inter.Items.AddRange(New Object() {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"})
+        End If
+        Cmb_Date_Inter.SelectedIndex = CInt(pbs_Datas(5))
+
+        Call Change_Show_Date()
+        Call stati_spread()
+        Call Show_chart()
+        Timer2.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The period shown: from DTP_Lower's day to DTP_Upper's day, both included.
+    ''' </summary>
+    Private Sub Change_Show_Date()
+        ReDim pvdate_show_date(1)
+        pvdate_show_date(0) = DTP_Lower.Value.Date
+        pvdate_show_date(1) = DTP_Upper.Value.Date
+    End Sub
+
+    ''' <summary>
+    ''' Sets the pickers back from the newest reading by the chosen period; the last choice takes
+    ''' every reading. With no readings the pickers stay as they were.
+    ''' </summary>
+    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
+        Try
+            DTP_Upper.Value = CDate(pbs_gluc_T_data(0, 0))
+            Select Case Cmb_Date_Inter.SelectedIndex
+                Case 0
+                    DTP_Lower.Value = DateAdd(DateInterval.Day, -7, DTP_Upper.Value)
+                Case 1
+                    DTP_Lower.Value = DateAdd(DateInterval.Day, -14, DTP_Upper.Value)
+                Case 2, 3, 4
+                    DTP_Lower.Value = DateAdd(DateInterval.Month, -(Cmb_Date_Inter.SelectedIndex - 1), DTP_Upper.Value)
+                Case Else
+                    DTP_Lower.Value = CDate(pbs_gluc_T_data(pbs_Last_data_cnt - 1, 0))
+            End Select
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Started by a change of the period or of a check box: redraws the statistics and the chart
+    ''' last chosen with a button.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Stop()
+        Call Change_Show_Date()
+        Call Change_Report_View()
+        Select Case pvi_Serise_Num
+            Case 11
+                Call show_Chart2()
+            Case 12
+                Call show_Chart3()
+            Case Else
+                Call Show_chart()
+        End Select
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox2.CheckedChanged, CheckBox3.CheckedChanged, ChkB_3D.CheckedChanged
+        Timer1.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps a picture of the chart as drawn now under the given name, for the printed report.
+    ''' </summary>
+    Private Sub print_chart(ByVal name As String, ByVal chart As Steema.TeeChart.TChart)
+        Dim bmp As New Bitmap(Math.Max(chart.Width, 1), Math.Max(chart.Height, 1))
+        chart.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+        pvimg_Chart(name) = bmp
     End Sub
 
 End Class

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form_Line_chart
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -906,4 +922,46 @@ Partial Class Form_Line_chart
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Lab_table As System.Windows.Forms.Label
+    Friend WithEvents ImageList_Table As System.Windows.Forms.ImageList
+    Friend WithEvents Label_chart As System.Windows.Forms.Label
+    Friend WithEvents ImageList_graph As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_Pinter As System.Windows.Forms.Label
+    Friend WithEvents ImageList_menu As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_infor As System.Windows.Forms.Label
+    Friend WithEvents ImageList_menu1 As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_manual As System.Windows.Forms.Label
+    Friend WithEvents ImageList_menu2 As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_Summ As System.Windows.Forms.Label
+    Friend WithEvents ImageList_menu3 As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_admin_bt As System.Windows.Forms.Label
+    Friend WithEvents ImageList_admin As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_Report_bt As System.Windows.Forms.Label
+    Friend WithEvents ImageList_report As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_help_bt As System.Windows.Forms.Label
+    Friend WithEvents ImageList_help As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_exit_bt As System.Windows.Forms.Label
+    Friend WithEvents ImageList_exit As System.Windows.Forms.ImageList
+    Friend WithEvents Lab_Name As System.Windows.Forms.Label
+    Friend WithEvents Button6 As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents Button5 As System.Windows.Forms.Label
+    Friend WithEvents Label_select As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Date_Inter As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Sub_Title As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkB_3D As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents SheetView1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Button4 As System.Windows.Forms.Label
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
 End Class

@@ -109,7 +109,6 @@ Namespace Steema.TeeChart
                 If xMin > xMax Then xMin = 0 : xMax = 1
                 If yMin > yMax Then yMin = 0 : yMax = 1
                 If Not Axes.Left.AutomaticMinimum Then yMin = Axes.Left.Minimum
-                If Not Axes.Left.AutomaticMaximum Then yMax = Axes.Left.Maximum
                 If yMax <= yMin Then yMax = yMin + 1
                 If xMax <= xMin Then xMin -= 0.5 : xMax += 0.5
                 Dim step_ As Double = NiceStep((yMax - yMin) / 6, Axes.Left.Increment)
@@ -190,7 +189,7 @@ Namespace Steema.TeeChart
     ''' </summary>
     Public Class Chart
         Friend ReadOnly Control As TChart
-        Public ReadOnly Property Tools As New List(Of Global.Steema.TeeChart.Tools.Tool)
+        Friend ReadOnly Tools As New List(Of Global.Steema.TeeChart.Tools.Tool)
         Friend Sub New(ByVal owner As TChart)
             Control = owner
         End Sub
@@ -231,13 +230,11 @@ Namespace Steema.TeeChart
 
     Public Class Axes
         Public ReadOnly Property Left As New Axis
-        Public ReadOnly Property Bottom As New Axis
     End Class
 
     Public Class Axis
         Public Property AutomaticMaximum As Boolean = True
         Public Property AutomaticMinimum As Boolean = True
-        Public Property Maximum As Double
         Public Property Minimum As Double
         Public Property Increment As Double
     End Class
@@ -252,11 +249,6 @@ Namespace Steema.TeeChart
         Default Public ReadOnly Property Item(ByVal index As Integer) As Double
             Get
                 Return Values(index)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Values.Count
             End Get
         End Property
     End Class
@@ -282,7 +274,7 @@ Namespace Steema.TeeChart.Styles
     Public MustInherit Class Series
         Public Property Title As String = ""
         Public Property Active As Boolean = True
-        Public Property Color As Color = Color.Empty
+        Friend Color As Color = Color.Empty
         Public ReadOnly Property XValues As New ValueList
         Public ReadOnly Property YValues As New ValueList
         Friend ReadOnly Labels As New List(Of String)
@@ -316,7 +308,7 @@ Namespace Steema.TeeChart.Styles
 
         Public ReadOnly Property Count As Integer
             Get
-                Return YValues.Count
+                Return YValues.Values.Count
             End Get
         End Property
 
@@ -512,7 +504,7 @@ Namespace Steema.TeeChart.Functions
     Public Class HistogramFunction
         Inherits SeriesFunction
         Public Property Cumulative As Boolean
-        Public Property NumBins As Integer = 10
+        Private Const NumBins As Integer = 10
 
         Protected Overrides Sub Calculate(ByVal source As Styles.Series, ByVal xs As List(Of Double), ByVal ys As List(Of Double))
             Series.XValues.DateTime = False

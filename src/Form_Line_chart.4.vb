@@ -88,7 +88,7 @@ Partial Public Class Form_Line_chart
         ReDim pvs_Low_Time(10)
         ReDim pvs_Low_Value(10)
 
-        Lab_Name.Text = "(" & pbs_Datas(0) & ") " & pbs_Datas(2)
+        Lab_Name.Text = "(" & pbs_Datas(0) & ") " & Format(CDate(pbs_Datas(2)), "yyyy/MM/dd")
 
         ' CheckBox1 above-target band, CheckBox2 target band, CheckBox3 low band.
         If pbs_Language = "Korean" Then
@@ -131,6 +131,8 @@ Partial Public Class Form_Line_chart
             Cmb_Date_Inter.Items.AddRange(New Object() {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"})
         End If
         Cmb_Date_Inter.SelectedIndex = CInt(pbs_Datas(5))
+        ' The pickers' change started Timer1; the drawing below does its work now.
+        Timer1.Stop()
 
         Call Change_Show_Date()
         Call stati_spread()
@@ -189,6 +191,12 @@ Partial Public Class Form_Line_chart
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox2.CheckedChanged, CheckBox3.CheckedChanged, ChkB_3D.CheckedChanged
         Timer1.Start()
+    End Sub
+
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
+        If sender Is Lab_exit_bt Then
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>

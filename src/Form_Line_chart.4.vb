@@ -195,9 +195,11 @@ Partial Public Class Form_Line_chart
         Timer1.Start()
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Lab_admin_bt Then
+            Form_admin.Show()
         ElseIf sender Is Lab_manual Then
             ' Readings entered by hand are saved to the member's file: read it again and redraw.
             Dim vf_manual As Form_manual = New Form_manual()

@@ -14,7 +14,7 @@
 ' A frame is &H80, n, 255 - n, n bytes (command then data), then the 16-bit sum of the bytes
 ' before it, high byte first. The meter answers &H08 (id; with data it first keeps the id),
 ' &H01 (record i), &H04 / new &H02 (clock) and &H0B / new &H06 (end of session: the meter then
-' switches off until its file changes).
+' switches off until its file changes). Changing or removing the file re-plugs or unplugs it.
 Namespace HidMeter
 
     Public Module HidApi
@@ -95,8 +95,8 @@ Namespace HidMeter
 
         Public Function WriteFile(ByVal hFile As Microsoft.Win32.SafeHandles.SafeFileHandle, ByVal lpBuffer As Byte(), ByVal nNumberOfBytesToWrite As UInteger, ByRef lpNumberOfBytesWritten As UInteger, ByVal lpOverlapped As IntPtr) As Boolean
             lpNumberOfBytesWritten = 0
-            Dim m As SimMeter = meter
-            If m Is Nothing OrElse m.Off OrElse hFile.IsClosed OrElse hFile.DangerousGetHandle() <> New IntPtr(m.Session * 2) Then Return Fail(1167) ' ERROR_DEVICE_NOT_CONNECTED
+            Dim m As SimMeter = Plugged()
+            If m Is Nothing OrElse hFile.IsClosed OrElse hFile.DangerousGetHandle() <> New IntPtr(m.Session * 2) Then Return Fail(1167) ' ERROR_DEVICE_NOT_CONNECTED
             m.Receive(lpBuffer)
             lpNumberOfBytesWritten = nNumberOfBytesToWrite
             Return Done()
@@ -122,10 +122,13 @@ Namespace HidMeter
                 meter = Nothing
                 Return Nothing
             End If
-            Dim text As String = System.IO.File.ReadAllText(path)
-            If meter Is Nothing OrElse meter.Path <> path OrElse meter.Text <> text Then
-                pvi_next += 1
-                meter = New SimMeter(path, text, pvi_next)
+            If meter Is Nothing OrElse meter.Path <> path OrElse meter.Stamp <> System.IO.File.GetLastWriteTimeUtc(path) Then
+                Dim text As String = System.IO.File.ReadAllText(path)
+                If meter Is Nothing OrElse meter.Path <> path OrElse meter.Text <> text Then
+                    pvi_next += 1
+                    meter = New SimMeter(path, text, pvi_next)
+                End If
+                meter.Stamp = System.IO.File.GetLastWriteTimeUtc(path)
             End If
             If meter.Off Then Return Nothing
             Return meter
@@ -160,6 +163,7 @@ Namespace HidMeter
     Friend Class SimMeter
         Public ReadOnly Path As String
         Public Text As String
+        Public Stamp As Date
         Public ReadOnly Session As Integer
         Public Off As Boolean
         Public ReadOnly Replies As New Queue(Of Byte())
@@ -194,6 +198,7 @@ Namespace HidMeter
             End If
             Text = String.Join(vbLf, Lines)
             System.IO.File.WriteAllText(Path, Text)
+            Stamp = System.IO.File.GetLastWriteTimeUtc(Path)
         End Sub
 
         Public ReadOnly Property Model As Integer

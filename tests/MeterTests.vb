@@ -63,6 +63,14 @@ Public Class MeterTests
     End Sub
 
     <Fact>
+    Public Sub A_meter_without_a_member_opens_the_registration()
+        Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P000000", "2026-12-14 08:05,120,1")
+        RunUntil(Function() pvi_cnt_Step = 2)
+        Assert.True(LinkDr20.My.MyProject.Forms.Form_infor.Visible)
+        LinkDr20.My.MyProject.Forms.Form_infor.Close()
+    End Sub
+
+    <Fact>
     Public Sub A_meter_without_readings_gets_its_clock_and_ends_the_session()
         Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P120001")
         RunUntil(Function() pvi_cnt_Step = 2)

@@ -11,7 +11,7 @@ Partial Public Class Form_report_Logbooks
     ''' Sets the picker range back from the date in row 0, by the period chosen in Cmb_Date_Inter.
     ''' Any failure is swallowed and leaves the pickers as they were.
     ''' </summary>
-    Private Sub show_DatePickup()
+    Private Sub show_DatePickup() Handles Cmb_Date_Inter.SelectionChangeCommitted
         Dim DateCal As Integer
         Dim TimeCal As DateInterval = DateInterval.Day
         Select Case Cmb_Date_Inter.SelectedIndex
@@ -68,12 +68,12 @@ Partial Public Class Form_report_Logbooks
     End Sub
 
 
-    Private Sub Label_bt1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Label_bt1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Label_bt1.Click
         Me.Close()
         Form_meals.Show()
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         ' Stops first so one Start gives exactly one refresh, even if the work below is slow.
         Timer1.Stop()
         Change_Show_Date()

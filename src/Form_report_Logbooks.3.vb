@@ -63,7 +63,7 @@ Partial Public Class Form_report_Logbooks
                 Continue For
             End If
 
-            If pbs_Datas(17).Equals("4000") Then
+            If pbs_Datas(19).Equals("4000") Then
                 If CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 3 Then
                     Continue For
                 End If
@@ -87,7 +87,7 @@ Partial Public Class Form_report_Logbooks
         ' Must use the same exclusion and date filter as the seeding loop, or the day count is off
         ' by one.
         For pvi_LOOP_cnt = 0 To pbs_Last_data_cnt - 1 Step 1
-            If pbs_Datas(17).Equals("4000") Then
+            If pbs_Datas(19).Equals("4000") Then
                 If CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 3 Then
                     Continue For
                 End If
@@ -235,7 +235,7 @@ w:
     End Sub
 #End Region
 
-    Private Sub FpSpread1_CellClick(sender As Object, e As CellClickEventArgs)
+    Private Sub FpSpread1_CellClick(sender As Object, e As CellClickEventArgs) Handles FpSpread1.CellClick
 
         If e.Button = Windows.Forms.MouseButtons.Left And e.Column = 5 Then
             pbs_spread_Memo = ""
@@ -284,11 +284,11 @@ w:
         End If
     End Sub
 
-    Private Sub DTP_Lower_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTP_Lower_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_Lower.ValueChanged, DTP_Upper.ValueChanged
         Timer1.Start()
     End Sub
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If pvi_cnt_Step = 1 Then
             Me.Close()
         End If

@@ -41,8 +41,8 @@ Module Module_Public
     Public pvi_cnt_Step As Integer
     Public pvi_member_cnt As Integer
     Public pvi_change_Spread As Integer
-    ' Event names of the logbook, by event code.
-    Public pvs_meal_event(10) As String
+    ' The event name of the logbook row being filled.
+    Public pvs_meal_event As String
     ' 0 for the meter with one byte a report, 1 for the one that sends a whole frame.
     Public checkNewMeter As Integer
 

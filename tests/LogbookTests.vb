@@ -1,0 +1,119 @@
+Public Class LogbookTests
+
+    ' A 4000-meter member (targets 80-130 before, 100-180 after meals, low 60) with readings on
+    ' 12-14 December, an event-3 reading that the logbook leaves out, and one older reading.
+    Private Shared Sub Member(ByVal unit As String)
+        NewStartPath()
+        pbs_Language = "English"
+        pbs_Datas = New String(30) {}
+        pbs_Datas(0) = "Kim" : pbs_Datas(3) = "D1" : pbs_Datas(4) = unit : pbs_Datas(17) = "0" : pbs_Datas(19) = "4000"
+        pbs_Datas(12) = "80" : pbs_Datas(13) = "130" : pbs_Datas(14) = "100" : pbs_Datas(15) = "180" : pbs_Datas(16) = "60"
+        WriteReadings("D1", "2026-12-14,150,1,8:05,A", "2026-12-13,200,2,21:30,M", "2026-12-13,70,3,12:00,A",
+                      "2026-12-12,50,0,7:00,M", "2026-11-01,100,1,9:00,A")
+        show_Glucose_Data(pbs_StartPath & "\Data\D1.dba")
+    End Sub
+
+    ' The logbook over a range, refreshed the way the window does it: the pickers start Timer1.
+    Private Shared Function Logbook(ByVal d1 As Date, ByVal d2 As Date) As Form_report_Logbooks
+        Dim f As New Form_report_Logbooks
+        f.DTP_Lower.Value = d1
+        f.DTP_Upper.Value = d2
+        Dim limit As Date = Now.AddSeconds(10)
+        Do While f.Timer1.Enabled And Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return f
+    End Function
+
+    ' Texts of n cells from (r, c), along the row or down the column.
+    Private Shared Function Cells(ByVal s As FarPoint.Win.Spread.SheetView, ByVal r As Integer, ByVal c As Integer, ByVal n As Integer, Optional ByVal down As Boolean = False) As String
+        Dim t(n - 1) As String
+        For i As Integer = 0 To n - 1
+            t(i) = If(down, s.Cells(r + i, c).Text, s.Cells(r, c + i).Text)
+        Next
+        Return String.Join("|", t)
+    End Function
+
+    <Fact>
+    Public Sub Logbook_lists_the_readings_of_the_range_and_five_summary_rows()
+        Member("0")
+        Dim s As FarPoint.Win.Spread.SheetView = Logbook(#12/12/2026#, #12/14/2026#).FpSpread1.ActiveSheet
+        Assert.Equal(8, s.RowCount)
+        Assert.Equal(#12/14/2026#.ToShortDateString & "|08:05|150|PreMeal|Auto|", Cells(s, 0, 0, 6))
+        Assert.Equal(#12/13/2026#.ToShortDateString & "|21:30|200|PostMeal|Manual|", Cells(s, 1, 0, 6))
+        Assert.Equal(#12/12/2026#.ToShortDateString & "|07:00|50|Not Chosen|Manual|", Cells(s, 2, 0, 6))
+        Assert.Equal(Drawing.Color.Red, s.Cells(1, 2).ForeColor)
+        ' Average, MAX, MIN, in target, number of readings.
+        Assert.Equal("133|200|50|1|3", Cells(s, 3, 2, 5, True))
+
+        Dim empty As FarPoint.Win.Spread.SheetView = Logbook(#1/1/2025#, #1/2/2025#).FpSpread1.ActiveSheet
+        Assert.Equal(5, empty.RowCount)
+        Assert.Equal("0", empty.Cells(4, 2).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_agree_with_the_table_in_either_unit()
+        Member("0")
+        Dim st As FarPoint.Win.Spread.SheetView = Logbook(#12/12/2026#, #12/14/2026#).FpSpread2.ActiveSheet
+        ' Average, max, min, days, readings; deviation, % in target, in, out, low.
+        Assert.Equal("133|200|50|3|3", Cells(st, 0, 1, 5, True))
+        Assert.Equal("25|33|1|2|1", Cells(st, 0, 3, 5, True))
+        Assert.Equal("1.00|80~130|100~180|60", Cells(st, 0, 5, 4, True))
+
+        Member("1")
+        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        Assert.Equal("7.41|11.11|2.78", Cells(f.FpSpread2.ActiveSheet, 0, 1, 3, True))
+        Assert.Equal("8.33", f.FpSpread1.ActiveSheet.Cells(0, 2).Text)
+        Assert.Equal("7.39", f.FpSpread1.ActiveSheet.Cells(3, 2).Text) ' the table rounds the mg/dL average first
+        Assert.Equal("3", f.FpSpread1.ActiveSheet.Cells(7, 2).Text)
+    End Sub
+
+    <Fact>
+    Public Sub A_click_on_a_memo_cell_edits_the_memo_which_is_shown_after_a_refresh()
+        Member("1")
+        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        ' Form_memo is modal: a timer answers it as a user would.
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each m As Form In Application.OpenForms
+                                        If TypeOf m Is Form_memo Then
+                                            answer.Stop()
+                                            CType(m, Form_memo).TBox_Memo.Text = "walk after lunch"
+                                            CType(m, Form_memo).Btn_OK.PerformClick()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        answer.Start()
+        GetType(Form_report_Logbooks).GetMethod("FpSpread1_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(f, {f.FpSpread1, New FarPoint.Win.Spread.CellClickEventArgs(1, 5, MouseButtons.Left, False, False)})
+        Assert.Equal("walk after lunch", f.FpSpread1.ActiveSheet.Cells(1, 5).Text)
+        Assert.True(File.Exists(pbs_StartPath & "\Data\D1_202612132130_200.dba"))
+
+        Dim again As FarPoint.Win.Spread.SheetView = Logbook(#12/12/2026#, #12/14/2026#).FpSpread1.ActiveSheet
+        Assert.Equal("walk after lunch", again.Cells(1, 5).Text)
+        Assert.Equal("", again.Cells(0, 5).Text)
+    End Sub
+
+    <Fact>
+    Public Sub The_printed_page_draws_the_report()
+        Member("0")
+        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        f.Cnv_Eng_Korea()
+        Using bmp As New Drawing.Bitmap(850, 1100), g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+            g.Clear(Drawing.Color.White)
+            Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(50, 50, 750, 1000), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)
+            GetType(Form_report_Logbooks).GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, e})
+            Assert.False(e.HasMorePages)
+            Dim dark As Integer
+            For y As Integer = 0 To 1099 Step 2
+                For x As Integer = 0 To 849 Step 2
+                    If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then dark += 1
+                Next
+            Next
+            Assert.True(dark > 2000, dark & " dark pixels")
+        End Using
+    End Sub
+
+End Class

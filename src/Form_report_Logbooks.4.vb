@@ -24,7 +24,8 @@ Partial Public Class Form_report_Logbooks
     End Sub
 
     ''' <summary>
-    ''' Shares the logbook grid's width among its six columns; the memo column takes the rest.
+    ''' Shares the logbook grid's width among its six columns (the memo column takes the rest) and
+    ''' the statistics grid's width among its columns.
     ''' </summary>
     Private Sub Table_Change_Size()
         Dim sheet As FarPoint.Win.Spread.SheetView = FpSpread1.ActiveSheet
@@ -36,6 +37,10 @@ Partial Public Class Form_report_Logbooks
         sheet.Columns(4).Width = w * 0.1
         sheet.Columns(5).Width = w * 0.4
         sheet = Nothing
+        ' The statistics grid's six columns share its width equally.
+        For i As Integer = 0 To FpSpread2.ActiveSheet.ColumnCount - 1
+            FpSpread2.ActiveSheet.Columns(i).Width = CSng((FpSpread2.Width - 4) / 6)
+        Next
     End Sub
 
     Public Sub Cnv_Eng_Korea()
@@ -138,12 +143,13 @@ Partial Public Class Form_report_Logbooks
             ' The statistics grid as stati_spread fills it.
             Spread2_View()
             stati_spread()
-            Dim sw As Single = r.Width / 6
+            Dim sx() As Single = {0, 0.22, 0.33, 0.55, 0.66, 0.88, 1}
+            Dim nowrap As New StringFormat(StringFormatFlags.NoWrap)
             With FpSpread2.ActiveSheet
                 For i = 0 To .RowCount - 1
-                    For j = 0 To .ColumnCount - 1
-                        g.DrawRectangle(Pens.Gray, r.Left + j * sw, y, sw, lh)
-                        g.DrawString(.Cells(i, j).Text, If(j Mod 2 = 0, bold, fnt), Brushes.Black, New RectangleF(r.Left + j * sw + 2, y + 1, sw - 4, lh))
+                    For j = 0 To 5
+                        g.DrawRectangle(Pens.Gray, r.Left + sx(j) * r.Width, y, (sx(j + 1) - sx(j)) * r.Width, lh)
+                        g.DrawString(.Cells(i, j).Text, If(j Mod 2 = 0, bold, fnt), Brushes.Black, New RectangleF(r.Left + sx(j) * r.Width + 2, y + 1, (sx(j + 1) - sx(j)) * r.Width - 4, lh), nowrap)
                     Next
                     y += lh
                 Next

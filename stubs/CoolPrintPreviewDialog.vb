@@ -5,4 +5,11 @@
 ''' </summary>
 Public Class CoolPrintPreviewDialog
     Inherits System.Windows.Forms.PrintPreviewDialog
+
+    Public Sub New()
+        ' A page large enough to read, as the outside dialog opens.
+        Me.Size = New Size(820, 980)
+        Me.StartPosition = FormStartPosition.CenterScreen
+    End Sub
+
 End Class

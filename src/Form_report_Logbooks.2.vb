@@ -11,7 +11,7 @@ Partial Public Class Form_report_Logbooks
     ''' Sets the picker range back from the date in row 0, by the period chosen in Cmb_Date_Inter.
     ''' Any failure is swallowed and leaves the pickers as they were.
     ''' </summary>
-    Private Sub show_DatePickup() Handles Cmb_Date_Inter.SelectionChangeCommitted
+    Private Sub show_DatePickup()
         Dim DateCal As Integer
         Dim TimeCal As DateInterval = DateInterval.Day
         Select Case Cmb_Date_Inter.SelectedIndex

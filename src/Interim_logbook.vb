@@ -1,8 +1,5 @@
-' TEMPORARY compile-only scaffolding for the logbook branch until Form_meals and Form_Line_chart
-' land on main; delete then.
-Partial Public Class Form_meals
-    Inherits System.Windows.Forms.Form
-End Class
+' TEMPORARY compile-only scaffolding for the logbook branch until Form_Line_chart lands on main;
+' delete then.
 Partial Public Class Form_Line_chart
     Inherits System.Windows.Forms.Form
     Public Sub Main_Load()

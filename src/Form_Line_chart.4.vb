@@ -88,41 +88,39 @@ Partial Public Class Form_Line_chart
         ReDim pvs_Low_Time(10)
         ReDim pvs_Low_Value(10)
 
-        Lab_Name.Text = "(" & pbs_Datas(0) & ") " & Format(CDate(pbs_Datas(2)), "yyyy/MM/dd")
-
-        ' Texts of the chosen language, in the order of vl_label below; the period choices are those
-        ' of the member settings (Form_infor), in the same order.
+        ' Texts of the chosen language, in the order of vl_label below, then male and female; the
+        ' period choices are those of the member settings (Form_infor), in the same order.
         Dim vs_txt() As String
         Dim vs_inter() As String
         If pbs_Language = "Korean" Then
-            vs_txt = {"표", "차트", "인쇄", "정보", "수동입력", "요약", "기간", "통계", "보고서", "관리자", "도움말", "종료", "당뇨 관리 소프트웨어", "검사추이", "목표 성과도", "통계", "목표치 이상", "목표치", "저혈당"}
+            vs_txt = {"표", "차트", "인쇄", "정보", "수동입력", "요약", "기간", "통계", "보고서", "관리자", "도움말", "종료", "당뇨 관리 소프트웨어", "검사추이", "목표 성과도", "통계", "목표치 이상", "목표치", "저혈당", "남자", "여자"}
             vs_inter = {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"}
         ElseIf pbs_Language = "Spanish" Then
-            vs_txt = {"Tabla", "Gráfico", "Imprimir", "Información", "Manual", "Resumen", "Período", "Estadística", "Reporte", "Admin", "Ayuda", "Salir", "Diabetes Software de Gestión", "Tendencia de pruebas", "Rango objetivo", "Estadística", "Sobre el objetivo", "Valor objetivo", "Hipoglucemia"}
+            vs_txt = {"Tabla", "Gráfico", "Imprimir", "Información", "Manual", "Resumen", "Período", "Estadística", "Reporte", "Admin", "Ayuda", "Salir", "Diabetes Software de Gestión", "Tendencia de pruebas", "Rango objetivo", "Estadística", "Sobre el objetivo", "Valor objetivo", "Hipoglucemia", "Hombre", "Mujer"}
             vs_inter = {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"}
         ElseIf pbs_Language = "Chinese" Then
-            vs_txt = {"表格", "图表", "打印", "信息", "手动输入", "摘要", "期间", "统计", "报告", "管理员", "帮助", "退出", "糖尿病管理软件", "检查趋势", "目标范围", "统计", "高于目标值", "目标值", "低血糖"}
+            vs_txt = {"表格", "图表", "打印", "信息", "手动输入", "摘要", "期间", "统计", "报告", "管理员", "帮助", "退出", "糖尿病管理软件", "检查趋势", "目标范围", "统计", "高于目标值", "目标值", "低血糖", "男", "女"}
             vs_inter = {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"}
         ElseIf pbs_Language = "Deutsch" Then
-            vs_txt = {"Tabelle", "Diagramm", "Drucken", "Information", "Manuell", "Übersicht", "Zeitraum", "Statistik", "Bericht", "Verwalter", "Hilfe", "Ausfahrt", "Diabetes-Management-Software", "Trend", "Zielbereich", "Statistik", "Über dem Zielwert", "Zielvorgabe", "niedrige Blut -Glykose"}
+            vs_txt = {"Tabelle", "Diagramm", "Drucken", "Information", "Manuell", "Übersicht", "Zeitraum", "Statistik", "Bericht", "Verwalter", "Hilfe", "Ausfahrt", "Diabetes-Management-Software", "Trend", "Zielbereich", "Statistik", "Über dem Zielwert", "Zielvorgabe", "niedrige Blut -Glykose", "männlich", "weiblich"}
             vs_inter = {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"}
         ElseIf pbs_Language = "French" Then
-            vs_txt = {"Tableau", "Graphique", "Imprimer", "Information", "Manuel", "Résumé", "Période", "Statistiques", "Rapportez", "Admin", "Aide", "Sortir", "Logiciel de gestion du diabète", "Bilan d’analyse", "Plage cible", "Statistiques", "Au-dessus de l’objectif", "Objectif", "Hypoglycémie"}
+            vs_txt = {"Tableau", "Graphique", "Imprimer", "Information", "Manuel", "Résumé", "Période", "Statistiques", "Rapportez", "Admin", "Aide", "Sortir", "Logiciel de gestion du diabète", "Bilan d’analyse", "Plage cible", "Statistiques", "Au-dessus de l’objectif", "Objectif", "Hypoglycémie", "Homme", "Femme"}
             vs_inter = {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"}
         ElseIf pbs_Language = "Portuguese" Then
-            vs_txt = {"Tabela", "Gráfico", "Imprimir", "Informação", "Manual", "Resumo", "Período", "Estatística", "Relatório", "Admin", "ajuda", "saída", "Diabetes software de gestão", "Progresso da inspeção", "Faixa alvo", "Estatística", "Acima da meta", "Meta", "Hipoglicemia"}
+            vs_txt = {"Tabela", "Gráfico", "Imprimir", "Informação", "Manual", "Resumo", "Período", "Estatística", "Relatório", "Admin", "ajuda", "saída", "Diabetes software de gestão", "Progresso da inspeção", "Faixa alvo", "Estatística", "Acima da meta", "Meta", "Hipoglicemia", "Masculino", "Feminino"}
             vs_inter = {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"}
         ElseIf pbs_Language = "Polish" Then
-            vs_txt = {"Tabela", "Wykres", "Drukuj", "Informacje", "Ręcznie", "Podsumowanie", "Okres", "Statystyka", "Raport", "Administrator", "pomoc", "Wyjście", "Oprogramowanie do postępowania w cukrzycy", "Trend", "Zakres docelowy", "Statystyka", "Powyżej zakresu", "Zakres docelowy", "Hipoglikemia"}
+            vs_txt = {"Tabela", "Wykres", "Drukuj", "Informacje", "Ręcznie", "Podsumowanie", "Okres", "Statystyka", "Raport", "Administrator", "pomoc", "Wyjście", "Oprogramowanie do postępowania w cukrzycy", "Trend", "Zakres docelowy", "Statystyka", "Powyżej zakresu", "Zakres docelowy", "Hipoglikemia", "Mężczyzna", "Kobieta"}
             vs_inter = {"Ostatni tydzień", "Ostatnie 2 tygodnie", "Ostatni miesiąc", "Ostatnie 2 miesiące", "Ostatnie 3 miesiące", "Wszystko"}
         ElseIf pbs_Language = "Italian" Then
-            vs_txt = {"Tabella", "Grafico", "Stampa", "Informazioni", "Manuale", "Riepilogo", "Periodo", "Statistiche", "Rapporto", "Ammin", "aiuto", "uscita", "Software di gestione del diabete", "Tendenza", "Intervallo obiettivo", "Statistiche", "Sopra l’obiettivo", "Obiettivo", "Ipoglicemia"}
+            vs_txt = {"Tabella", "Grafico", "Stampa", "Informazioni", "Manuale", "Riepilogo", "Periodo", "Statistiche", "Rapporto", "Ammin", "aiuto", "uscita", "Software di gestione del diabete", "Tendenza", "Intervallo obiettivo", "Statistiche", "Sopra l’obiettivo", "Obiettivo", "Ipoglicemia", "Maschio", "Femmina"}
             vs_inter = {"Ultima settimana", "Ultime 2 settimane", "Ultimo mese", "Ultimi 2 mesi", "Ultimi 3 mesi", "Tutti"}
         ElseIf pbs_Language = "Malaysian" Then
-            vs_txt = {"Jadual", "Carta", "Cetak", "Maklumat", "Manual", "Ringkasan", "Tempoh", "Statistik", "Laporan", "Pentadbir", "Bantuan", "Keluar", "Perisian Pengurusan Diabetes", "Trend", "Julat sasaran", "Statistik", "Atas sasaran", "Sasaran", "Gula darah yang rendah"}
+            vs_txt = {"Jadual", "Carta", "Cetak", "Maklumat", "Manual", "Ringkasan", "Tempoh", "Statistik", "Laporan", "Pentadbir", "Bantuan", "Keluar", "Perisian Pengurusan Diabetes", "Trend", "Julat sasaran", "Statistik", "Atas sasaran", "Sasaran", "Gula darah yang rendah", "Lelaki", "Perempuan"}
             vs_inter = {"1 minggu lepas", "2 minggu lepas", "1 bulan lepas", "2 bulan lepas", "3 bulan lepas", "Semua"}
         Else
-            vs_txt = {"Table", "Chart", "Print", "Information", "Manual", "Summary", "Period", "Statistics", "Report", "Admin", "Help", "Exit", "Diabetes Management Software", "Trend", "Target Range", "Stats", "Above target", "Target", "Low blood glucose"}
+            vs_txt = {"Table", "Chart", "Print", "Information", "Manual", "Summary", "Period", "Statistics", "Report", "Admin", "Help", "Exit", "Diabetes Management Software", "Trend", "Target Range", "Stats", "Above target", "Target", "Low blood glucose", "male", "female"}
             vs_inter = {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"}
         End If
         ' CheckBox1 shows the above-target band, CheckBox2 the target band, CheckBox3 the low band.
@@ -132,6 +130,8 @@ Partial Public Class Form_Line_chart
         Next
         Cmb_Date_Inter.Items.Clear()
         Cmb_Date_Inter.Items.AddRange(vs_inter)
+        ' The name line as the designer shows it: (name_gender) birth date.
+        Lab_Name.Text = "(" & pbs_Datas(0) & "_" & vs_txt(19 + Val(pbs_Datas(1))) & ") " & Format(CDate(pbs_Datas(2)), "yyyy/MM/dd")
         Cmb_Date_Inter.SelectedIndex = CInt(pbs_Datas(5))
         ' The pickers' change started Timer1; the drawing below does its work now.
         Timer1.Stop()
@@ -195,9 +195,16 @@ Partial Public Class Form_Line_chart
         Timer1.Start()
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click, Lab_table.Click, Lab_infor.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Lab_table Then
+            Me.Close()
+            Form_meals.Show()
+        ElseIf sender Is Lab_infor Then
+            ' The member's own settings, as the member page of Form_infor shows them.
+            pbb_Member_page_flag = True
+            Form_infor.Show()
         ElseIf sender Is Lab_admin_bt Then
             Form_admin.Show()
         ElseIf sender Is Lab_manual Then

@@ -195,9 +195,16 @@ Partial Public Class Form_Line_chart
         Timer1.Start()
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click, Lab_table.Click, Lab_infor.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click, Lab_table.Click, Lab_infor.Click, Lab_Report_bt.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Lab_Report_bt Then
+            ' As on the main window: another member is chosen and opens on the meals table.
+            Dim log As Form_Find_Member = New Form_Find_Member()
+            If log.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Me.Close()
+                Form_meals.Show()
+            End If
         ElseIf sender Is Lab_table Then
             Me.Close()
             Form_meals.Show()

@@ -8,18 +8,18 @@ Partial Public Class Form_Line_chart
 
 #Region "차트출력관련 전역변수"
 
-    Dim pvi_statc() As String
+    Dim pvi_statc(15) As String
 
     Dim pvdate_show_date() As Date
     Dim pvdate_Last_Restore_date As Date
 
-    Dim pvs_Over_Date() As String
-    Dim pvs_Over_Time() As String
-    Dim pvs_Over_Value() As String
+    Dim pvs_Over_Date(10) As String
+    Dim pvs_Over_Time(10) As String
+    Dim pvs_Over_Value(10) As String
 
-    Dim pvs_Low_Date() As String
-    Dim pvs_Low_Time() As String
-    Dim pvs_Low_Value() As String
+    Dim pvs_Low_Date(10) As String
+    Dim pvs_Low_Time(10) As String
+    Dim pvs_Low_Value(10) As String
 
     Dim pvi_Taget_R() As Integer
 

@@ -80,14 +80,6 @@ Partial Public Class Form_Line_chart
     ''' pbs_Datas(5) sets the pickers), the statistics and the trend chart.
     ''' </summary>
     Public Sub Main_Load()
-        ReDim pvi_statc(15)
-        ReDim pvs_Over_Date(10)
-        ReDim pvs_Over_Time(10)
-        ReDim pvs_Over_Value(10)
-        ReDim pvs_Low_Date(10)
-        ReDim pvs_Low_Time(10)
-        ReDim pvs_Low_Value(10)
-
         ' Texts of the chosen language, in the order of vl_label below, then male and female; the
         ' period choices are those of the member settings (Form_infor), in the same order.
         Dim vs_txt() As String

@@ -59,6 +59,7 @@ Public Class ChartTests
             Assert.Equal(0.0, Enumerable.Range(0, s.Count).Sum(Function(i) s.YValues(i)))
         Next
         Assert.Equal("0", f.FpSpread2.ActiveSheet.Cells(4, 1).Text)
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -66,6 +67,7 @@ Public Class ChartTests
         Dim f = Open("3000", "1", "2026-12-14,180,3,8:00,A", "2026-12-14,70,0,9:00,A", "2026-12-13,80,1,8:00,A", "2026-12-13,500,5,9:00,A")
         Assert.Equal("6.11,39;10.00,67;3.89,2;2,1;3,1;", Stats(f))
         Assert.Equal("4.44~7.22", f.FpSpread2.ActiveSheet.Cells(1, 5).Text)
+        f.Dispose()
     End Sub
 
 End Class

@@ -187,9 +187,12 @@ Partial Public Class Form_Line_chart
         Timer1.Start()
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click, Lab_table.Click, Lab_infor.Click, Lab_Report_bt.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Lab_admin_bt.Click, Lab_table.Click, Lab_infor.Click, Lab_Report_bt.Click, Lab_Pinter.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Lab_Pinter Then
+            ' The printed report of the period shown: logbook table, statistics and two charts.
+            Form_report_Logbooks.show_log_table(DTP_Lower.Value, DTP_Upper.Value)
         ElseIf sender Is Lab_Report_bt Then
             ' As on the main window: another member is chosen and opens on the meals table.
             Dim log As Form_Find_Member = New Form_Find_Member()

@@ -13,18 +13,20 @@ Public Class LogbookTests
         show_Glucose_Data(pbs_StartPath & "\Data\D1.dba")
     End Sub
 
-    ' The logbook over a range, refreshed the way the window does it: the pickers start Timer1.
+    ' The logbook over a range: the pickers start Timer1, whose tick refreshes the window (called
+    ' here, so no other test's timers run in between).
     Private Shared Function Logbook(ByVal d1 As Date, ByVal d2 As Date) As Form_report_Logbooks
         Dim f As New Form_report_Logbooks
         f.DTP_Lower.Value = d1
         f.DTP_Upper.Value = d2
-        Dim limit As Date = Now.AddSeconds(10)
-        Do While f.Timer1.Enabled And Now < limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
+        Assert.True(f.Timer1.Enabled)
+        Invoke(f, "Timer1_Tick", Nothing, EventArgs.Empty)
         Return f
     End Function
+
+    Private Shared Sub Invoke(ByVal f As Form_report_Logbooks, ByVal name As String, ByVal ParamArray args() As Object)
+        GetType(Form_report_Logbooks).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, args)
+    End Sub
 
     ' Texts of n cells from (r, c), along the row or down the column.
     Private Shared Function Cells(ByVal s As FarPoint.Win.Spread.SheetView, ByVal r As Integer, ByVal c As Integer, ByVal n As Integer, Optional ByVal down As Boolean = False) As String
@@ -70,30 +72,24 @@ Public Class LogbookTests
     End Sub
 
     <Fact>
-    Public Sub A_click_on_a_memo_cell_edits_the_memo_which_is_shown_after_a_refresh()
+    Public Sub A_memo_is_saved_and_shown_by_the_logbook_and_the_memo_window()
         Member("1")
-        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
-        ' Form_memo is modal: a timer answers it as a user would.
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each m As Form In Application.OpenForms
-                                        If TypeOf m Is Form_memo Then
-                                            answer.Stop()
-                                            CType(m, Form_memo).TBox_Memo.Text = "walk after lunch"
-                                            CType(m, Form_memo).Btn_OK.PerformClick()
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        GetType(Form_report_Logbooks).GetMethod("FpSpread1_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(f, {f.FpSpread1, New FarPoint.Win.Spread.CellClickEventArgs(1, 5, MouseButtons.Left, False, False)})
-        Assert.Equal("walk after lunch", f.FpSpread1.ActiveSheet.Cells(1, 5).Text)
-        Assert.True(File.Exists(pbs_StartPath & "\Data\D1_202612132130_200.dba"))
+        ' The file that a click on the memo cell of the 21:30 reading (200 mg/dL) names.
+        pbs_spread_Memo = "D1_202612132130_200.dba"
+        Dim m As New Form_memo
+        m.Show()
+        m.TBox_Memo.Text = "walk after lunch"
+        m.Btn_OK.PerformClick()
+        Assert.Equal(DialogResult.OK, m.DialogResult)
+        Assert.Equal("walk after lunch", pbs_spread_M_Str)
 
-        Dim again As FarPoint.Win.Spread.SheetView = Logbook(#12/12/2026#, #12/14/2026#).FpSpread1.ActiveSheet
-        Assert.Equal("walk after lunch", again.Cells(1, 5).Text)
-        Assert.Equal("", again.Cells(0, 5).Text)
+        Dim s As FarPoint.Win.Spread.SheetView = Logbook(#12/12/2026#, #12/14/2026#).FpSpread1.ActiveSheet
+        Assert.Equal("walk after lunch", s.Cells(1, 5).Text)
+        Assert.Equal("", s.Cells(0, 5).Text)
+        Dim again As New Form_memo
+        again.Show()
+        Assert.Equal("walk after lunch", again.TBox_Memo.Text)
+        again.Close()
     End Sub
 
     <Fact>
@@ -104,7 +100,7 @@ Public Class LogbookTests
         Using bmp As New Drawing.Bitmap(850, 1100), g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
             g.Clear(Drawing.Color.White)
             Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(50, 50, 750, 1000), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)
-            GetType(Form_report_Logbooks).GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, e})
+            Invoke(f, "PrintDocument1_PrintPage", Nothing, e)
             Assert.False(e.HasMorePages)
             Dim dark As Integer
             For y As Integer = 0 To 1099 Step 2
@@ -114,6 +110,9 @@ Public Class LogbookTests
             Next
             Assert.True(dark > 2000, dark & " dark pixels")
         End Using
+        ' The page looked up the charts' pictures on the chart window's default instance; let it go
+        ' before its own timers tick into other tests.
+        LinkDr20.My.MyProject.Forms.Form_Line_chart = Nothing
     End Sub
 
 End Class

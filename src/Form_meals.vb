@@ -331,9 +331,25 @@ Partial Public Class Form_meals
         sender.ImageIndex = 1
     End Sub
 
-    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click
+    Private Sub Lab_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click, Lab_manual.Click, Label_chart.Click, Lab_Pinter.Click, Lab_infor.Click, Label_bt2.Click, Lab_admin_bt.Click, Lab_Report_bt.Click
         If sender Is Lab_exit_bt Then
             Me.Close()
+        ElseIf sender Is Label_chart Then
+            Form_Line_chart.Show()
+        ElseIf sender Is Lab_Pinter Then
+            Form_report_Logbooks.show_log_table(DTP_Lower.Value, DTP_Upper.Value)
+        ElseIf sender Is Lab_infor Then
+            ' Form_infor edits the current member and calls Main_Load when it is accepted.
+            pbb_Member_page_flag = True
+            Form_infor.Show()
+        ElseIf sender Is Label_bt2 Then
+            Me.Close()
+            Form_report_Logbooks.Show()
+        ElseIf sender Is Lab_admin_bt Then
+            Form_admin.Show()
+        ElseIf sender Is Lab_Report_bt Then
+            ' As on the main window: another member found and confirmed is shown here.
+            If New Form_Find_Member().ShowDialog() = DialogResult.OK Then Main_Load()
         ElseIf sender Is Lab_manual Then
             ' The readings that manual entry saved are read again, as Form_main reads them.
             If Form_manual.ShowDialog() = DialogResult.OK Then

@@ -8,7 +8,7 @@ Public Class CoolPrintPreviewDialog
 
     Public Sub New()
         ' A page large enough to read, as the outside dialog opens.
-        Me.Size = New Size(820, 980)
+        Me.Size = New Size(820, 700)
         Me.StartPosition = FormStartPosition.CenterScreen
     End Sub
 

@@ -93,27 +93,7 @@ Partial Public Class Form_main
 
                     Exit_progres()
 
-                    If pbs_Language = "Korean" Then
-                        MsgBox("측정기 전원이 꺼졌거나 통신 연결이 해제 되었습니다.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Spanish" Then
-                        MsgBox("La corriente del medidor está apagada ola cominicación está desconectada.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Chinese" Then
-                        MsgBox(" 测定器电源已关闭或通讯连接已断开.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Deutsch" Then
-                        MsgBox(" Messgerät ist ausgeschaltet! oder Verbindung ist getrennt.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "French" Then
-                        MsgBox(" Compteur éteint ou câble déconnecté!", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Portuguese" Then
-                        MsgBox(" Medidor está desligado ou o cabo está desconectado.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Polish" Then
-                        MsgBox(" Glukometr wyłączony lub odłączony kabel LinkDr.", MsgBoxStyle.Critical, "błąd")
-                    ElseIf pbs_Language = "Italian" Then
-                        MsgBox(" Dispositivo spento! o Cavo LinkDr scollegato.", MsgBoxStyle.Critical, "Error")
-                    ElseIf pbs_Language = "Malaysian" Then
-                        MsgBox(" Kuasa instrumen dimatikan atau komunikasi terputus.", MsgBoxStyle.Critical, "Error")
-                    Else
-                        MsgBox("Meter turned off or USB cable unplugged.", MsgBoxStyle.Critical, "Error")
-                    End If
+                    Call Msg_Meter_Off()
 
                     ' True means the transfer was stopped and the user told; the normal path falls
                     ' through and returns False.

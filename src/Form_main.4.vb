@@ -143,6 +143,14 @@ Partial Public Class Form_main
 
         pvb_Removed_date = True
         Exit_progres()
+        Call Msg_Meter_Off()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Tells the user, in the chosen language, that the meter stopped answering.
+    ''' </summary>
+    Private Sub Msg_Meter_Off()
         If pbs_Language = "Korean" Then
             MsgBox("측정기 전원이 꺼졌거나 통신 연결이 해제 되었습니다.", MsgBoxStyle.Critical, "Error")
         ElseIf pbs_Language = "Spanish" Then
@@ -164,8 +172,7 @@ Partial Public Class Form_main
         Else
             MsgBox("Meter turned off or USB cable unplugged.", MsgBoxStyle.Critical, "Error")
         End If
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Mode 0: the meter holds no member id yet, so a new member is registered. Mode 1: its id is

@@ -1,7 +1,5 @@
 ' Stand-in for the FarPoint Spread grid library: the sheet model (cells, rows, columns, headers, spans)
 ' and its text-file load and save.
-Imports System.ComponentModel
-Imports System.IO
 
 Namespace FarPoint.Win.Spread
 

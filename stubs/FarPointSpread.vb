@@ -1,6 +1,5 @@
 ' Stand-in for the FarPoint Spread grid library: the FpSpread control, which paints its active sheet,
 ' scrolls it with the mouse wheel and raises CellClick.
-Imports System.ComponentModel
 
 Namespace FarPoint.Win.Spread
 

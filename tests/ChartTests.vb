@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Steema.TeeChart
-
 Public Class ChartTests
 
     ' Opens the chart screen for member D1 (meter model, unit) over all its readings.

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Form_infor (member registration and editing) and its four pages, through the forms' own code.
 ''' </summary>

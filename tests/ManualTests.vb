@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Form_manual: a member's readings listed in the member's unit and language, added, edited,
 ''' deleted and saved to the file the other screens read.

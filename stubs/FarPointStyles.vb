@@ -91,6 +91,7 @@ Namespace FarPoint.Win.Spread
     Public Interface IFocusIndicatorRenderer
     End Interface
 
+    <Serializable>
     Public Class EnhancedFocusIndicatorRenderer
         Implements IFocusIndicatorRenderer
     End Class

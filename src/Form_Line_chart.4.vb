@@ -83,37 +83,26 @@ Partial Public Class Form_Line_chart
         ' Texts of the chosen language, in the order of vl_label below, then male and female; the
         ' period choices are those of the member settings (Form_infor), in the same order.
         Dim vs_txt() As String
-        Dim vs_inter() As String
         If pbs_Language = "Korean" Then
             vs_txt = {"표", "차트", "인쇄", "정보", "수동입력", "요약", "기간", "통계", "보고서", "관리자", "도움말", "종료", "당뇨 관리 소프트웨어", "검사추이", "목표 성과도", "통계", "목표치 이상", "목표치", "저혈당", "남자", "여자"}
-            vs_inter = {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"}
         ElseIf pbs_Language = "Spanish" Then
             vs_txt = {"Tabla", "Gráfico", "Imprimir", "Información", "Manual", "Resumen", "Período", "Estadística", "Reporte", "Admin", "Ayuda", "Salir", "Diabetes Software de Gestión", "Tendencia de pruebas", "Rango objetivo", "Estadística", "Sobre el objetivo", "Valor objetivo", "Hipoglucemia", "Hombre", "Mujer"}
-            vs_inter = {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"}
         ElseIf pbs_Language = "Chinese" Then
             vs_txt = {"表格", "图表", "打印", "信息", "手动输入", "摘要", "期间", "统计", "报告", "管理员", "帮助", "退出", "糖尿病管理软件", "检查趋势", "目标范围", "统计", "高于目标值", "目标值", "低血糖", "男", "女"}
-            vs_inter = {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"}
         ElseIf pbs_Language = "Deutsch" Then
             vs_txt = {"Tabelle", "Diagramm", "Drucken", "Information", "Manuell", "Übersicht", "Zeitraum", "Statistik", "Bericht", "Verwalter", "Hilfe", "Ausfahrt", "Diabetes-Management-Software", "Trend", "Zielbereich", "Statistik", "Über dem Zielwert", "Zielvorgabe", "niedrige Blut -Glykose", "männlich", "weiblich"}
-            vs_inter = {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"}
         ElseIf pbs_Language = "French" Then
             vs_txt = {"Tableau", "Graphique", "Imprimer", "Information", "Manuel", "Résumé", "Période", "Statistiques", "Rapportez", "Admin", "Aide", "Sortir", "Logiciel de gestion du diabète", "Bilan d’analyse", "Plage cible", "Statistiques", "Au-dessus de l’objectif", "Objectif", "Hypoglycémie", "Homme", "Femme"}
-            vs_inter = {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"}
         ElseIf pbs_Language = "Portuguese" Then
             vs_txt = {"Tabela", "Gráfico", "Imprimir", "Informação", "Manual", "Resumo", "Período", "Estatística", "Relatório", "Admin", "ajuda", "saída", "Diabetes software de gestão", "Progresso da inspeção", "Faixa alvo", "Estatística", "Acima da meta", "Meta", "Hipoglicemia", "Masculino", "Feminino"}
-            vs_inter = {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"}
         ElseIf pbs_Language = "Polish" Then
             vs_txt = {"Tabela", "Wykres", "Drukuj", "Informacje", "Ręcznie", "Podsumowanie", "Okres", "Statystyka", "Raport", "Administrator", "pomoc", "Wyjście", "Oprogramowanie do postępowania w cukrzycy", "Trend", "Zakres docelowy", "Statystyka", "Powyżej zakresu", "Zakres docelowy", "Hipoglikemia", "Mężczyzna", "Kobieta"}
-            vs_inter = {"Ostatni tydzień", "Ostatnie 2 tygodnie", "Ostatni miesiąc", "Ostatnie 2 miesiące", "Ostatnie 3 miesiące", "Wszystko"}
         ElseIf pbs_Language = "Italian" Then
             vs_txt = {"Tabella", "Grafico", "Stampa", "Informazioni", "Manuale", "Riepilogo", "Periodo", "Statistiche", "Rapporto", "Ammin", "aiuto", "uscita", "Software di gestione del diabete", "Tendenza", "Intervallo obiettivo", "Statistiche", "Sopra l’obiettivo", "Obiettivo", "Ipoglicemia", "Maschio", "Femmina"}
-            vs_inter = {"Ultima settimana", "Ultime 2 settimane", "Ultimo mese", "Ultimi 2 mesi", "Ultimi 3 mesi", "Tutti"}
         ElseIf pbs_Language = "Malaysian" Then
             vs_txt = {"Jadual", "Carta", "Cetak", "Maklumat", "Manual", "Ringkasan", "Tempoh", "Statistik", "Laporan", "Pentadbir", "Bantuan", "Keluar", "Perisian Pengurusan Diabetes", "Trend", "Julat sasaran", "Statistik", "Atas sasaran", "Sasaran", "Gula darah yang rendah", "Lelaki", "Perempuan"}
-            vs_inter = {"1 minggu lepas", "2 minggu lepas", "1 bulan lepas", "2 bulan lepas", "3 bulan lepas", "Semua"}
         Else
             vs_txt = {"Table", "Chart", "Print", "Information", "Manual", "Summary", "Period", "Statistics", "Report", "Admin", "Help", "Exit", "Diabetes Management Software", "Trend", "Target Range", "Stats", "Above target", "Target", "Low blood glucose", "male", "female"}
-            vs_inter = {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"}
         End If
         ' CheckBox1 shows the above-target band, CheckBox2 the target band, CheckBox3 the low band.
         Dim vl_label() As Control = {Lab_table, Label_chart, Lab_Pinter, Lab_infor, Lab_manual, Lab_Summ, Label2, Label1, Lab_Report_bt, Lab_admin_bt, Lab_help_bt, Lab_exit_bt, Label_Sub_Title, Button6, Button5, Button4, CheckBox1, CheckBox2, CheckBox3}
@@ -121,7 +110,7 @@ Partial Public Class Form_Line_chart
             vl_label(i).Text = vs_txt(i)
         Next
         Cmb_Date_Inter.Items.Clear()
-        Cmb_Date_Inter.Items.AddRange(vs_inter)
+        Cmb_Date_Inter.Items.AddRange(Period_Names())
         ' The name line as the designer shows it: (name_gender) birth date.
         Lab_Name.Text = "(" & pbs_Datas(0) & "_" & vs_txt(19 + Val(pbs_Datas(1))) & ") " & Format(CDate(pbs_Datas(2)), "yyyy/MM/dd")
         Cmb_Date_Inter.SelectedIndex = CInt(pbs_Datas(5))
@@ -147,22 +136,8 @@ Partial Public Class Form_Line_chart
     ''' Sets the pickers back from the newest reading by the chosen period; the last choice takes
     ''' every reading. With no readings the pickers stay as they were.
     ''' </summary>
-    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
-        Try
-            DTP_Upper.Value = CDate(pbs_gluc_T_data(0, 0))
-            Select Case Cmb_Date_Inter.SelectedIndex
-                Case 0
-                    DTP_Lower.Value = DateAdd(DateInterval.Day, -7, DTP_Upper.Value)
-                Case 1
-                    DTP_Lower.Value = DateAdd(DateInterval.Day, -14, DTP_Upper.Value)
-                Case 2, 3, 4
-                    DTP_Lower.Value = DateAdd(DateInterval.Month, -(Cmb_Date_Inter.SelectedIndex - 1), DTP_Upper.Value)
-                Case Else
-                    DTP_Lower.Value = CDate(pbs_gluc_T_data(pbs_Last_data_cnt - 1, 0))
-            End Select
-        Catch ex As Exception
-
-        End Try
+    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
+        Set_Period_Pickers(Cmb_Date_Inter.SelectedIndex, DTP_Lower, DTP_Upper)
     End Sub
 
     ''' <summary>

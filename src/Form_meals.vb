@@ -24,7 +24,7 @@ Partial Public Class Form_meals
         Cnv_Eng_Korea()
         Lab_Name.Text = "(" & pbs_Datas(0) & "_" & pvs_head(5 + Val(pbs_Datas(1))) & ") " & Format(CDate(pbs_Datas(2)), "yyyy/MM/dd")
         Cmb_Date_Inter.SelectedIndex = CInt(pbs_Datas(5))
-        show_DatePickup()
+        Set_Period_Pickers(Cmb_Date_Inter.SelectedIndex, DTP_Lower, DTP_Upper)
         Timer1.Stop()
         Change_Show_Date()
         show_Table()
@@ -35,64 +35,53 @@ Partial Public Class Form_meals
         ' 0 table, 1 chart, 2 print, 3 information, 4 manual, 5 summary, 6 meals, 7 logbook,
         ' 8 period, 9 statistics, 10 report, 11 admin, 12 help, 13 exit, 14 title.
         Dim vs_txt() As String
-        Dim vs_inter() As String
         If pbs_Language = "Korean" Then
             vs_txt = {"표", "차트", "인쇄", "정보", "수동입력", "요약", "식사별", "일지", "기간", "통계", "보고서", "관리자", "도움말", "종료", "당뇨 관리 소프트웨어"}
-            vs_inter = {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"}
             pvs_head = {"요일", "날짜", "야간", "식전", "식후 2시간", "남자", "여자"}
             pvs_stati = {"평균값", "최대값", "최소값", "검사한일수", "검사한회수", "표준편차(%)", "목표치내(%)", "목표치내", "목표치 외", "저혈당 수", "평균 검사 회수", "식전목표치", "식후2시간목표치", "저혈당"}
             pvs_Culture = "ko-KR"
         ElseIf pbs_Language = "Spanish" Then
             vs_txt = {"Tabla", "Gráfico", "Imprimir", "Información", "Manual", "Resumen", "Comidas", "Diario", "Período", "Estadística", "Reporte", "Admin", "Ayuda", "Salir", "Diabetes Software de Gestión"}
-            vs_inter = {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"}
             pvs_head = {"Día", "Fecha", "Noche", "Antes de comer", "2 horas después de comer", "Hombre", "Mujer"}
             pvs_stati = {"promedio", "Máximo", "Mínimo", "Días de prueba", "Cantidad de prueba", "Desviación normal(%)", "Dentro del valor objetivo (%)", "Dentro del valor objetivo", "Fuera del valor objetivo", "Valor de hipoglucemia", "Promedio de prueba", "Valor objetivo antes de comer", "Valor objetivo 2 horas después de comer", "Hipoglucemia"}
             pvs_Culture = "es-ES"
         ElseIf pbs_Language = "Chinese" Then
             vs_txt = {"表格", "图表", "打印", "信息", "手动输入", "摘要", "餐次", "日志", "期间", "统计", "报告", "管理员", "帮助", "退出", "糖尿病管理软件"}
-            vs_inter = {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"}
             pvs_head = {"星期", "日期", "夜间", "餐前", "餐后2小时", "男", "女"}
             pvs_stati = {"平均值", "最大值", "最小值", "检查天数", "检查次数", "标准偏差(%)", "目标值范围内(%)", "目标值范围内", "目标值范围外", "低血糖指数", "平均检查次数", "餐前目标值", "餐后2小时目标值", "低血糖"}
             pvs_Culture = "zh-CN"
         ElseIf pbs_Language = "Deutsch" Then
             vs_txt = {"Tabelle", "Diagramm", "Drucken", "Information", "Manuell", "Übersicht", "Mahlzeiten", "Tagebuch", "Zeitraum", "Statistik", "Bericht", "Verwalter", "Hilfe", "Ausfahrt", "Diabetes-Management-Software"}
-            vs_inter = {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"}
             pvs_head = {"Wochentag", "Datum", "Nacht", "Vor dem Essen", "2 Std. nach dem Essen", "männlich", "weiblich"}
             pvs_stati = {"Durchschnitt", "MAX", "MIN", "Anzahl der Untersuchungstage", "Anzahl der Untersuchung", "Abweichung(%)", "Innerhalb der Zielvorgabe(%)", "Innerhalb der Zielvorgabe", "Ausserhalb der Zielvorgabe", "Anzahl der niedrigen Blut-Glykose", "Durchschnittliche Untersuchungsanzahl ", "Zielvorgabe  vor dem Essen ", "Zielvorgabe nach 2 Stunden von Essen", "niedrige Blut -Glykose "}
             pvs_Culture = "de-DE"
         ElseIf pbs_Language = "French" Then
             vs_txt = {"Tableau", "Graphique", "Imprimer", "Information", "Manuel", "Résumé", "Repas", "Journal", "Période", "Statistiques", "Rapportez", "Admin", "Aide", "Sortir", "Logiciel de gestion du diabète"}
-            vs_inter = {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"}
             pvs_head = {"Jour", "Date", "Nuit", "Avant les repas", "2 h après les repas", "Homme", "Femme"}
             pvs_stati = {"Moyenne", "MAX", "MIN", "Nombre de jours testés", "Nombre des tests", "Ecart(%)", "Dans la limite admissible de l’objectif(%)", "Dans la limite admissible de l’objectif", "En dehors de l’objectif", "Taux d'hypoglycémie", "Nombre moyen de tests ", "Objectif à atteindre avant le repas ", "Objectif à atteindre après les 2 heures de repas ", "Hypoglycémie"}
             pvs_Culture = "fr-FR"
         ElseIf pbs_Language = "Portuguese" Then
             vs_txt = {"Tabela", "Gráfico", "Imprimir", "Informação", "Manual", "Resumo", "Refeições", "Diário", "Período", "Estatística", "Relatório", "Admin", "ajuda", "saída", "Diabetes software de gestão"}
-            vs_inter = {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"}
             pvs_head = {"Dia", "Data", "Noite", "Antes da refeição", "2 h após a refeição", "Masculino", "Feminino"}
             pvs_stati = {"Média", "MAX", "MIN", "Número de dias desde última inspeção", "Número de Leituras", "Desvio(%)", "Na met(%)", "Na met", "Sem meta", "Número de hipoglicemia", "Número médio de leituras por dia", "Meta antes da refeição", "Meta 2 horas após refeição", "Hipoglicemia"}
             pvs_Culture = "pt-PT"
         ElseIf pbs_Language = "Polish" Then
             vs_txt = {"Tabela", "Wykres", "Drukuj", "Informacje", "Ręcznie", "Podsumowanie", "Posiłki", "Dziennik", "Okres", "Statystyka", "Raport", "Administrator", "pomoc", "Wyjście", "Oprogramowanie do postępowania w cukrzycy"}
-            vs_inter = {"Ostatni tydzień", "Ostatnie 2 tygodnie", "Ostatni miesiąc", "Ostatnie 2 miesiące", "Ostatnie 3 miesiące", "Wszystko"}
             pvs_head = {"Dzień", "Data", "Noc", "Przed posiłkiem", "2 h po posiłku", "Mężczyzna", "Kobieta"}
             pvs_stati = {"Średnia", "Maksimum", "Minimum", "Liczba dni z wykonywanym badaniem", "Liczba odczytów", "Odchylenie  (%)", "Wyniki w zakresie docelowym(%)", "Wyniki w zakresie docelowym", "Poza zakresem docelowym", "Liczba wyników w zakresie hipoglikemii", "Średnia liczba pomiarów dziennie", "Zakres docelowy przed posiłkiem", "Zakres docelowy 2h po posiłku", "Hipoglikemia"}
             pvs_Culture = "pl-PL"
         ElseIf pbs_Language = "Italian" Then
             vs_txt = {"Tabella", "Grafico", "Stampa", "Informazioni", "Manuale", "Riepilogo", "Pasti", "Diario", "Periodo", "Statistiche", "Rapporto", "Ammin", "aiuto", "uscita", "Software di gestione del diabete"}
-            vs_inter = {"Ultima settimana", "Ultime 2 settimane", "Ultimo mese", "Ultimi 2 mesi", "Ultimi 3 mesi", "Tutti"}
             pvs_head = {"Giorno", "Data", "Notte", "Prima del pasto", "2 ore dopo il pasto", "Maschio", "Femmina"}
             pvs_stati = {"Media", "MAX", "MIN", "Numero di giorni esaminati ", "Numero diletture", "Deviazione (%)", "Nell’obiettivo(%)", "Nell’obiettivo", "Fuori obiettivo", "Numero di glucosio nel sangue", "Numero medio delle letture giornaliere", "Obiettivo prima del pasto", "Obiettivo 2 ore dopo il pasto", "Ipoglicemia"}
             pvs_Culture = "it-IT"
         ElseIf pbs_Language = "Malaysian" Then
             vs_txt = {"Jadual", "Carta", "Cetak", "Maklumat", "Manual", "Ringkasan", "Makanan", "Log", "Tempoh", "Statistik", "Laporan", "Pentadbir", "Bantuan", "Keluar", "Perisian Pengurusan Diabetes"}
-            vs_inter = {"1 minggu lepas", "2 minggu lepas", "1 bulan lepas", "2 bulan lepas", "3 bulan lepas", "Semua"}
             pvs_head = {"Hari", "Tarikh", "Malam", "Sebelum makan", "2 jam selepas makan", "Lelaki", "Perempuan"}
             pvs_stati = {"Purata", "MAX", "MIN", "Bilangan Test Days", "Bilangan Ujian", "Sisihan(%)", "Dalam sasaran(%)", "Dalam sasaran", "Daripada sasaran", "Jumlah gula dalam darah rendah", "Purata bilangan ujian sehari yang", "Sebelum-makanan sasaran", "2 jam selepas-makan sasaran", "Gula darah yang rendah"}
             pvs_Culture = "ms-MY"
         Else
             vs_txt = {"Table", "Chart", "Print", "Information", "Manual", "Summary", "Meals", "Logbook", "Period", "Statistics", "Report", "Admin", "Help", "Exit", "Diabetes Management Software"}
-            vs_inter = {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"}
             pvs_head = {"Weekday", "Date", "Night", "Before a Meal", "2 Hrs After a Meal", "male", "female"}
             pvs_stati = {"Average", "MAX", "MIN", "# of test days", "# of test", "Deviation(%)", "Within target(%)", "Within Target", "Out of target", "# of low blood glucose", "Avg.# of tests per a day", "Before-meals target", "2-hours-after-meals target", "Low blood glucose"}
             pvs_Culture = "en-US"
@@ -103,52 +92,17 @@ Partial Public Class Form_meals
             vl_label(i).Text = vs_txt(i)
         Next
         Cmb_Date_Inter.Items.Clear()
-        Cmb_Date_Inter.Items.AddRange(vs_inter)
+        Cmb_Date_Inter.Items.AddRange(Period_Names())
     End Sub
 
 #Region "기간"
-    ''' <summary>
-    ''' Sets the pickers back from the newest reading (row 0) by the period of Cmb_Date_Inter; the
-    ''' last one, all, reaches the oldest reading. Without readings the pickers stay as they were.
-    ''' </summary>
-    Private Sub show_DatePickup()
-        Dim DateCal As Integer
-        Dim TimeCal As DateInterval = DateInterval.Day
-        Select Case Cmb_Date_Inter.SelectedIndex
-            Case 0
-                DateCal = -7
-            Case 1
-                DateCal = -14
-            Case 2
-                TimeCal = DateInterval.Month
-                DateCal = -1
-            Case 3
-                TimeCal = DateInterval.Month
-                DateCal = -2
-            Case 4
-                TimeCal = DateInterval.Month
-                DateCal = -3
-        End Select
-
-        Try
-            DTP_Upper.Value = CDate(pbs_gluc_T_data(0, 0))
-            If Cmb_Date_Inter.SelectedIndex = 5 Then
-                DTP_Lower.Value = CDate(pbs_gluc_T_data(pbs_Last_data_cnt - 1, 0))
-            Else
-                DTP_Lower.Value = DateAdd(TimeCal, DateCal, DTP_Upper.Value)
-            End If
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
     Private Sub Change_Show_Date()
         pvdate_show_date(0) = DTP_Lower.Value.Date
         pvdate_show_date(1) = DTP_Upper.Value.Date
     End Sub
 
     Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
-        show_DatePickup()
+        Set_Period_Pickers(Cmb_Date_Inter.SelectedIndex, DTP_Lower, DTP_Upper)
     End Sub
 
     Private Sub DTP_Lower_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_Lower.ValueChanged, DTP_Upper.ValueChanged

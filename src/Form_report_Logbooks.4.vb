@@ -71,62 +71,53 @@ Partial Public Class Form_report_Logbooks
             Me.Label_bt1.Text = "표"
             Me.Label2.Text = "기간"
             Me.Label1.Text = "통계"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"})
         ElseIf pbs_Language = "Spanish" Then
             Me.Text = "Diario"
             Me.Label_bt1.Text = "Tabla"
             Me.Label2.Text = "Período"
             Me.Label1.Text = "Estadística"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"})
         ElseIf pbs_Language = "Chinese" Then
             Me.Text = "日志"
             Me.Label_bt1.Text = "表格"
             Me.Label2.Text = "期间"
             Me.Label1.Text = "统计"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"})
         ElseIf pbs_Language = "Deutsch" Then
             Me.Text = "Tagebuch"
             Me.Label_bt1.Text = "Tabelle"
             Me.Label2.Text = "Zeitraum"
             Me.Label1.Text = "Statistik"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"})
         ElseIf pbs_Language = "French" Then
             Me.Text = "Journal"
             Me.Label_bt1.Text = "Tableau"
             Me.Label2.Text = "Période"
             Me.Label1.Text = "Statistiques"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"})
         ElseIf pbs_Language = "Portuguese" Then
             Me.Text = "Diário"
             Me.Label_bt1.Text = "Tabela"
             Me.Label2.Text = "Período"
             Me.Label1.Text = "Estatísticas"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"})
         ElseIf pbs_Language = "Polish" Then
             Me.Text = "Dziennik"
             Me.Label_bt1.Text = "Tabela"
             Me.Label2.Text = "Okres"
             Me.Label1.Text = "Statystyki"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"Ostatni tydzień", "Ostatnie 2 tygodnie", "Ostatni miesiąc", "Ostatnie 2 miesiące", "Ostatnie 3 miesiące", "Wszystkie"})
         ElseIf pbs_Language = "Italian" Then
             Me.Text = "Diario"
             Me.Label_bt1.Text = "Tabella"
             Me.Label2.Text = "Periodo"
             Me.Label1.Text = "Statistiche"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"Ultima settimana", "Ultime 2 settimane", "Ultimo mese", "Ultimi 2 mesi", "Ultimi 3 mesi", "Tutti"})
         ElseIf pbs_Language = "Malaysian" Then
             Me.Text = "Buku log"
             Me.Label_bt1.Text = "Jadual"
             Me.Label2.Text = "Tempoh"
             Me.Label1.Text = "Statistik"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"1 minggu lepas", "2 minggu lepas", "1 bulan lepas", "2 bulan lepas", "3 bulan lepas", "Semua"})
         Else
             Me.Text = "Logbook"
             Me.Label_bt1.Text = "Table"
             Me.Label2.Text = "Period"
             Me.Label1.Text = "Statistics"
-            Me.Cmb_Date_Inter.Items.AddRange(New String() {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"})
         End If
+        Me.Cmb_Date_Inter.Items.AddRange(Period_Names())
     End Sub
 
     ''' <summary>

@@ -96,6 +96,57 @@ Module Module_Public
     End Sub
 
     ''' <summary>
+    ''' The six period choices of the report screens in the chosen language: the last one, 1, 2
+    ''' weeks, 1, 2, 3 months back from the newest reading, then all readings.
+    ''' </summary>
+    Public Function Period_Names() As String()
+        If pbs_Language = "Korean" Then
+            Return New String() {"최근 1주", "최근 2주", "최근 1개월", "최근 2개월", "최근 3개월", "전체"}
+        ElseIf pbs_Language = "Spanish" Then
+            Return New String() {"Ultima semana", "Ultimas 2 semanas", "Ultimo mes", "Ultimos 2 meses", "Ultimos 3 meses", "todos"}
+        ElseIf pbs_Language = "Chinese" Then
+            Return New String() {"近1周", "近2周", "近1个月", "近2个月", "近3个月", "所有"}
+        ElseIf pbs_Language = "Deutsch" Then
+            Return New String() {"letzten 1 Woche", "letzten 2 Wochen", "letzten 1 Monat", "letzten 2 Monat", "letzten 3 Monat", "alle"}
+        ElseIf pbs_Language = "French" Then
+            Return New String() {"1 dernière semaine ", "2 dernières semaines", "1 dernière mois", "2 dernières  mois", "3 dernières  mois", "Tous les"}
+        ElseIf pbs_Language = "Portuguese" Then
+            Return New String() {"Última semana ", "Últimas 2 semanas", "Mês passado", "últimos 2 meses", "últimos 3 meses", "todos"}
+        ElseIf pbs_Language = "Polish" Then
+            Return New String() {"Ostatni tydzień", "Ostatnie 2 tygodnie", "Ostatni miesiąc", "Ostatnie 2 miesiące", "Ostatnie 3 miesiące", "Wszystko"}
+        ElseIf pbs_Language = "Italian" Then
+            Return New String() {"Ultima settimana", "Ultime 2 settimane", "Ultimo mese", "Ultimi 2 mesi", "Ultimi 3 mesi", "Tutti"}
+        ElseIf pbs_Language = "Malaysian" Then
+            Return New String() {"1 minggu lepas", "2 minggu lepas", "1 bulan lepas", "2 bulan lepas", "3 bulan lepas", "Semua"}
+        Else
+            Return New String() {"Last 1 Week", "Last 2 Weeks", "Last 1 Month", "Last 2 Months", "Last 3 Months", "ALL"}
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Sets a report's range by period choice (as Period_Names lists them): the upper picker to the
+    ''' newest reading, the lower one back by the period, or to the oldest reading for "all". With no
+    ''' readings the pickers stay as they were.
+    ''' </summary>
+    Public Sub Set_Period_Pickers(ByVal index As Integer, ByVal lower As DateTimePicker, ByVal upper As DateTimePicker)
+        Try
+            upper.Value = CDate(pbs_gluc_T_data(0, 0))
+            Select Case index
+                Case 0
+                    lower.Value = DateAdd(DateInterval.Day, -7, upper.Value)
+                Case 1
+                    lower.Value = DateAdd(DateInterval.Day, -14, upper.Value)
+                Case 2, 3, 4
+                    lower.Value = DateAdd(DateInterval.Month, -(index - 1), upper.Value)
+                Case Else
+                    lower.Value = CDate(pbs_gluc_T_data(pbs_Last_data_cnt - 1, 0))
+            End Select
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' One hexadecimal digit as four bits of text: "B" gives "1011".
     ''' </summary>
     Public Function Hex_bin_CV(ByVal hex_digit As String) As String

@@ -428,101 +428,7 @@ M_Next2:
         End If
 
 
-        '표준혈당 띠 표기
-        If CheckBox2.Checked Then
-
-            ' The normal band is drawn on the main chart's left axis. Transparency 90 and
-            ' DrawBehind keep the readings visible through it.
-            Dim configBand1 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
-            With configBand1
-                .Active = True
-                .Axis = MyChart.Axes.Left
-                .Transparency = 90
-
-                If pbs_Datas(4) = 0 Then
-                    .Start = pbs_Datas(16)
-                    ' CInt makes this a numeric comparison. The band's top is the larger of
-                    ' pbs_Datas(13) and pbs_Datas(15), so 140 and 180 give 180 mg/dL, or 10.00
-                    ' mmol/L.
-                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
-                        .End = pbs_Datas(13)
-                    Else
-                        .End = pbs_Datas(15)
-                    End If
-                Else
-                    ' In mmol/L the bottom is the smaller of pbs_Datas(12) and pbs_Datas(14),
-                    ' divided by 18. For example, 70 and 80 give 3.89.
-                    If CInt(pbs_Datas(12)) < CInt(pbs_Datas(14)) Then
-                        .Start = Format(pbs_Datas(12) / 18, "0.00")
-                    Else
-                        .Start = Format(pbs_Datas(14) / 18, "0.00")
-                    End If
-                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
-                        .End = Format(pbs_Datas(13) / 18, "0.00")
-                    Else
-                        .End = Format(pbs_Datas(15) / 18, "0.00")
-                    End If
-                End If
-
-                .DrawBehind = True
-                .Color = Color.SkyBlue
-            End With
-        End If
-
-
-        '공복고혈당 띠 표기
-        If CheckBox1.Checked Then
-            Dim configBand2 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
-            With configBand2
-                .Active = True
-                .Axis = MyChart.Axes.Left
-                .Transparency = 90
-
-                ' The high band starts at the normal band's top, the larger of pbs_Datas(13) and
-                ' pbs_Datas(15). It runs to a fixed ceiling of 900 mg/dL or 50 mmol/L, which is
-                ' 900 / 18.
-                If pbs_Datas(4) = 0 Then
-                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
-                        .Start = pbs_Datas(13)
-                    Else
-                        .Start = pbs_Datas(15)
-                    End If
-                    .End = 900
-                Else
-                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
-                        .Start = Format(pbs_Datas(13) / 18, "0.00")
-                    Else
-                        .Start = Format(pbs_Datas(15) / 18, "0.00")
-                    End If
-                    .End = Format(50, "0.00")
-                End If
-
-                .DrawBehind = True
-                .Color = Color.OrangeRed
-            End With
-        End If
-
-        '공복저혈당 띠 표기
-        If CheckBox3.Checked Then
-            Dim configBand3 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
-            With configBand3
-                .Active = True
-                .Axis = MyChart.Axes.Left
-                .Transparency = 90
-
-                ' The low band runs from pbs_Datas(16) down to 0, the axis minimum set above.
-                If pbs_Datas(4) = 0 Then
-                    .Start = pbs_Datas(16)
-                    .End = 0
-                Else
-                    .Start = Format(pbs_Datas(16) / 18, "0.00")
-                    .End = Format(0, "0.00")
-                End If
-
-                .DrawBehind = True
-                .Color = Color.GreenYellow
-            End With
-        End If
+        Call show_Bands(MyChart)
 
         print_chart("Chart3", MyChart)
         print_chart("Chart3_1", MyChart_1_1)
@@ -618,31 +524,110 @@ M_Next2:
             End If
         End With
 
-        ' The bands of show_Chart3: target (CheckBox2), above target (CheckBox1) and low (CheckBox3).
-        Dim v_Unit As Double = 1
-        If pbs_Datas(4) <> 0 Then v_Unit = 18
-        Dim v_Top As Double = Math.Max(CInt(pbs_Datas(13)), CInt(pbs_Datas(15))) / v_Unit
-        Dim v_Hypo As Double = CDbl(pbs_Datas(16)) / v_Unit
-        Dim v_Bottom As Double = v_Hypo
-        If v_Unit <> 1 Then v_Bottom = Math.Min(CInt(pbs_Datas(12)), CInt(pbs_Datas(14))) / v_Unit
-        If CheckBox2.Checked Then show_Band(MyChart, v_Bottom, v_Top, Color.SkyBlue)
-        If CheckBox1.Checked Then show_Band(MyChart, v_Top, 900 / v_Unit, Color.OrangeRed)
-        If CheckBox3.Checked Then show_Band(MyChart, v_Hypo, 0, Color.GreenYellow)
+        Call show_Bands(MyChart)
 
         print_chart("Chart1", MyChart)
     End Sub
 
-    Private Sub show_Band(ByVal MyChart As Steema.TeeChart.TChart, ByVal v_Start As Double, ByVal v_End As Double, ByVal v_Color As Color)
-        Dim configBand As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
-        With configBand
-            .Active = True
-            .Axis = MyChart.Axes.Left
-            .Transparency = 90
-            .Start = CDbl(Format(v_Start, "0.00"))
-            .End = CDbl(Format(v_End, "0.00"))
-            .DrawBehind = True
-            .Color = v_Color
-        End With
+    ''' <summary>
+    ''' The bands of a trend chart: target (CheckBox2), above target (CheckBox1) and low (CheckBox3).
+    ''' </summary>
+    Private Sub show_Bands(ByVal MyChart As Steema.TeeChart.TChart)
+        '표준혈당 띠 표기
+        If CheckBox2.Checked Then
+
+            ' The normal band is drawn on the main chart's left axis. Transparency 90 and
+            ' DrawBehind keep the readings visible through it.
+            Dim configBand1 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
+            With configBand1
+                .Active = True
+                .Axis = MyChart.Axes.Left
+                .Transparency = 90
+
+                If pbs_Datas(4) = 0 Then
+                    .Start = pbs_Datas(16)
+                    ' CInt makes this a numeric comparison. The band's top is the larger of
+                    ' pbs_Datas(13) and pbs_Datas(15), so 140 and 180 give 180 mg/dL, or 10.00
+                    ' mmol/L.
+                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
+                        .End = pbs_Datas(13)
+                    Else
+                        .End = pbs_Datas(15)
+                    End If
+                Else
+                    ' In mmol/L the bottom is the smaller of pbs_Datas(12) and pbs_Datas(14),
+                    ' divided by 18. For example, 70 and 80 give 3.89.
+                    If CInt(pbs_Datas(12)) < CInt(pbs_Datas(14)) Then
+                        .Start = Format(pbs_Datas(12) / 18, "0.00")
+                    Else
+                        .Start = Format(pbs_Datas(14) / 18, "0.00")
+                    End If
+                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
+                        .End = Format(pbs_Datas(13) / 18, "0.00")
+                    Else
+                        .End = Format(pbs_Datas(15) / 18, "0.00")
+                    End If
+                End If
+
+                .DrawBehind = True
+                .Color = Color.SkyBlue
+            End With
+        End If
+
+
+        '공복고혈당 띠 표기
+        If CheckBox1.Checked Then
+            Dim configBand2 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
+            With configBand2
+                .Active = True
+                .Axis = MyChart.Axes.Left
+                .Transparency = 90
+
+                ' The high band starts at the normal band's top, the larger of pbs_Datas(13) and
+                ' pbs_Datas(15). It runs to a fixed ceiling of 900 mg/dL or 50 mmol/L, which is
+                ' 900 / 18.
+                If pbs_Datas(4) = 0 Then
+                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
+                        .Start = pbs_Datas(13)
+                    Else
+                        .Start = pbs_Datas(15)
+                    End If
+                    .End = 900
+                Else
+                    If CInt(pbs_Datas(15)) < CInt(pbs_Datas(13)) Then
+                        .Start = Format(pbs_Datas(13) / 18, "0.00")
+                    Else
+                        .Start = Format(pbs_Datas(15) / 18, "0.00")
+                    End If
+                    .End = Format(50, "0.00")
+                End If
+
+                .DrawBehind = True
+                .Color = Color.OrangeRed
+            End With
+        End If
+
+        '공복저혈당 띠 표기
+        If CheckBox3.Checked Then
+            Dim configBand3 As New Steema.TeeChart.Tools.ColorBand(MyChart.Chart)
+            With configBand3
+                .Active = True
+                .Axis = MyChart.Axes.Left
+                .Transparency = 90
+
+                ' The low band runs from pbs_Datas(16) down to 0, the axis minimum set above.
+                If pbs_Datas(4) = 0 Then
+                    .Start = pbs_Datas(16)
+                    .End = 0
+                Else
+                    .Start = Format(pbs_Datas(16) / 18, "0.00")
+                    .End = Format(0, "0.00")
+                End If
+
+                .DrawBehind = True
+                .Color = Color.GreenYellow
+            End With
+        End If
     End Sub
 
     ''' <summary>

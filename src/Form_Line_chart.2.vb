@@ -37,13 +37,13 @@ Partial Public Class Form_Line_chart
         Dim s_Year2 As String
 
         ' The target range spans both configured ranges: its lower end comes from item 12 or 14
-        ' and its upper end from item 13 or 15, whichever of each pair compares lower or higher.
-        If pbs_Datas(12) >= pbs_Datas(14) Then
+        ' and its upper end from item 13 or 15, whichever of each pair is numerically lower or higher.
+        If Val(pbs_Datas(12)) >= Val(pbs_Datas(14)) Then
             pbs_Total_T(0) = pbs_Datas(14)
         Else
             pbs_Total_T(0) = pbs_Datas(12)
         End If
-        If pbs_Datas(13) >= pbs_Datas(15) Then
+        If Val(pbs_Datas(13)) >= Val(pbs_Datas(15)) Then
             pbs_Total_T(1) = pbs_Datas(13)
         Else
             pbs_Total_T(1) = pbs_Datas(15)

@@ -306,7 +306,7 @@ Partial Public Class Form_meals
             If New Form_Find_Member().ShowDialog() = DialogResult.OK Then Main_Load()
         ElseIf sender Is Lab_manual Then
             ' The readings that manual entry saved are read again, as Form_main reads them.
-            If Form_manual.ShowDialog() = DialogResult.OK Then
+            If New Form_manual().ShowDialog() = DialogResult.OK Then
                 ReDim pbs_gluc_T_data(5000, 10)
                 show_Glucose_Data(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba")
                 Main_Load()

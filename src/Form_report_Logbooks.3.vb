@@ -39,13 +39,13 @@ Partial Public Class Form_report_Logbooks
         '---------------------------------------------------------------------
         ReDim pvi_assistant(4)
         '-------------------------------------------------------------
-        If pbs_Datas(12) >= pbs_Datas(14) Then
+        If Val(pbs_Datas(12)) >= Val(pbs_Datas(14)) Then
             pbs_Total_T(0) = pbs_Datas(14)
         Else
             pbs_Total_T(0) = pbs_Datas(12)
         End If
         '-------------------------------------------------------
-        If pbs_Datas(13) >= pbs_Datas(15) Then
+        If Val(pbs_Datas(13)) >= Val(pbs_Datas(15)) Then
             pbs_Total_T(1) = pbs_Datas(13)
         Else
             pbs_Total_T(1) = pbs_Datas(15)

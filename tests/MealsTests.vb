@@ -65,6 +65,23 @@ Public Class MealsTests
     End Sub
 
     <Fact>
+    Public Sub Manual_entry_from_the_report_lists_the_shown_members_events_once()
+        Dim lists As New List(Of String)
+        Dim closer As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each w As Form In Application.OpenForms
+                                        If TypeOf w Is Form_manual Then lists.Add(String.Join("/", CType(w, Form_manual).ComboBox1.Items.Cast(Of String))) : w.Close() : Exit For
+                                    Next
+                                End Sub
+        For Each model As String In {"4000", "3000"}
+            Dim f As Form_meals = Open_Meals("0", model, "B/L/D", "09:00_12:00_18:00", "2026-12-14,120,1,8:05,A")
+            GetType(Form_meals).GetMethod("Lab_Menu_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.Lab_manual, EventArgs.Empty})
+        Next
+        closer.Dispose()
+        Assert.Equal({"Not Chosen/PreMeal/PostMeal/Attn", "Not Chosen/PostMeal/Exercise/Stress/Attn"}, lists)
+    End Sub
+
+    <Fact>
     Public Sub Mmol_member_sees_values_over_18_and_the_meters_check_event_is_left_out()
         ' The 3000 meter leaves out event 5, the others event 3.
         Dim f As Form_meals = Open_Meals("1", "3000", "B/L/D", "09:00_12:00_18:00",

@@ -241,6 +241,11 @@ Namespace FarPoint.Win.Spread
         Friend Function Find(index As Integer) As Row
             Return If(_rows.ContainsKey(index), _rows(index), Nothing)
         End Function
+        Friend Sub Trim(count As Integer)
+            For Each index In _rows.Keys.Where(Function(i) i >= count).ToList()
+                _rows.Remove(index)
+            Next
+        End Sub
     End Class
 
     ''' <summary>The columns of a sheet or header: Columns(i), Columns.Get(i), Columns.Default.</summary>
@@ -347,7 +352,7 @@ Namespace FarPoint.Win.Spread
                 Return _rowCount
             End Get
             Set(v As Integer)
-                If v < _rowCount Then Cells.Trim(v, Integer.MaxValue) : RowHeader.Cells.Trim(v, Integer.MaxValue)
+                If v < _rowCount Then Cells.Trim(v, Integer.MaxValue) : RowHeader.Cells.Trim(v, Integer.MaxValue) : Rows.Trim(v)
                 _rowCount = v : Changed()
             End Set
         End Property

@@ -39,7 +39,6 @@ Namespace FarPoint.Win.Spread
         Inherits Control
         Implements ISupportInitialize
 
-        Private _activeSheetIndex As Integer
         Private _borderStyle As BorderStyle = BorderStyle.Fixed3D
         Private _topRow As Integer
 
@@ -72,23 +71,11 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property ActiveSheetIndex As Integer
-            Get
-                Return _activeSheetIndex
-            End Get
-            Set(v As Integer)
-                _activeSheetIndex = v : _topRow = 0 : Invalidate()
-            End Set
-        End Property
-
-        Public Property ActiveSheet As SheetView
+        Public ReadOnly Property ActiveSheet As SheetView
             Get
                 If Sheets.Count = 0 Then Sheets.Add(New SheetView)
-                Return Sheets(Math.Min(_activeSheetIndex, Sheets.Count - 1))
+                Return Sheets(0)
             End Get
-            Set(v As SheetView)
-                ActiveSheetIndex = Sheets.IndexOf(v)
-            End Set
         End Property
 
         Public Sub SetActiveViewport(level As Integer, row As Integer, column As Integer)
@@ -112,6 +99,7 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Private Function RowEdges(sheet As SheetView) As Single()
+            _topRow = Math.Max(0, Math.Min(_topRow, sheet.RowCount - 1))
             Dim ys(sheet.RowCount) As Single
             ys(0) = If(sheet.ColumnHeader.Visible, HeaderHeight(sheet), 0)
             For r As Integer = 0 To _topRow - 1

@@ -101,12 +101,7 @@ Namespace FarPoint.Win.Spread
 
     Public Class GradientSelectionRenderer
         Public Sub New(color1 As Color, color2 As Color, mode As Drawing2D.LinearGradientMode, alpha As Integer)
-            Me.Color1 = color1 : Me.Color2 = color2 : Me.Mode = mode : Me.Alpha = alpha
         End Sub
-        Public Property Color1 As Color
-        Public Property Color2 As Color
-        Public Property Mode As Drawing2D.LinearGradientMode
-        Public Property Alpha As Integer
     End Class
 
     Public Class EnhancedInterfaceRenderer
@@ -162,9 +157,7 @@ Namespace FarPoint.Win.Spread
 
     Public Class FpScrollBarButtonCollection
         Public Sub New(buttons As String)
-            Me.Names = buttons.Split(","c)
         End Sub
-        Public ReadOnly Property Names As String()
     End Class
 End Namespace
 

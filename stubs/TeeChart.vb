@@ -471,12 +471,6 @@ Namespace Steema.TeeChart.Functions
     End Class
 
     Public Class MedianFunction
-        Inherits SeriesFunction
-        Protected Overrides Sub Calculate(ByVal source As Styles.Series, ByVal xs As List(Of Double), ByVal ys As List(Of Double))
-            ys.Sort()
-            Dim n As Integer = ys.Count
-            AddLevel(xs, If(n Mod 2 = 1, ys(n \ 2), (ys(n \ 2 - 1) + ys(n \ 2)) / 2))
-        End Sub
     End Class
 
     ''' <summary>

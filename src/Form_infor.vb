@@ -11,6 +11,7 @@ Public Class Form_infor
                 pvi_cnt_Step = 4
             End If
         Else
+            If pvi_cnt_Step = 2 Then Form_main.Exit_progres()
             pvi_cnt_Step = 0
         End If
     End Sub

@@ -263,7 +263,7 @@ Partial Public Class Form_main
     ''' Closes the window, sets the meter clock, closes the session and cancels, in that order. Any
     ''' failure is swallowed.
     ''' </summary>
-    Private Sub Exit_progres()
+    Friend Sub Exit_progres()
         Try
             frm_Prog.Close()
             frm_Prog.LabelProgress2.Text = "Max"

@@ -608,7 +608,7 @@ Partial Public Class Form_main
             pvs_Date_cells(n, 3) = Bin_Hex_CV(CLng(txxx2.Substring(0, 6)))
             pvs_Date_cells(n, 4) = Bin_Hex_CV(CLng(txxx2.Substring(6, 10)))
 
-        ElseIf pbs_AGM_Model = "4000" Then
+        ElseIf pbs_AGM_Model = "4000" Or pbs_AGM_Model = "513" Then
 
             txx2 = b(2)
             If Hex(txx2).Length <= 1 Then
@@ -690,7 +690,7 @@ Partial Public Class Form_main
             pvs_Date_cells(n, 6) = Bin_Hex_CV(CLng(txxx2.Substring(5, 5)))
             pvs_Date_cells(n, 7) = Bin_Hex_CV(CLng(txxx2.Substring(10, 6)))
 
-        ElseIf pbs_AGM_Model = "4000" Then
+        ElseIf pbs_AGM_Model = "4000" Or pbs_AGM_Model = "513" Then
 
 
             s1 = 0
@@ -719,7 +719,7 @@ Partial Public Class Form_main
 
 
             ' Bits 2-4 carry the user number (0-7) that Append_data compares with pbs_UserID. Only
-            ' the 4000 model sets column 8.
+            ' the 4000 and 513 models set column 8.
             pvs_Date_cells(n, 8) = Bin_Hex_CV(CLng(txxx2.Substring(2, 3)))
 
 

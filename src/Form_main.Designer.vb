@@ -23,6 +23,7 @@ Partial Class Form_main
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form_main))
         Me.Lab_usb_bt = New System.Windows.Forms.Label()
         Me.Lab_Report_bt = New System.Windows.Forms.Label()
         Me.Lab_admin_bt = New System.Windows.Forms.Label()
@@ -165,6 +166,7 @@ Partial Class Form_main
         '
         'NotifyIcon1
         '
+        Me.NotifyIcon1.Icon = CType(resources.GetObject("NotifyIcon1.Icon"), System.Drawing.Icon)
         Me.NotifyIcon1.Text = "LinkDr 2.0"
         Me.NotifyIcon1.Visible = True
         '

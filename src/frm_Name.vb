@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows the known member whose meter is connected: OK goes on with the download (step 4),
-''' Cancel or closing drops it (step 0).
+''' Cancel or closing ends the meter's session and drops it (step 0).
 ''' </summary>
 Public Class frm_Name
     Private pvb_ok_flag As Boolean
@@ -18,6 +18,7 @@ Public Class frm_Name
         If pvb_ok_flag = True Then
             pvi_cnt_Step = 4
         Else
+            Form_main.Exit_progres()
             pvi_cnt_Step = 0
         End If
     End Sub

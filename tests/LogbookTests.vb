@@ -72,6 +72,49 @@ Public Class LogbookTests
     End Sub
 
     <Fact>
+    Public Sub A_scrolled_table_that_loses_rows_paints_and_its_dropped_rows_lose_their_shading()
+        Member("0")
+        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        Dim s As FarPoint.Win.Spread.SheetView = f.FpSpread1.ActiveSheet
+        For k As Integer = 1 To 3
+            GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.FpSpread1, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
+        Next
+        f.DTP_Lower.Value = #1/1/2025# : f.DTP_Upper.Value = #1/2/2025#
+        Invoke(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+        Assert.Equal(5, s.RowCount)
+        Using bmp As New Drawing.Bitmap(f.FpSpread1.Width, f.FpSpread1.Height)
+            f.FpSpread1.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+        End Using
+        ' The 2026-11-01 reading now stands in row 3, the first summary row before.
+        f.DTP_Upper.Value = #12/14/2026# : f.DTP_Lower.Value = #11/1/2026#
+        Invoke(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+        Assert.Equal(9, s.RowCount)
+        Assert.Equal(Drawing.Color.Empty, s.Rows(3).BackColor)
+        Assert.Equal(Drawing.Color.Bisque, s.Rows(4).BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub Chart_logbook_and_meals_count_the_same_readings_in_target()
+        ' 90 lies in 80~180 (the lower of 80 and 100), although "80" >= "100" as text.
+        Member("0")
+        WriteReadings("D1", "2026-12-14,150,1,8:05,A", "2026-12-13,90,1,7:30,A", "2026-12-12,50,0,7:00,M")
+        show_Glucose_Data(pbs_StartPath & "\Data\D1.dba")
+        Dim row() As String = {"Kim", "0", "1976-01-01", "D1", "0", "5", "", "", "", "3", "B/L/D", "09:00_12:00_18:00", "80", "130", "100", "180", "60", "0", "0", "4000"}
+        row.CopyTo(pbs_Datas, 0)
+        Dim meals As New Form_meals
+        meals.Main_Load()
+        Dim chart As New Form_Line_chart
+        chart.Main_Load()
+        Dim book As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        Assert.Equal("2", meals.FpSpread2.ActiveSheet.Cells(2, 3).Text)
+        Assert.Equal("2", chart.FpSpread2.ActiveSheet.Cells(2, 3).Text)
+        Assert.Equal("2", book.FpSpread2.ActiveSheet.Cells(2, 3).Text)
+        Assert.Equal("2", book.FpSpread1.ActiveSheet.Cells(6, 2).Text)
+        Assert.Equal(Drawing.Color.Black, book.FpSpread1.ActiveSheet.Cells(1, 2).ForeColor)
+        chart.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub A_memo_is_saved_and_shown_by_the_logbook_and_the_memo_window()
         Member("1")
         ' The file that a click on the memo cell of the 21:30 reading (200 mg/dL) names.

@@ -63,11 +63,26 @@ Public Class MeterTests
     End Sub
 
     <Fact>
-    Public Sub A_meter_without_a_member_opens_the_registration()
-        Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P000000", "2026-12-14 08:05,120,1")
-        RunUntil(Function() pvi_cnt_Step = 2)
-        Assert.True(LinkDr20.My.MyProject.Forms.Form_infor.Visible)
-        LinkDr20.My.MyProject.Forms.Form_infor.Close()
+    Public Sub A_513_download_saves_result_event_and_time()
+        Plug("Model=513", "USB=Vid_0483&Pid_5750", "DeviceID=P120001", "2026-12-14 08:05,120,1", "2026-12-13 21:30,95,2")
+        Download()
+        Assert.Equal("2026-12-14,120,1,8:05,A|2026-12-13,95,2,21:30,A|", Saved("P120001"))
+    End Sub
+
+    <Fact>
+    Public Sub Cancel_declines_the_meter_until_it_is_plugged_in_anew()
+        Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P120001", "2026-12-14 08:05,120,1")
+        For k As Integer = 1 To 2
+            RunUntil(Function() pvi_cnt_Step = 2)
+            Assert.Equal(2, pvi_cnt_Step)
+            For Each form As Form In Application.OpenForms
+                If TypeOf form Is frm_Name Then CType(form, frm_Name).Btn_Cancel.PerformClick() : Exit For
+            Next
+            Assert.Contains("Clock=", File.ReadAllText(meter))
+            RunUntil(Function() pvi_cnt_Step <> 0)
+            Assert.Equal(0, pvi_cnt_Step)
+            Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P120001", "2026-12-15 07:55,101,3", "2026-12-14 08:05,120,1")
+        Next
     End Sub
 
     <Fact>

@@ -30,12 +30,16 @@ Public Class MeterTests
         Next
     End Sub
 
+    ' OK or Cancel on the member's name dialog that the meter opened.
+    Private Sub Answer_Name(ByVal ok As Boolean)
+        Dim dialog As frm_Name = Application.OpenForms.OfType(Of frm_Name)().First()
+        If ok Then dialog.Btn_OK.PerformClick() Else dialog.Btn_Cancel.PerformClick()
+    End Sub
+
     ' Download as the user does: the meter is found, OK on the member's name, the report opens.
     Private Sub Download()
         RunUntil(Function() pvi_cnt_Step = 2)
-        For Each form As Form In Application.OpenForms
-            If TypeOf form Is frm_Name Then CType(form, frm_Name).Btn_OK.PerformClick() : Exit For
-        Next
+        Answer_Name(True)
         RunUntil(Function() pvi_cnt_Step = 6)
         RunUntil(Function() pvi_cnt_Step = 0)
     End Sub
@@ -75,9 +79,7 @@ Public Class MeterTests
         For k As Integer = 1 To 2
             RunUntil(Function() pvi_cnt_Step = 2)
             Assert.Equal(2, pvi_cnt_Step)
-            For Each form As Form In Application.OpenForms
-                If TypeOf form Is frm_Name Then CType(form, frm_Name).Btn_Cancel.PerformClick() : Exit For
-            Next
+            Answer_Name(False)
             Assert.Contains("Clock=", File.ReadAllText(meter))
             RunUntil(Function() pvi_cnt_Step <> 0)
             Assert.Equal(0, pvi_cnt_Step)
@@ -89,9 +91,7 @@ Public Class MeterTests
     Public Sub A_meter_without_readings_gets_its_clock_and_ends_the_session()
         Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P120001")
         RunUntil(Function() pvi_cnt_Step = 2)
-        For Each form As Form In Application.OpenForms
-            If TypeOf form Is frm_Name Then CType(form, frm_Name).Btn_OK.PerformClick() : Exit For
-        Next
+        Answer_Name(True)
         RunUntil(Function() pvi_cnt_Step <> 4)
         Assert.Contains("Clock=" & Format(Now, "yyyy-MM-dd"), File.ReadAllText(meter))
         RunUntil(Function() False)

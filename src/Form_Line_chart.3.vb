@@ -15,8 +15,11 @@ Partial Public Class Form_Line_chart
         Dim Histogram_1 As New Steema.TeeChart.Functions.HistogramFunction
 
 
-        ' Removes the charts from an earlier call, so a repeated call replaces them rather than
-        ' stacking new ones.
+        ' Disposes and removes the charts from an earlier call, so a repeated call replaces them
+        ' rather than stacking new ones.
+        For Each old_Chart As Control In Panel9.Controls.Cast(Of Control)().ToArray()
+            old_Chart.Dispose()
+        Next
         Panel9.Controls.Clear()
 
         ' WinForms lays out docked controls from the last added back to the first. The
@@ -165,7 +168,8 @@ Partial Public Class Form_Line_chart
                 Else
                     ' Only pbs_Datas(19) values 4000, 513 and 3000 add points, and any other value
                     ' leaves the series empty. Each group drops a different column 2 code: 3 here,
-                    ' 5 below.
+                    ' 5 below. A code that is not a number is dropped by all.
+                    If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then GoTo M_Next
                     If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then    ' 513 추가
 
                         If pbs_gluc_T_data(k, 2) = 3 Then       ' 3 식후 2시간
@@ -231,6 +235,7 @@ M_Next:
                     ' column 3, with seconds set to 0. A time of 07:45:30 plots at 07:45:00 on the
                     ' column 0 date.
                     xx = New DateTime(CInt(strYear), CDate(pbs_gluc_T_data(k, 0)).Month, CDate(pbs_gluc_T_data(k, 0)).Day, CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "HH")), CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "mm")), 0)
+                    If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then GoTo M_Next2
 
                     If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then    ' 513 추가
                         If pbs_gluc_T_data(k, 2) = 3 Then       ' 3 식후 2시간
@@ -443,6 +448,9 @@ M_Next2:
         Dim MyChart As New Steema.TeeChart.TChart
         Dim Series1 As New Steema.TeeChart.Styles.Line
 
+        For Each old_Chart As Control In Panel9.Controls.Cast(Of Control)().ToArray()
+            old_Chart.Dispose()
+        Next
         Panel9.Controls.Clear()
         Panel9.Controls.Add(MyChart)
 
@@ -493,6 +501,7 @@ M_Next2:
                 If pbs_gluc_T_data(k, 0) = "" Then Exit For
                 If pvdate_show_date(0) > CDate(pbs_gluc_T_data(k, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(k, 0)) Then Continue For
                 ' The same readings as show_Chart3: 4000 and 513 leave out event 3, 3000 event 5.
+                If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then Continue For
                 If (CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513) And pbs_gluc_T_data(k, 2) = 3 Then Continue For
                 If CInt(pbs_Datas(19)) = 3000 And pbs_gluc_T_data(k, 2) = 5 Then Continue For
                 If CInt(pbs_Datas(19)) <> 4000 And CInt(pbs_Datas(19)) <> 513 And CInt(pbs_Datas(19)) <> 3000 Then Continue For
@@ -545,7 +554,12 @@ M_Next2:
                 .Transparency = 90
 
                 If pbs_Datas(4) = 0 Then
-                    .Start = pbs_Datas(16)
+                    ' The bottom is the smaller of pbs_Datas(12) and pbs_Datas(14), as in mmol/L.
+                    If CInt(pbs_Datas(12)) < CInt(pbs_Datas(14)) Then
+                        .Start = pbs_Datas(12)
+                    Else
+                        .Start = pbs_Datas(14)
+                    End If
                     ' CInt makes this a numeric comparison. The band's top is the larger of
                     ' pbs_Datas(13) and pbs_Datas(15), so 140 and 180 give 180 mg/dL, or 10.00
                     ' mmol/L.
@@ -639,6 +653,9 @@ M_Next2:
         Dim Series1 As New Steema.TeeChart.Styles.Histogram
         Dim vs_Names() As String
 
+        For Each old_Chart As Control In Panel9.Controls.Cast(Of Control)().ToArray()
+            old_Chart.Dispose()
+        Next
         Panel9.Controls.Clear()
         Panel9.Controls.Add(MyChart)
 

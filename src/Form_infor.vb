@@ -7,7 +7,8 @@ Public Class Form_infor
             If pbb_Member_page_flag = True Then
                 pbb_Member_page_flag = False
                 pvi_cnt_Step = 0
-            Else
+            ElseIf pvi_cnt_Step <> 0 Then
+                ' A registration that failed (New_Member_Show) has set step 0 and stays there.
                 pvi_cnt_Step = 4
             End If
         Else
@@ -17,7 +18,11 @@ Public Class Form_infor
     End Sub
 
     Private Sub Form_infor_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' The lists are filled anew, so the choices made in Load are put back.
+        Dim gender As Integer = Cmb_Gender.SelectedIndex, interval As Integer = Cmb_Date_Inter.SelectedIndex
         Cnv_Eng_Korea()
+        Cmb_Gender.SelectedIndex = gender
+        Cmb_Date_Inter.SelectedIndex = interval
     End Sub
 
     Private Sub Label1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage2.MouseEnter, TabPage3.MouseEnter, TabPage4.MouseEnter, TabPage5.MouseEnter, Btn_Accept.MouseEnter, Btn_cancel.MouseEnter
@@ -455,7 +460,8 @@ Public Class Form_infor
 
     Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Click, TabPage3.Click, TabPage4.Click, TabPage5.Click, Btn_Accept.Click, Btn_cancel.Click
         Me.Cmb_Gender.Focus()
-        If Me.Accept_btn = False Then
+        ' Only Save checks the name; Cancel and the tabs go on whatever it holds.
+        If sender IsNot Btn_Accept OrElse Me.Accept_btn = False Then
             If pbb_Member_page_flag = True Then
                 Call infor_temp_data()
                 Call Form_infor_TGR.chg_mg_new()
@@ -522,7 +528,8 @@ Public Class Form_infor
                 My.Computer.FileSystem.WriteAllText(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", "", True, System.Text.Encoding.UTF8)
 
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+                pvi_cnt_Step = 0
             End Try
         End If
     End Sub

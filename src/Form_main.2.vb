@@ -166,12 +166,8 @@ Partial Public Class Form_main
                             ' The TextBox is used only to split the combined text into lines. A
                             ' 5001st line means the 5,000 limit is exceeded.
                             If tempDB_data.Lines.Length >= 5001 Then
-                                Dim remove_line As Integer
-                                ' Lines(5000) is the 5001st line. The cut falls 2 characters
-                                ' before it to drop its CRLF. For example, if that line starts at
-                                ' offset 120000, the first 119998 characters are kept.
-                                remove_line = (pvs_incom_data & temp_last5000_data).LastIndexOf(tempDB_data.Lines(5000))
-                                pvs_incom_data = (pvs_incom_data & temp_last5000_data).Substring(0, remove_line - 2)
+                                ' The first 5000 lines are kept, without the CRLF after the last.
+                                pvs_incom_data = String.Join(vbCrLf, tempDB_data.Lines, 0, 5000)
                             Else
                                 pvs_incom_data = pvs_incom_data & temp_last5000_data
 
@@ -535,7 +531,7 @@ Partial Public Class Form_main
                             pvs_Line_cells(csv_row, csv_column) = currentField
                             csv_column += 1
                         Next
-                        If pvs_Line_cells(csv_row, 3).Equals(pbs_Devcie_ID) Then
+                        If csv_column >= 4 AndAlso pvs_Line_cells(csv_row, 3).Equals(pbs_Devcie_ID) Then
                             pvi_User_DB_Row = csv_row
                             Return False
                         Else

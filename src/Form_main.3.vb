@@ -78,7 +78,7 @@ Partial Public Class Form_main
                     ' the check below treats as no reply.
                     ReDim a_read(.BytesToRead - 1)
 
-                    .Read(a_read, 0, .BytesToRead)
+                    .Read(a_read, 0, a_read.Length)
 
                 End With
 
@@ -356,8 +356,8 @@ Partial Public Class Form_main
 
                         ' szOutputReportBuffer(2) is the reply's length field, and length + 5
                         ' bytes from index 1 are copied: a length of 3 copies indexes 1-8. A
-                        ' length above 60 reads past the 66-byte buffer; the exception is
-                        ' swallowed and the function returns False.
+                        ' length above 60 reads past the 66-byte buffer, and the exception makes
+                        ' the function return True.
                         ReDim outputBuff(szOutputReportBuffer(2) + 4)
 
                     Catch ex As Exception
@@ -402,11 +402,11 @@ Partial Public Class Form_main
                 End If
 
             Catch ex As Exception
-
+                set_Gluco_Device_ID = True
             End Try
 
-            ' This is reached after any exception or a reply that is not &H80, so those cases
-            ' return False.
+            ' This is reached after any exception, which returns True, or a reply that is not
+            ' &H80, which returns False.
             Exit Do
 
         Loop

@@ -13,9 +13,10 @@ Partial Public Class Form_manual
 
 		' Reads the readings file named by pbs_Datas(3) under the data folder. Rows are split on
 		' LF and cells on commas, the file is decoded as UTF-8, and no header row is read from it.
-		' The columns are date, glucose value, event code, time and input flag, in that order.
-		sheet.LoadTextFile(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
+		' The columns are date, glucose value, event code, time and input flag, in that order. A
+		' file that cannot be read goes to the Catch below.
 		Try
+			sheet.LoadTextFile(pbs_StartPath & "\Data\" & pbs_Datas(3) & ".dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
 			' An empty first cell is treated as "no data". The dialog then stays open: headers and
 			' the combo are still set up, and the rows are cleared further down.
 			If sheet.Cells(0, 0).Text = "" Then

@@ -8,10 +8,11 @@ Partial Public Class Form_manual
 #Region "ACCEPT"
 	''' <summary>
 	''' Turns the active sheet into its saved form, writes it to the data file, then turns columns 2
-	''' and 4 back into labels in the current language. Column 0 holds the date, column 1 the value
-	''' that may be multiplied, column 2 the meal or event label and column 4 the automatic or
-	''' manual mark. All work is done in place, row by row. Nothing here catches errors, so a
-	''' failing conversion leaves the sheet partly converted and unsaved.
+	''' and 4 back into labels in the current language and column 1 into the member's unit. Column
+	''' 0 holds the date, column 1 the value that may be multiplied, column 2 the meal or event
+	''' label and column 4 the automatic or manual mark. All work is done in place, row by row.
+	''' Nothing here catches errors, so a failing conversion leaves the sheet partly converted and
+	''' unsaved.
 	''' </summary>
 	Private Sub Accept_Action()
 		Dim malSheetrow As Integer
@@ -19,8 +20,8 @@ Partial Public Class Form_manual
 			
 			For malSheetrow = 0 To .RowCount - 1
                 ' When pbs_Datas(4) is 1 the value is multiplied by 18 and kept to two decimal
-                ' places, so 5.5 becomes 99.00. The cell itself is overwritten and is not divided
-                ' back after the save, so the grid keeps showing the multiplied value.
+                ' places, so 5.5 becomes 99.00. The cell itself is overwritten and is divided back
+                ' after the save, so the grid shows mmol/L again.
                 If pbs_Datas(4) = 1 Then
                     ' CDbl reads the text with the current culture and throws on empty or
                     ' non-numeric text. Rows handled before a failing row stay changed in the
@@ -345,6 +346,10 @@ Partial Public Class Form_manual
 			' This pass runs only after the save. What the user sees goes back to translated
 			' labels, while the file keeps the codes and letters.
 			For malSheetrow = 0 To .RowCount - 1
+                If pbs_Datas(4) = 1 Then
+                    .Cells(malSheetrow, 1).Text = Format(CDbl(.Cells(malSheetrow, 1).Text) / 18, "0.00")
+                End If
+
 				' Any text without a capital "A" is shown as manual. That covers "M", an empty
 				' cell and any text the mapping above left as it was. Any text that contains a
 				' capital "A" is shown as automatic.
@@ -394,9 +399,8 @@ Partial Public Class Form_manual
                     End If
                 End If
 
-                ' Labels are written back only for 4000 and 3000. Under 513, or any other value of
-                ' pbs_Datas(19), column 2 keeps the text that went into the file, so 513 rows go
-                ' on showing their numeric codes after accept.
+                ' Labels are written back for 4000, 3000 and 513. Under any other value of
+                ' pbs_Datas(19), column 2 keeps the text that went into the file.
                 If CInt(pbs_Datas(19)) = 4000 Then
                     If pbs_Language = "Korean" Then
                         ' Cell text is compared with the strings "0" to "3", so only the exact
@@ -710,6 +714,19 @@ Partial Public Class Form_manual
                                 .Cells(malSheetrow, 2).Text = "Not Chosen"
                         End Select
                     End If
+                ElseIf CInt(pbs_Datas(19)) = 513 Then
+                    ' The event list holds the 513 labels as Show_Data shows them: not chosen,
+                    ' pre-meal (code 2), post-meal (code 1). Code 3 is "C/S" in every language.
+                    Select Case .Cells(malSheetrow, 2).Text
+                        Case CStr(1)
+                            .Cells(malSheetrow, 2).Text = ComboBox1.Items(2)
+                        Case CStr(2)
+                            .Cells(malSheetrow, 2).Text = ComboBox1.Items(1)
+                        Case CStr(3)
+                            .Cells(malSheetrow, 2).Text = "C/S"
+                        Case Else
+                            .Cells(malSheetrow, 2).Text = ComboBox1.Items(0)
+                    End Select
                 End If
 			Next 
 			

@@ -92,7 +92,7 @@ Partial Public Class Form_report_Logbooks
                     Continue For
                 End If
             Else
-                If CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 5 Then
+                If Not IsNumeric(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) OrElse CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 5 Then
                     Continue For
                 End If
             End If
@@ -277,6 +277,7 @@ w:
                 If In_Insert_Memo.ShowDialog = Windows.Forms.DialogResult.OK Then
                     pvs_read_read_spa.Cells(e.Row, 5).Value = pbs_spread_M_Str
                 End If
+                In_Insert_Memo.Dispose()
 
                 pvs_read_read_spa.Cells(e.Row, 5).BackColor = Color.White
                 pvs_read_read_spa = Nothing

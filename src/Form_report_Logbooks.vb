@@ -87,9 +87,9 @@ Partial Public Class Form_report_Logbooks
             sheet.ColumnHeader.Cells(0, 5).Text = "Memorando"
         ElseIf pbs_Language = "Polish" Then
             sheet.ColumnHeader.Cells(0, 0).Text = "danych"
-            sheet.ColumnHeader.Cells(0, 1).Text = "wartość"
-            sheet.ColumnHeader.Cells(0, 2).Text = "wydarzenie"
-            sheet.ColumnHeader.Cells(0, 3).Text = "Czas"
+            sheet.ColumnHeader.Cells(0, 1).Text = "Czas"
+            sheet.ColumnHeader.Cells(0, 2).Text = "wartość"
+            sheet.ColumnHeader.Cells(0, 3).Text = "wydarzenie"
             sheet.ColumnHeader.Cells(0, 4).Text = "Dane wejściowe"
             sheet.ColumnHeader.Cells(0, 5).Text = "notatka"
         ElseIf pbs_Language = "Italian" Then
@@ -101,10 +101,11 @@ Partial Public Class Form_report_Logbooks
             sheet.ColumnHeader.Cells(0, 5).Text = "Promemoria"
         ElseIf pbs_Language = "Malaysian" Then
             sheet.ColumnHeader.Cells(0, 0).Text = "Tarikh"
-            sheet.ColumnHeader.Cells(0, 1).Text = "Nilai"
-            sheet.ColumnHeader.Cells(0, 2).Text = "Acara"
-            sheet.ColumnHeader.Cells(0, 3).Text = "Masa"
+            sheet.ColumnHeader.Cells(0, 1).Text = "Masa"
+            sheet.ColumnHeader.Cells(0, 2).Text = "Nilai"
+            sheet.ColumnHeader.Cells(0, 3).Text = "Acara"
             sheet.ColumnHeader.Cells(0, 4).Text = "Input"
+            sheet.ColumnHeader.Cells(0, 5).Text = "Memo"
         Else
             sheet.ColumnHeader.Cells(0, 0).Text = "Date"
             sheet.ColumnHeader.Cells(0, 1).Text = "Time"
@@ -144,6 +145,8 @@ Partial Public Class Form_report_Logbooks
                 ' GoTo Enterin acts as Continue For. The label has to stay directly before Next.
                 GoTo Enterin
             End If
+            ' A reading whose event is not a number is left out, as the statistics leave it out.
+            If Not IsNumeric(pbs_gluc_T_data(vi_i, 2)) Then GoTo Enterin
 
             ' pbs_Datas(19) picks the event code table. Codes 4000 and 513 share a layout, and
             ' 3000 has its own. For any other value no row is added at all, so the table holds
@@ -153,8 +156,7 @@ Partial Public Class Form_report_Logbooks
                     If pbs_Language = "Korean" Then
                         vs_temp = pbs_gluc_T_data(vi_i, 2)
                         ' vs_temp is a String compared against numeric Case values, so VB converts
-                        ' it for the comparison. A non-numeric code would raise a conversion
-                        ' error.
+                        ' it for the comparison; codes that are not numbers were left out above.
                         Select Case vs_temp
                             Case 0
                                 pvs_meal_event = "보통"

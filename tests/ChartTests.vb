@@ -34,6 +34,9 @@ Public Class ChartTests
         ' Event 3 is left out for model 4000: 5 readings on 4 days, 100 and 130 in 80..180, 60 low.
         Assert.Equal("158,20;300,40;60,2;4,3;5,1;", Stats(f))
         Assert.Equal(5, Press(f, f.Button6).Count)
+        ' The target band spans the target range, 80~180, as it does in mmol/L.
+        Dim band = CType(GetType(Chart).GetField("Tools", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(CType(f.Panel9.Controls(0), TChart).Chart), System.Collections.IList).OfType(Of Tools.ColorBand)().First()
+        Assert.Equal({80.0, 180.0}, {band.Start, band.End})
         Dim bars = Press(f, f.Button5)
         Assert.Equal({1.0, 2.0, 2.0}, {bars.YValues(0), bars.YValues(1), bars.YValues(2)})
         Assert.Equal(5, Press(f, f.Button4).Count)
@@ -61,8 +64,11 @@ Public Class ChartTests
 
     <Fact>
     Public Sub Statistics_drop_event_5_for_model_3000_count_bounds_inclusive_and_show_mmol()
-        Dim f = Open("3000", "1", "2026-12-14,180,3,8:00,A", "2026-12-14,70,0,9:00,A", "2026-12-13,80,1,8:00,A", "2026-12-13,500,5,9:00,A")
+        ' A reading whose event is not a number is left out too.
+        Dim f = Open("3000", "1", "2026-12-14,180,3,8:00,A", "2026-12-14,70,0,9:00,A", "2026-12-13,80,1,8:00,A", "2026-12-13,500,5,9:00,A", "2026-12-13,95,,10:00,M")
         Assert.Equal("6.11,39;10.00,67;3.89,2;2,1;3,1;", Stats(f))
+        Assert.Equal(3, Press(f, f.Button6).Count)
+        Assert.Equal(3, Press(f, f.Button4).Count)
         Assert.Equal("4.44~7.22", f.FpSpread2.ActiveSheet.Cells(1, 5).Text)
         f.Dispose()
     End Sub

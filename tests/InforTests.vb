@@ -133,7 +133,24 @@ Public Class InforTests
         Assert.Equal("", File.ReadAllText(pbs_StartPath & "\Data\User_DB.dba"))
         Assert.Single(Directory.GetFiles(pbs_StartPath & "\Data"))
         Assert.True(f.Visible)
+        ' A tab and Cancel go on with a name that Save would refuse, and keep it.
+        f.Tbx_Name.Text = "Kim, Min"
+        Press(f, f.TabPage2)
+        Assert.True(Forms.Form_infor_PW.Visible)
+        Assert.Equal("Kim, Min", f.Tbx_Name.Text)
         Press(f, f.Btn_cancel)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub A_member_list_that_cannot_be_written_ends_the_registration_without_a_download()
+        Dim f As Form_infor = Open(False)
+        pvi_cnt_Step = 2
+        f.Tbx_Name.Text = "Park"
+        File.Delete(pbs_StartPath & "\Data\User_DB.dba")
+        Directory.CreateDirectory(pbs_StartPath & "\Data\User_DB.dba")
+        AnsweringMessages(Sub() Press(f, f.Btn_Accept))
+        Assert.Equal(0, pvi_cnt_Step)
     End Sub
 
     <Fact>

@@ -52,6 +52,24 @@ Public Class LogbookTests
         Dim empty As FarPoint.Win.Spread.SheetView = Logbook(#1/1/2025#, #1/2/2025#).FpSpread1.ActiveSheet
         Assert.Equal(5, empty.RowCount)
         Assert.Equal("0", empty.Cells(4, 2).Text)
+
+        ' Headers in the order of the columns: date, time, result, event, input, memo.
+        For Each header In {"Polish:danych|Czas|wartość|wydarzenie|Dane wejściowe|notatka", "Malaysian:Tarikh|Masa|Nilai|Acara|Input|Memo"}
+            pbs_Language = header.Split(":"c)(0)
+            Dim h = Logbook(#12/12/2026#, #12/14/2026#).FpSpread1.ActiveSheet.ColumnHeader
+            Assert.Equal(header, pbs_Language & ":" & String.Join("|", Enumerable.Range(0, 6).Select(Function(c) h.Cells(0, c).Text)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub A_reading_whose_event_is_not_a_number_is_left_out()
+        Member("0")
+        pbs_Datas(19) = "3000"
+        WriteReadings("D1", "2026-12-14,150,1,8:05,A", "2026-12-13,95,,10:00,M", "2026-12-12,50,0,7:00,M")
+        show_Glucose_Data(pbs_StartPath & "\Data\D1.dba")
+        Dim f As Form_report_Logbooks = Logbook(#12/12/2026#, #12/14/2026#)
+        Assert.Equal(7, f.FpSpread1.ActiveSheet.RowCount)
+        Assert.Equal("2", f.FpSpread2.ActiveSheet.Cells(4, 1).Text)
     End Sub
 
     <Fact>

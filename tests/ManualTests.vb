@@ -50,16 +50,19 @@ Public Class ManualTests
 
     <Fact>
     Public Sub Empty_file_opens_an_empty_list_that_takes_a_reading()
-        ' Show_Data says "No data" in a message box; this timer answers it.
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(w) Not TypeOf w Is Form_manual).ToList().ForEach(Sub(w) w.Close())
-        t.Start()
-        Dim f = Open("0", "4000", "English", "")
-        t.Stop()
+        ' Show_Data says "No data" in a message box.
+        Dim f As Form_manual = Nothing
+        AnsweringMessages(Sub() f = Open("0", "4000", "English", ""))
         Assert.True(f.Visible)
         Assert.Equal(0, f.FpSpread1.ActiveSheet.RowCount)
         f.NumericUpDown1.Value = 126 : Click(f.Btn_Add) : Click(f.Btn_OK)
         Assert.Matches("^\d+-\d+-\d+,126,0,\d\d:\d\d,M\n$", Saved())
+        ' Without a readings file the window says so and closes as cancelled.
+        File.Delete(pbs_StartPath & "\Data\M1.dba")
+        Using dialog As New Form_manual
+            AnsweringMessages(Sub() dialog.ShowDialog())
+            Assert.Equal(DialogResult.Cancel, dialog.DialogResult)
+        End Using
     End Sub
 
     <Fact>
@@ -72,6 +75,7 @@ Public Class ManualTests
         Assert.Equal("5.56", f.FpSpread1.ActiveSheet.Cells(0, 1).Text)
         Click(f.Btn_OK)
         Assert.StartsWith("2026-12-14,100.08,", Saved())
+        Assert.Equal("5.56", f.FpSpread1.ActiveSheet.Cells(0, 1).Text)
     End Sub
 
     <Fact>
@@ -89,6 +93,8 @@ Public Class ManualTests
                 Click(f.Btn_OK)
                 Dim codes = String.Concat(Saved().Split(vbLf).Where(Function(l) l <> "").Select(Function(l) l.Split(","c)(2)))
                 Assert.True(kept(model) = codes, model & " " & lang & ": " & codes)
+                ' The list shows its labels again after the save.
+                Assert.Equal(shown, Enumerable.Range(0, 7).Select(Function(r) f.FpSpread1.ActiveSheet.Cells(r, 2).Text).ToList())
             Next
         Next
     End Sub

@@ -114,14 +114,7 @@ Public Class MeterTests
     Public Sub A_bad_checksum_stops_the_download_and_keeps_the_file()
         WriteReadings("P120001", "2026-12-01,99,0,9:00,A")
         Plug("Model=3000", "USB=Vid_04d8&Pid_003f", "DeviceID=P120001", "BadRecord=1", "2026-12-14 08:05,120,1", "2026-12-13 21:30,95,5")
-        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
-        AddHandler closer.Tick, Sub()
-                                    For Each form As Form In Application.OpenForms
-                                        If form.GetType().Name.Contains("MessageBox") Then form.Close() : Exit For
-                                    Next
-                                End Sub
-        Download()
-        closer.Dispose()
+        AnsweringMessages(AddressOf Download)
         Assert.Equal("2026-12-01,99,0,9:00,A|", Saved("P120001"))
     End Sub
 

@@ -21,4 +21,18 @@ Public Module TestData
         File.WriteAllText(pbs_StartPath & "\Data\" & fileId & ".dba", String.Join(vbCrLf, lines) & vbCrLf)
     End Sub
 
+    ''' <summary>
+    ''' Runs the action, closing each message box that it opens.
+    ''' </summary>
+    Public Sub AnsweringMessages(ByVal action As Action)
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each form As Form In Application.OpenForms
+                                        If form.GetType().Name.Contains("MessageBox") Then form.Close() : Exit For
+                                    Next
+                                End Sub
+        action()
+        closer.Dispose()
+    End Sub
+
 End Module

@@ -154,7 +154,7 @@ Partial Public Class Form_Line_chart
                         End If
                     End If
                 End If
-            ElseIf IsNumeric(pbs_gluc_T_data(idx, 2)) AndAlso CInt(pbs_gluc_T_data(idx, 2)) <> 5 Then
+            ElseIf CInt(pbs_gluc_T_data(idx, 2)) <> 5 Then
                 If pvdate_show_date(0) > CDate(pbs_gluc_T_data(idx, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(idx, 0)) Then
                     Continue For
                 End If

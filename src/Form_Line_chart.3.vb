@@ -168,8 +168,7 @@ Partial Public Class Form_Line_chart
                 Else
                     ' Only pbs_Datas(19) values 4000, 513 and 3000 add points, and any other value
                     ' leaves the series empty. Each group drops a different column 2 code: 3 here,
-                    ' 5 below. A code that is not a number is dropped by all.
-                    If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then GoTo M_Next
+                    ' 5 below.
                     If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then    ' 513 추가
 
                         If pbs_gluc_T_data(k, 2) = 3 Then       ' 3 식후 2시간
@@ -235,7 +234,6 @@ M_Next:
                     ' column 3, with seconds set to 0. A time of 07:45:30 plots at 07:45:00 on the
                     ' column 0 date.
                     xx = New DateTime(CInt(strYear), CDate(pbs_gluc_T_data(k, 0)).Month, CDate(pbs_gluc_T_data(k, 0)).Day, CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "HH")), CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "mm")), 0)
-                    If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then GoTo M_Next2
 
                     If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then    ' 513 추가
                         If pbs_gluc_T_data(k, 2) = 3 Then       ' 3 식후 2시간
@@ -501,7 +499,6 @@ M_Next2:
                 If pbs_gluc_T_data(k, 0) = "" Then Exit For
                 If pvdate_show_date(0) > CDate(pbs_gluc_T_data(k, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(k, 0)) Then Continue For
                 ' The same readings as show_Chart3: 4000 and 513 leave out event 3, 3000 event 5.
-                If Not IsNumeric(pbs_gluc_T_data(k, 2)) Then Continue For
                 If (CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513) And pbs_gluc_T_data(k, 2) = 3 Then Continue For
                 If CInt(pbs_Datas(19)) = 3000 And pbs_gluc_T_data(k, 2) = 5 Then Continue For
                 If CInt(pbs_Datas(19)) <> 4000 And CInt(pbs_Datas(19)) <> 513 And CInt(pbs_Datas(19)) <> 3000 Then Continue For

@@ -125,12 +125,11 @@ Partial Public Class Form_meals
 
 #Region "식사별 표"
     ''' <summary>
-    ''' A reading is shown and counted when its date lies in the range and its event is a number
-    ''' other than the one the logbook leaves out: 5 for the 3000 meter, 3 for the others.
+    ''' A reading is shown and counted when its date lies in the range and its event is not the
+    ''' one the logbook leaves out: 5 for the 3000 meter, 3 for the others.
     ''' </summary>
     Private Function Is_Listed(ByVal i As Integer) As Boolean
         If pvdate_show_date(0) > CDate(pbs_gluc_T_data(i, 0)) Or pvdate_show_date(1) < CDate(pbs_gluc_T_data(i, 0)) Then Return False
-        If Not IsNumeric(pbs_gluc_T_data(i, 2)) Then Return False
         If CInt(pbs_Datas(19)) = 3000 Then Return Val(pbs_gluc_T_data(i, 2)) <> 5
         Return Val(pbs_gluc_T_data(i, 2)) <> 3
     End Function

@@ -92,7 +92,7 @@ Partial Public Class Form_report_Logbooks
                     Continue For
                 End If
             Else
-                If Not IsNumeric(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) OrElse CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 5 Then
+                If CInt(pbs_gluc_T_data(pvi_LOOP_cnt, 2)) = 5 Then
                     Continue For
                 End If
             End If

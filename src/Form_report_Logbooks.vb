@@ -145,8 +145,6 @@ Partial Public Class Form_report_Logbooks
                 ' GoTo Enterin acts as Continue For. The label has to stay directly before Next.
                 GoTo Enterin
             End If
-            ' A reading whose event is not a number is left out, as the statistics leave it out.
-            If Not IsNumeric(pbs_gluc_T_data(vi_i, 2)) Then GoTo Enterin
 
             ' pbs_Datas(19) picks the event code table. Codes 4000 and 513 share a layout, and
             ' 3000 has its own. For any other value no row is added at all, so the table holds
@@ -156,7 +154,8 @@ Partial Public Class Form_report_Logbooks
                     If pbs_Language = "Korean" Then
                         vs_temp = pbs_gluc_T_data(vi_i, 2)
                         ' vs_temp is a String compared against numeric Case values, so VB converts
-                        ' it for the comparison; codes that are not numbers were left out above.
+                        ' it for the comparison; show_Glucose_Data left out codes that are not
+                        ' numbers.
                         Select Case vs_temp
                             Case 0
                                 pvs_meal_event = "보통"

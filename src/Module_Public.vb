@@ -80,7 +80,8 @@ Module Module_Public
 
     ''' <summary>
     ''' Loads a member's readings file (date, result, event, time, input a line, newest first) into
-    ''' pbs_gluc_T_data and counts them in pbs_Last_data_cnt.
+    ''' pbs_gluc_T_data and counts them in pbs_Last_data_cnt. A line whose event is not a number is
+    ''' left out, so the screens that read these readings leave it out alike.
     ''' </summary>
     Public Sub show_Glucose_Data(ByVal path As String)
         pbs_Last_data_cnt = 0
@@ -88,6 +89,7 @@ Module Module_Public
         For Each line As String In My.Computer.FileSystem.ReadAllText(path, System.Text.Encoding.UTF8).Split(vbLf)
             Dim cells() As String = line.TrimEnd(vbCr).Split(","c)
             If cells.Length < 4 OrElse pbs_Last_data_cnt > pbs_gluc_T_data.GetUpperBound(0) Then Continue For
+            If Not IsNumeric(cells(2)) Then Continue For
             For i As Integer = 0 To Math.Min(cells.Length, 5) - 1
                 pbs_gluc_T_data(pbs_Last_data_cnt, i) = cells(i)
             Next

@@ -54,8 +54,7 @@ Partial Public Class Form_main
 
 
             ElseIf pvi_cnt_Step = 5 Then
-                Dim Did_download_success As Boolean
-                Dim write_line As Integer
+                Dim rec_index As Integer
 
                 ' Loads the newest saved row (the first row whose fifth field is "A") into
                 ' pvs_Lastdata_Check, so the download can stop when it reaches that record.
@@ -72,17 +71,16 @@ Partial Public Class Form_main
                     Console.WriteLine("step 5 = " & pbs_Total_cnt)
                     ' Record indexes run from 0 to pbs_Total_cnt - 1. The bar stays below its
                     ' maximum until finish_WriteFile fills it.
-                    For write_line = 0 To CInt(pbs_Total_cnt) - 1
+                    For rec_index = 0 To pbs_Total_cnt - 1
                         .Focus()
-                        .LabelProgress2.Text = write_line & "/" & CInt(pbs_Total_cnt)
-                        .ProgressBar1.Value = write_line
+                        .LabelProgress2.Text = rec_index & "/" & pbs_Total_cnt
+                        .ProgressBar1.Value = rec_index
                         .Update()
                         Thread.Sleep(10)
                         ' A True result ends the download as incomplete. The progress window and
                         ' meter session are closed, and step 6 follows without the file being
                         ' written.
-                        Did_download_success = one_Record_Request(write_line)
-                        If (Did_download_success) Then
+                        If one_Record_Request(rec_index) Then
                             pvb_complete_Dw = False
                             Console.WriteLine("exit for")
                             Exit_progres()
@@ -94,26 +92,26 @@ Partial Public Class Form_main
                         If pvs_Last_data = "" Then
                         Else
                             Try
-                                Dim chk_data As String
-                                Dim chk_data_tmp As String
-                                chk_data = ""
+                                Dim chk_date As String
+                                Dim chk_line As String
+                                chk_date = ""
                                 If pvs_Lastdata_Check(0) = "" Then
                                 Else
                                     ' The stored date is rebuilt as yyyy-MM-dd so that the five
                                     ' joined fields can be compared as one string with
                                     ' pvs_Last_data.
-                                    chk_data = Format(CDate(pvs_Lastdata_Check(0)), "yyyy") & "-" & Format(CDate(pvs_Lastdata_Check(0)), "MM") & "-" & Format(CDate(pvs_Lastdata_Check(0)), "dd")
+                                    chk_date = Format(CDate(pvs_Lastdata_Check(0)), "yyyy") & "-" & Format(CDate(pvs_Lastdata_Check(0)), "MM") & "-" & Format(CDate(pvs_Lastdata_Check(0)), "dd")
                                 End If
 
-                                chk_data_tmp = chk_data & "," & pvs_Lastdata_Check(1) & "," & pvs_Lastdata_Check(2) & "," & pvs_Lastdata_Check(3) & "," & pvs_Lastdata_Check(4)
+                                chk_line = chk_date & "," & pvs_Lastdata_Check(1) & "," & pvs_Lastdata_Check(2) & "," & pvs_Lastdata_Check(3) & "," & pvs_Lastdata_Check(4)
                                 Console.WriteLine("last data check: " & pvs_Last_data)
-                                Console.WriteLine("last data check2: " & chk_data_tmp)
+                                Console.WriteLine("last data check2: " & chk_line)
 
-                                If pvs_Last_data.Equals(chk_data_tmp) Then
+                                If pvs_Last_data.Equals(chk_line) Then
                                     ' The record already saved is removed from the incoming text
                                     ' so it is not stored twice. Everything older is left
                                     ' undownloaded.
-                                    pvs_incom_data = pvs_incom_data.Replace(chk_data_tmp & vbCrLf, "")
+                                    pvs_incom_data = pvs_incom_data.Replace(chk_line & vbCrLf, "")
                                     pvb_complete_Dw = True
                                     Exit For
                                 Else
@@ -146,9 +144,6 @@ Partial Public Class Form_main
                         Else
                             temp_last5000_data = ""
                             Dim tempDB_data As New TextBox
-                            Dim check_last5000write_line As String
-
-                            check_last5000write_line = ""
 
                             Try
                                 ' A missing or unreadable file leaves the existing text empty, so
@@ -197,7 +192,7 @@ Partial Public Class Form_main
     End Sub
     Public Function Tm_download() As Boolean
 
-        Dim pvb_is_CancellationPending As Boolean = False
+        Dim pvb_error_flag As Boolean = False
 
 
         Console.WriteLine("Tm_download()")
@@ -205,9 +200,10 @@ Partial Public Class Form_main
         pbb_Member_page_flag = False
         Try
             Try
-                ' The device ID chooses the join mode. Mode 1 is used when the four hex digits
-                ' from index 3 are not all zero; mode 0 is used when they are zero, are not hex,
-                ' or cannot be read.
+                ' For the old meter (checkNewMeter = 0) the device ID chooses the join mode. Mode 1
+                ' is used when the four hex digits from index 3 are not all zero; mode 0 is used
+                ' when they are zero, are not hex, or cannot be read. The new meter always uses
+                ' mode 1.
                 If checkNewMeter = 0 Then
                     If IsNumeric("&h" & pbs_Devcie_ID.Substring(3, 1)) Then
                         Try
@@ -238,9 +234,9 @@ Partial Public Class Form_main
 
             End Try
         Catch ex As Exception
-            pvb_is_CancellationPending = True
+            pvb_error_flag = True
         End Try
-        Return pvb_is_CancellationPending
+        Return pvb_error_flag
 
     End Function
     Private Sub USB_Data_DownLoad2() 'unUse
@@ -275,36 +271,33 @@ Partial Public Class Form_main
         Dim ReadBuffer(65) As Byte
         Dim BytesWritten As UInt32 = 0
         Dim BytesRead As UInt32 = 0
-        Dim intOutput As UInt32 = 0
-        Dim pvs_checksum(10) As Byte
+        Dim cmd_frame(10) As Byte
         Dim pvs_cmd As String
-        Dim pvs_data_flag As Integer
+        Dim pvi_len_byte As Integer
         Dim pvs_data As String
-        Dim pvi_cnt_chk As Integer = 0
-        Dim pvi_confirm_cnt As Integer
+        Dim pvi_retry_cnt As Integer
         Dim i_for As Integer
         Dim j_for As Integer
         Dim k_for As Integer
 
         pvs_cmd = "&h04"
-        pvs_data_flag = 7
+        pvi_len_byte = 7
         pvs_data = ""
 
-        pvi_confirm_cnt = 0
-        ' The command is repeated until a reply does not start with &H80, the checksum fails, or
-        ' three checked replies have arrived.
+        pvi_retry_cnt = 0
+        ' The command is repeated while replies starting with &H80 fail their checksum, at most
+        ' three times. A reply that passes, one not starting with &H80, or no reply ends it.
         Do While 1
             If checkNewMeter = 0 Then
-                pvs_checksum = New Byte(Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data).Length - 1) {}
-                pvs_checksum = Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data)
-                Check_checkSum(pvs_checksum)
+                cmd_frame = Protocol_Data(pvs_cmd, pvi_len_byte, pvs_data)
+                Check_checkSum(cmd_frame)
                 Console.WriteLine("정상")
-                Dim pvi_length As Integer = Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data).Length
+                Dim pvi_length As Integer = Protocol_Data(pvs_cmd, pvi_len_byte, pvs_data).Length
 
                 ' Each protocol byte is sent alone in byte 1 of its own 65-byte report. The 1 ms
                 ' pause falls at the midpoint of the sequence.
                 For i_for = 0 To pvi_length - 1
-                    WriteBuffer(1) = pvs_checksum(i_for)
+                    WriteBuffer(1) = cmd_frame(i_for)
                     WriteFile(WriteHandleToUSBDevice, WriteBuffer, 65, BytesWritten, IntPtr.Zero)
                     If i_for = CInt(pvi_length / 2) Then
                         Thread.Sleep(1)
@@ -355,15 +348,15 @@ Partial Public Class Form_main
             Console.WriteLine()
             If ReadBuffer(1) = &H80 Then
                 If Check_checkSum(tmp_buff) Then
-                    pvi_confirm_cnt += 1
+                    pvi_retry_cnt += 1
                 Else
-                    ' A checksum mismatch ends the clock command with False.
+                    ' A reply with a correct checksum ends the clock command with False.
                     Return False
                 End If
             Else
                 Exit Do
             End If
-            If pvi_confirm_cnt >= 3 Then
+            If pvi_retry_cnt >= 3 Then
                 Exit Do
             End If
         Loop
@@ -374,28 +367,25 @@ Partial Public Class Form_main
         Dim ReadBuffer(65) As Byte
         Dim BytesWritten As UInt32 = 0
         Dim BytesRead As UInt32 = 0
-        Dim intOutput As UInt32 = 0
-        Dim pvs_checksum(10) As Byte
+        Dim cmd_frame(10) As Byte
         Dim pvs_cmd As String
-        Dim pvs_data_flag As Integer
+        Dim pvi_len_byte As Integer
         Dim pvs_data As String
-        Dim pvi_cnt_chk As Integer = 0
-        Dim pvi_confirm_cnt As Integer
+        Dim pvi_retry_cnt As Integer
         Dim ii As Integer
         Dim jj As Integer
         Dim kk As Integer
 
         pvs_cmd = "&h0B"
-        pvs_data_flag = &H1
+        pvi_len_byte = &H1
         pvs_data = ""
-        pvi_confirm_cnt = 0
+        pvi_retry_cnt = 0
         Do While 1
             If checkNewMeter = 0 Then
-                pvs_checksum = New Byte(Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data).Length - 1) {}
-                pvs_checksum = Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data)
+                cmd_frame = Protocol_Data(pvs_cmd, pvi_len_byte, pvs_data)
 
-                For ii = 0 To Protocol_Data(pvs_cmd, pvs_data_flag, pvs_data).Length - 1
-                    WriteBuffer(1) = pvs_checksum(ii)
+                For ii = 0 To Protocol_Data(pvs_cmd, pvi_len_byte, pvs_data).Length - 1
+                    WriteBuffer(1) = cmd_frame(ii)
                     WriteFile(WriteHandleToUSBDevice, WriteBuffer, 65, BytesWritten, IntPtr.Zero)
                 Next
                 Thread.Sleep(2)
@@ -431,11 +421,11 @@ Partial Public Class Form_main
             Next
             Console.WriteLine("")
             If ReadBuffer(1) = &H80 Then
-                ' A valid checksum repeats the close command, up to three times. A mismatch or a
-                ' reply not starting with &H80 ends the loop.
+                ' A reply that fails its checksum repeats the close command, up to three times. A
+                ' reply that passes, one not starting with &H80, or no reply ends the loop.
                 If Check_checkSum(tmp_buff) Then
                     Console.WriteLine("종료 불량")
-                    pvi_confirm_cnt += 1
+                    pvi_retry_cnt += 1
                 Else
                     Console.WriteLine("종료 정상")
                     Exit Do
@@ -443,7 +433,7 @@ Partial Public Class Form_main
             Else
                 Exit Do
             End If
-            If pvi_confirm_cnt >= 3 Then
+            If pvi_retry_cnt >= 3 Then
                 Exit Do
             End If
 

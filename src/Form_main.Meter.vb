@@ -130,7 +130,7 @@ Partial Public Class Form_main
         If pbs_AGM_Model = "3000" Then
             pvi_data_at = 5
         End If
-        For err_ntt As Integer = 0 To 3
+        For attempt As Integer = 0 To 3
             send_Frame(Protocol_Data("&h01", pvi_data_at - 3, i))
             a_read = read_Frame()
             If a_read.Length >= pvi_data_at + 8 AndAlso Not Check_checkSum(a_read) Then

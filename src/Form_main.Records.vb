@@ -6,9 +6,9 @@ Partial Public Class Form_main
     Inherits Form
 
     ''' <summary>
-    ''' Decoded fields, one row per reading index: 0-2 date, 3 and 4 from bytes 2-3, 5 a mapped
-    ''' code, 6-7 hour and minute, 8 user (4000 only). Row n must exist before Hex_bin_data_Div
-    ''' writes it.
+    ''' Decoded fields, one row per reading index: 0-2 date, 3 unused bits and 4 the result from
+    ''' bytes 2-3, 5 the event code, 6-7 hour and minute, 8 user (4000 and 513). Row n must exist
+    ''' before Hex_bin_data_Div writes it.
     ''' </summary>
     Private pvs_Date_cells(,) As String
 
@@ -33,15 +33,15 @@ Partial Public Class Form_main
         Dim a_read(10) As Byte
         Dim b_send(10) As Byte
 
-        Dim nt As Integer
+        Dim frame_at As Integer
 
         Dim data_by() As Byte
 
-        Dim err_ntt As Integer = 0
+        Dim attempt As Integer = 0
 
-        ' At most four requests go out. On the attempt with err_ntt = 3 every outcome either
+        ' At most four requests go out. On the try with attempt = 3 every outcome either
         ' returns or leaves the loop, so 4 and 5 are never reached.
-        For err_ntt = 0 To 5
+        For attempt = 0 To 5
 
             ReDim a_read(10)
             ReDim b_send(10)
@@ -52,7 +52,6 @@ Partial Public Class Form_main
 
                     If pbs_AGM_Model = "3000" Then
 
-                        ReDim b_send(6)
                         b_send = Protocol_Data("&h01", 2, i)
 
                         If .IsOpen Then
@@ -61,7 +60,6 @@ Partial Public Class Form_main
 
                     ElseIf pbs_AGM_Model = "4000" Then
 
-                        ReDim b_send(8)
                         b_send = Protocol_Data("&h01", 3, i)
 
                         If .IsOpen Then
@@ -88,7 +86,7 @@ Partial Public Class Form_main
 
             If a_read.Length = 0 Then
 
-                If err_ntt >= 3 Then
+                If attempt >= 3 Then
                     pvb_Removed_date = True
 
                     Exit_progres()
@@ -107,7 +105,7 @@ Partial Public Class Form_main
                 ' result counts as a failed attempt, as in set_Gluco_Device_ID.
                 Exit For
             Else
-                If err_ntt >= 3 Then
+                If attempt >= 3 Then
                     pvb_Removed_date = True
 
                     Exit_progres()
@@ -142,7 +140,7 @@ Partial Public Class Form_main
 
             End If
 
-        Next err_ntt
+        Next attempt
 
 
         ' The six data bytes start at frame offset 5 for the 3000 model and at offset 6 for every
@@ -152,21 +150,21 @@ Partial Public Class Form_main
 
             ReDim data_by(5)
 
-            For nt = 5 To 10
+            For frame_at = 5 To 10
 
-                data_by(nt - 5) = a_read(nt)
+                data_by(frame_at - 5) = a_read(frame_at)
 
-            Next nt
+            Next frame_at
 
         Else
 
             ReDim data_by(6)
 
-            For nt = 6 To 11
+            For frame_at = 6 To 11
 
-                data_by(nt - 6) = a_read(nt)
+                data_by(frame_at - 6) = a_read(frame_at)
 
-            Next nt
+            Next frame_at
 
         End If
 
@@ -175,9 +173,9 @@ Partial Public Class Form_main
 
         Append_data(i)
 
-        ' i is zero-based, so with pbs_Total_cnt = "120" the download is marked complete when i
+        ' i is zero-based, so with pbs_Total_cnt = 120 the download is marked complete when i
         ' reaches 119.
-        If (CInt(pbs_Total_cnt) - 1) <= i Then
+        If (pbs_Total_cnt - 1) <= i Then
             pvb_complete_Dw = True
         End If
 
@@ -199,8 +197,8 @@ Partial Public Class Form_main
         ' numeric text or CInt throws.
         a_ss(0) = pvs_Date_cells(i, 0) & "-" & Format(CInt(pvs_Date_cells(i, 1)), "00") & "-" & Format(CInt(pvs_Date_cells(i, 2)), "00")
 
-        a_ss(1) = pvs_Date_cells(i, 4) ' Meal
-        a_ss(2) = pvs_Date_cells(i, 5) ' Danwi
+        a_ss(1) = pvs_Date_cells(i, 4) ' Result
+        a_ss(2) = pvs_Date_cells(i, 5) ' Event
 
 
         ' The hour is unpadded and the minute has two digits, so 9 and 5 give "9:05,A".
@@ -280,7 +278,6 @@ Partial Public Class Form_main
 
     Public Function set_Gluco_Device_ID() As Boolean
 
-        Dim a_read(6) As Byte
         Dim j_send() As Byte
 
         Dim dwNumberOfBytesRead As UInt32 'System.UInt32
@@ -290,22 +287,20 @@ Partial Public Class Form_main
         Dim cdLength As Integer
         Dim pro_Length As Integer
 
-        Dim sss As String
+        Dim dev_ID As String
         Dim I As Integer
 
-        Dim err_state As Integer
+        Dim retry_cnt As Integer
 
-        Dim szInputReportBuffer() As Byte 'Array
-        Dim szOutputReportBuffer() As Byte 'Array
-        Dim liNum_Return As UInteger
-        Dim outputBuff() As Byte
+        Dim WriteBuffer() As Byte 'Array
+        Dim ReadBuffer() As Byte 'Array
+        Dim reply() As Byte
 
-        ReDim szInputReportBuffer(65)
-        ReDim szOutputReportBuffer(65)
+        ReDim WriteBuffer(65)
+        ReDim ReadBuffer(65)
 
         dwNumberOfBytesWritten = 0
         dwNumberOfBytesRead = 0
-        liNum_Return = 0
 
 
         ReDim j_send(10)
@@ -313,7 +308,7 @@ Partial Public Class Form_main
         proType = "&h08"
 
         cdLength = 8
-        sss = pbs_Devcie_ID
+        dev_ID = pbs_Devcie_ID
 
 
         Do
@@ -323,18 +318,16 @@ Partial Public Class Form_main
                 ' When checkNewMeter is not 0, nothing is sent and the loop only reads a reply.
                 If checkNewMeter = 0 Then
 
-                    ReDim j_send(Protocol_Data(proType, cdLength, sss).Length - 1)
+                    j_send = Protocol_Data(proType, cdLength, dev_ID)
 
-                    j_send = Protocol_Data(proType, cdLength, sss)
-
-                    pro_Length = Protocol_Data(proType, cdLength, sss).Length
+                    pro_Length = Protocol_Data(proType, cdLength, dev_ID).Length
 
                     ' Each protocol byte goes out in its own 65-byte report at index 1; index 0 is
                     ' never written and stays 0.
                     For I = 0 To (pro_Length - 1)
-                        szInputReportBuffer(1) = j_send(I)
+                        WriteBuffer(1) = j_send(I)
 
-                        WriteFile(WriteHandleToUSBDevice, szInputReportBuffer, 65, dwNumberOfBytesWritten, IntPtr.Zero)
+                        WriteFile(WriteHandleToUSBDevice, WriteBuffer, 65, dwNumberOfBytesWritten, IntPtr.Zero)
 
                         ' There is one 1 ms pause, at the middle byte. CInt rounds half to even,
                         ' so 9 bytes pause after index 4 and 11 bytes after index 6.
@@ -348,39 +341,39 @@ Partial Public Class Form_main
                 End If
 
 
-                If ReadFileManagedBuffer(ReadHandleToUSBDevice, szOutputReportBuffer, 65, dwNumberOfBytesRead, IntPtr.Zero) Then
+                If ReadFileManagedBuffer(ReadHandleToUSBDevice, ReadBuffer, 65, dwNumberOfBytesRead, IntPtr.Zero) Then
 
-                    ReDim outputBuff(10)
+                    ReDim reply(10)
 
                     Try
 
-                        ' szOutputReportBuffer(2) is the reply's length field, and length + 5
+                        ' ReadBuffer(2) is the reply's length field, and length + 5
                         ' bytes from index 1 are copied: a length of 3 copies indexes 1-8. A
                         ' length above 60 reads past the 66-byte buffer, and the exception makes
                         ' the function return True.
-                        ReDim outputBuff(szOutputReportBuffer(2) + 4)
+                        ReDim reply(ReadBuffer(2) + 4)
 
                     Catch ex As Exception
 
                     End Try
 
 
-                    For I = 1 To szOutputReportBuffer(2) + 5
-                        outputBuff(I - 1) = szOutputReportBuffer(I)
+                    For I = 1 To ReadBuffer(2) + 5
+                        reply(I - 1) = ReadBuffer(I)
 
                     Next I
 
                     ' Only a reply whose byte 1 is &H80 is checked. Any other read leaves the loop
                     ' and returns False.
-                    If szOutputReportBuffer(1) = &H80 Then
+                    If ReadBuffer(1) = &H80 Then
 
-                        If Check_checkSum(outputBuff) Then
+                        If Check_checkSum(reply) Then
 
-                            ' A True checksum result resends the ID, and the third such result
-                            ' returns True.
-                            err_state = err_state + 1
+                            ' A reply that fails its checksum (Check_checkSum True) resends the ID,
+                            ' and the third such reply returns True.
+                            retry_cnt = retry_cnt + 1
 
-                            If err_state >= 3 Then
+                            If retry_cnt >= 3 Then
 
                                 set_Gluco_Device_ID = True
 
@@ -405,8 +398,8 @@ Partial Public Class Form_main
                 set_Gluco_Device_ID = True
             End Try
 
-            ' This is reached after any exception, which returns True, or a reply that is not
-            ' &H80, which returns False.
+            ' This is reached after any exception, which returns True, or after no reply or a
+            ' reply that is not &H80, which return False.
             Exit Do
 
         Loop
@@ -425,18 +418,13 @@ Partial Public Class Form_main
     '*******************************************************
     Private Sub show_member_Data()
 
-        Dim ss_DevicePath As String
-
-
         ' Trims the record file before it is loaded below.
         Call cut_5000_data()
-
-        ss_DevicePath = pbs_StartPath + "\Data\" + pbs_Datas(3) + ".dba"
 
         ' ReDim without Preserve clears earlier rows; 5001 rows by 11 columns cover the 5000-line
         ' cap.
         ReDim pbs_gluc_T_data(5000, 10)
-        Call show_Glucose_Data(ss_DevicePath)
+        Call show_Glucose_Data(pbs_StartPath + "\Data\" + pbs_Datas(3) + ".dba")
 
         pbb_Conn_Device_flag = True
         pbb_Member_page_flag = True
@@ -467,8 +455,8 @@ Partial Public Class Form_main
         Else
             Console.WriteLine("check_DeviceID_in_DB() 구회원....................")
             Call get_memPage_Data()
-            Dim frm_Member_new As frm_Name = New frm_Name
-            frm_Member_new.Show()
+            Dim frm_Member_known As frm_Name = New frm_Name
+            frm_Member_known.Show()
 
         End If
 
@@ -550,177 +538,177 @@ Partial Public Class Form_main
 
     Private Sub Hex_bin_data_Div(ByVal b() As Byte, ByVal n As Integer)
 
-        Dim txx2 As Byte
-        Dim txxx2, s1 As String
+        Dim one_byte As Byte
+        Dim bit_str, event_code As String
 
-        txx2 = b(0)
+        one_byte = b(0)
 
         ' Each byte must add exactly eight characters. A one-digit hex value (below &H10) gets
         ' "0000" for its empty high nibble; without that, every later Substring offset shifts.
-        If Hex(txx2).Length <= 1 Then
-            txxx2 = "0000" & Hex_bin_CV(Hex(txx2))
+        If Hex(one_byte).Length <= 1 Then
+            bit_str = "0000" & Hex_bin_CV(Hex(one_byte))
 
         Else
-            txxx2 = Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+            bit_str = Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
         End If
 
 
-        txx2 = b(1)
+        one_byte = b(1)
 
-        If Hex(txx2).Length <= 1 Then
-            txxx2 = txxx2 & "0000" & Hex_bin_CV(Hex(txx2))
+        If Hex(one_byte).Length <= 1 Then
+            bit_str = bit_str & "0000" & Hex_bin_CV(Hex(one_byte))
 
         Else
-            txxx2 = txxx2 & Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+            bit_str = bit_str & Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
         End If
 
         ' Bytes 0 and 1 form a 16-character bit string. Bits 0-6 are the year after 2000, bits
         ' 7-10 the month and bits 11-15 the day, so years run from 2000 to 2127 and the day field
         ' can read 0 to 31.
-        pvs_Date_cells(n, 0) = Bin_Hex_CV(CLng(txxx2.Substring(0, 7))) + 2000
-        pvs_Date_cells(n, 1) = Bin_Hex_CV(CLng(txxx2.Substring(7, 4)))
-        pvs_Date_cells(n, 2) = Bin_Hex_CV(CLng(txxx2.Substring(11, 5)))
+        pvs_Date_cells(n, 0) = Bin_Hex_CV(CLng(bit_str.Substring(0, 7))) + 2000
+        pvs_Date_cells(n, 1) = Bin_Hex_CV(CLng(bit_str.Substring(7, 4)))
+        pvs_Date_cells(n, 2) = Bin_Hex_CV(CLng(bit_str.Substring(11, 5)))
 
         If pbs_AGM_Model = "3000" Then
 
-            txx2 = b(2)
-            If Hex(txx2).Length <= 1 Then
-                txxx2 = "0000" & Hex_bin_CV(Hex(txx2))
+            one_byte = b(2)
+            If Hex(one_byte).Length <= 1 Then
+                bit_str = "0000" & Hex_bin_CV(Hex(one_byte))
 
             Else
-                txxx2 = Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+                bit_str = Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
             End If
 
-            txx2 = b(3)
+            one_byte = b(3)
 
-            If Hex(txx2).Length <= 1 Then
-                txxx2 = txxx2 & "0000" & Hex_bin_CV(Hex(txx2))
+            If Hex(one_byte).Length <= 1 Then
+                bit_str = bit_str & "0000" & Hex_bin_CV(Hex(one_byte))
 
             Else
-                txxx2 = txxx2 & Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+                bit_str = bit_str & Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
             End If
 
 
-            pvs_Date_cells(n, 3) = Bin_Hex_CV(CLng(txxx2.Substring(0, 6)))
-            pvs_Date_cells(n, 4) = Bin_Hex_CV(CLng(txxx2.Substring(6, 10)))
+            pvs_Date_cells(n, 3) = Bin_Hex_CV(CLng(bit_str.Substring(0, 6)))
+            pvs_Date_cells(n, 4) = Bin_Hex_CV(CLng(bit_str.Substring(6, 10)))
 
         ElseIf pbs_AGM_Model = "4000" Or pbs_AGM_Model = "513" Then
 
-            txx2 = b(2)
-            If Hex(txx2).Length <= 1 Then
-                txxx2 = "0000" & Hex_bin_CV(Hex(txx2))
+            one_byte = b(2)
+            If Hex(one_byte).Length <= 1 Then
+                bit_str = "0000" & Hex_bin_CV(Hex(one_byte))
 
             Else
-                txxx2 = Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+                bit_str = Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
             End If
 
-            txx2 = b(3)
+            one_byte = b(3)
 
-            If Hex(txx2).Length <= 1 Then
-                txxx2 = txxx2 & "0000" & Hex_bin_CV(Hex(txx2))
+            If Hex(one_byte).Length <= 1 Then
+                bit_str = bit_str & "0000" & Hex_bin_CV(Hex(one_byte))
 
             Else
-                txxx2 = txxx2 & Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+                bit_str = bit_str & Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
             End If
 
 
-            ' Model 4000 takes 5 bits for column 3 and skips bit 5, where model 3000 takes 6 bits.
-            ' Both take the last 10 bits (0-1023) for column 4.
-            pvs_Date_cells(n, 3) = Bin_Hex_CV(CLng(txxx2.Substring(0, 5)))
-            pvs_Date_cells(n, 4) = Bin_Hex_CV(CLng(txxx2.Substring(6, 10)))
+            ' Models 4000 and 513 take 5 bits for column 3 and skip bit 5, where model 3000 takes 6 bits.
+            ' All three take the last 10 bits (0-1023) for column 4.
+            pvs_Date_cells(n, 3) = Bin_Hex_CV(CLng(bit_str.Substring(0, 5)))
+            pvs_Date_cells(n, 4) = Bin_Hex_CV(CLng(bit_str.Substring(6, 10)))
 
         End If
 
-        txx2 = b(4)
+        one_byte = b(4)
 
-        If Hex(txx2).Length <= 1 Then
-            txxx2 = "0000" & Hex_bin_CV(Hex(txx2))
+        If Hex(one_byte).Length <= 1 Then
+            bit_str = "0000" & Hex_bin_CV(Hex(one_byte))
 
         Else
-            txxx2 = Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+            bit_str = Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
         End If
 
 
-        txx2 = b(5)
+        one_byte = b(5)
 
-        If Hex(txx2).Length <= 1 Then
-            txxx2 = txxx2 & "0000" & Hex_bin_CV(Hex(txx2))
+        If Hex(one_byte).Length <= 1 Then
+            bit_str = bit_str & "0000" & Hex_bin_CV(Hex(one_byte))
 
         Else
-            txxx2 = txxx2 & Hex_bin_CV(Hex(txx2).Substring(0, 1)) & Hex_bin_CV(Hex(txx2).Substring(1, 1))
+            bit_str = bit_str & Hex_bin_CV(Hex(one_byte).Substring(0, 1)) & Hex_bin_CV(Hex(one_byte).Substring(1, 1))
 
         End If
 
 
         ' In bytes 4 and 5, bits 5-9 give the hour (0-31) and bits 10-15 the minute (0-63) for
-        ' both models; bits 0-4 differ by model.
+        ' all three models; bits 0-4 differ by model.
         If pbs_AGM_Model = "3000" Then
 
-            s1 = 0
+            event_code = 0
 
             ' Bits 0-4 are read as a single set flag: 1, 2, 4, 8 and 16 map to 5, 4, 3, 1 and 6.
             ' No flag, or more than one flag, gives 0.
-            Select Case Bin_Hex_CV(CLng(txxx2.Substring(0, 5)))
+            Select Case Bin_Hex_CV(CLng(bit_str.Substring(0, 5)))
 
                 Case 0
-                    s1 = 0
+                    event_code = 0
                 Case 1
-                    s1 = 5
+                    event_code = 5
                 Case 2
-                    s1 = 4
+                    event_code = 4
                 Case 4
-                    s1 = 3
+                    event_code = 3
                 Case 8
-                    s1 = 1
+                    event_code = 1
                 Case 16
-                    s1 = 6
+                    event_code = 6
                 Case Else
-                    s1 = 0
+                    event_code = 0
 
             End Select
 
-            pvs_Date_cells(n, 5) = s1
-            pvs_Date_cells(n, 6) = Bin_Hex_CV(CLng(txxx2.Substring(5, 5)))
-            pvs_Date_cells(n, 7) = Bin_Hex_CV(CLng(txxx2.Substring(10, 6)))
+            pvs_Date_cells(n, 5) = event_code
+            pvs_Date_cells(n, 6) = Bin_Hex_CV(CLng(bit_str.Substring(5, 5)))
+            pvs_Date_cells(n, 7) = Bin_Hex_CV(CLng(bit_str.Substring(10, 6)))
 
         ElseIf pbs_AGM_Model = "4000" Or pbs_AGM_Model = "513" Then
 
 
-            s1 = 0
+            event_code = 0
 
             ' A two-bit field can only be 0 to 3, so Case Else is never reached and the code
             ' passes through unchanged.
-            Select Case Bin_Hex_CV(CLng(txxx2.Substring(0, 2)))
+            Select Case Bin_Hex_CV(CLng(bit_str.Substring(0, 2)))
 
                 Case 0
-                    s1 = 0
+                    event_code = 0
                 Case 1
-                    s1 = 1
+                    event_code = 1
                 Case 2
-                    s1 = 2
+                    event_code = 2
                 Case 3
-                    s1 = 3
+                    event_code = 3
 
                 Case Else
-                    s1 = 0
+                    event_code = 0
 
             End Select
 
-            pvs_Date_cells(n, 5) = s1
-            pvs_Date_cells(n, 6) = Bin_Hex_CV(CLng(txxx2.Substring(5, 5)))
-            pvs_Date_cells(n, 7) = Bin_Hex_CV(CLng(txxx2.Substring(10, 6)))
+            pvs_Date_cells(n, 5) = event_code
+            pvs_Date_cells(n, 6) = Bin_Hex_CV(CLng(bit_str.Substring(5, 5)))
+            pvs_Date_cells(n, 7) = Bin_Hex_CV(CLng(bit_str.Substring(10, 6)))
 
 
             ' Bits 2-4 carry the user number (0-7) that Append_data compares with pbs_UserID. Only
             ' the 4000 and 513 models set column 8.
-            pvs_Date_cells(n, 8) = Bin_Hex_CV(CLng(txxx2.Substring(2, 3)))
+            pvs_Date_cells(n, 8) = Bin_Hex_CV(CLng(bit_str.Substring(2, 3)))
 
 
         End If

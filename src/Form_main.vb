@@ -330,10 +330,10 @@ Partial Public Class Form_main
         ' One handler serves several labels and picks the action by comparing sender. The help and
         ' exit labels have no branch here.
         If sender Is Lab_Report_bt Then
-            Dim log As Form_Find_Member = New Form_Find_Member()
+            Dim find_dlg As Form_Find_Member = New Form_Find_Member()
             ' Form_meals opens only after a member is confirmed with OK. Cancelling the search
             ' opens nothing.
-            If log.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If find_dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Console.WriteLine("xxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxx")
                 Console.WriteLine("xxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxx FormMeal.show")
                 Form_meals.Show()
@@ -476,33 +476,30 @@ Partial Public Class Form_main
     Function set_Device_ID(ByVal str As String) As Boolean
 
 
-        ' Returns False only when a reply starting with &H80 fails its checksum. Every other path
-        ' ends True, including no device, a failed read and an exception.
-        Dim _checkSum_Pc(6) As Byte
+        ' Returns False only when a reply starting with &H80 passes its checksum. Every other path
+        ' ends True, including no device, a failed read, three replies failing the checksum and an
+        ' exception.
         Dim Set_pdwData(65) As Byte
         Dim pdw_Read_Data(65) As Byte
         Dim dwWritten As UInteger = 0
         Dim dwRead As UInteger = 0
-        Dim res As UInteger = 0
         Dim pdwus_data(10) As Byte
-        Dim pdws_temp_data As String = "&h08"
-        Dim pdwus_temp_cmd As Integer = &H8
+        Dim pdws_cmd As String = "&h08"
+        Dim pdwi_len_byte As Integer = &H8
         Dim pdw_Device_ID As String = str
 
         Dim i As Integer
         Dim m As Integer
-        Dim k As Integer = 0
+        Dim retry_cnt As Integer = 0
         m = 0
         Do
             Try
 
-                ReDim pdwus_data(((Protocol_Data(pdws_temp_data, pdwus_temp_cmd, pdw_Device_ID).Length - 1) + 1) - 1)
-
-                pdwus_data = Protocol_Data(pdws_temp_data, pdwus_temp_cmd, pdw_Device_ID)
+                pdwus_data = Protocol_Data(pdws_cmd, pdwi_len_byte, pdw_Device_ID)
 
                 If USB_HID_Connect_Check() = True Then
 
-                    Dim pdw_Len As Integer = Protocol_Data(pdws_temp_data, pdwus_temp_cmd, pdw_Device_ID).Length
+                    Dim pdw_Len As Integer = Protocol_Data(pdws_cmd, pdwi_len_byte, pdw_Device_ID).Length
                     For i = 0 To pdw_Len - 1
 
                         ' Byte 0 of each 65-byte report stays 0 as the report ID. Each write
@@ -519,32 +516,32 @@ Partial Public Class Form_main
                     Next
 
                     If ReadFileManagedBuffer(ReadHandleToUSBDevice, pdw_Read_Data, 65, dwRead, IntPtr.Zero) = True Then
-                        Dim g(10) As Byte
+                        Dim reply(10) As Byte
                         Dim ex As Exception
                         Try
-                            ' Byte 2 of the reply is a length. g gets indexes 0 to length+4, which
-                            ' is length+5 elements, matching reply bytes 1 to length+5. For
+                            ' Byte 2 of the read report is a length. reply gets indexes 0 to length+4,
+                            ' which is length+5 elements, matching report bytes 1 to length+5. For
                             ' example, a length of 3 copies bytes 1 to 8.
-                            ReDim g(pdw_Read_Data(2) + 4)
+                            ReDim reply(pdw_Read_Data(2) + 4)
                         Catch ex
                         End Try
                         For i = 1 To pdw_Read_Data(2) + 5
-                            g((i - 1)) = pdw_Read_Data(i)
+                            reply((i - 1)) = pdw_Read_Data(i)
                         Next
 
-                        ' Any reply whose first data byte is not &H80 counts as success without a
+                        ' Any reply whose first data byte is not &H80 returns True without a
                         ' checksum check.
                         If pdw_Read_Data(1) <> &H80 Then
                             set_Device_ID = True
                             Exit Function
                         End If
 
-                        If Check_checkSum(g) = True Then
+                        If Check_checkSum(reply) = True Then
 
-                            ' A good checksum restarts the loop and sends the whole command again.
-                            ' Only the third good reply returns True.
-                            k = k + 1
-                            If k >= 3 Then
+                            ' A failed checksum restarts the loop and sends the whole command again.
+                            ' The third failed reply returns True.
+                            retry_cnt = retry_cnt + 1
+                            If retry_cnt >= 3 Then
                                 set_Device_ID = True
                                 Exit Function
                             End If

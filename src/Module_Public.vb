@@ -39,7 +39,7 @@ Module Module_Public
     Public pbi_N_cnt As Integer
     ' Step of the meter sequence, 0 to 6.
     Public pvi_cnt_Step As Integer
-    Public pvi_member_cnt As String
+    Public pvs_member_cnt As String
     Public pvi_change_Spread As Integer
     ' The event name of the logbook row being written.
     Public pvs_meal_event As String = ""
@@ -98,8 +98,8 @@ Module Module_Public
     End Sub
 
     ''' <summary>
-    ''' The six period choices of the report screens in the chosen language: the last one, 1, 2
-    ''' weeks, 1, 2, 3 months back from the newest reading, then all readings.
+    ''' The six period choices of the report screens in the chosen language: the last 1 or 2
+    ''' weeks, or 1, 2 or 3 months, back from the newest reading, then all readings.
     ''' </summary>
     Public Function Period_Names() As String()
         If pbs_Language = "Korean" Then

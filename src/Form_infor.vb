@@ -53,10 +53,10 @@ Public Class Form_infor
             .LoadTextFile(pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.ForceCellDelimiter, FarPoint.Win.Spread.Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
         End With
         If Me.FpSpread1.ActiveSheet.Cells(0, 3).Text = "" Then
-            pvi_member_cnt = Hex(1)
+            pvs_member_cnt = Hex(1)
 
         Else
-            pvi_member_cnt = Hex(Me.FpSpread1.ActiveSheet.RowCount + 1)
+            pvs_member_cnt = Hex(Me.FpSpread1.ActiveSheet.RowCount + 1)
         End If
 
         If pbb_Member_page_flag = True Then
@@ -218,8 +218,7 @@ Public Class Form_infor
         Me.Tbx_Name.Text = pbs_Datas(0)
         Me.Cmb_Gender.SelectedIndex = pbs_Datas(1)
 
-        Dim vb_DateTimeBirth As Date = New DateTime(pbs_Datas(2).Substring(0, 4), CDate(pbs_Datas(2)).Month, CDate(pbs_Datas(2)).Day, 12, 14, 0)
-        Me.DTP_Birth.Value = vb_DateTimeBirth
+        Me.DTP_Birth.Value = New DateTime(pbs_Datas(2).Substring(0, 4), CDate(pbs_Datas(2)).Month, CDate(pbs_Datas(2)).Day, 12, 14, 0)
         If pbs_Datas(4) = 0 Then
             Me.RBtn_mg.Checked = True
         ElseIf pbs_Datas(4) = 1 Then
@@ -461,7 +460,7 @@ Public Class Form_infor
     Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Click, TabPage3.Click, TabPage4.Click, TabPage5.Click, Btn_Accept.Click, Btn_cancel.Click
         Me.Cmb_Gender.Focus()
         ' Only Save checks the name; Cancel and the tabs go on whatever it holds.
-        If sender IsNot Btn_Accept OrElse Me.Accept_btn = False Then
+        If sender IsNot Btn_Accept OrElse Me.Chk_Name_Error = False Then
             If pbb_Member_page_flag = True Then
                 Call infor_temp_data()
                 Call Form_infor_TGR.chg_mg_new()
@@ -553,10 +552,9 @@ Public Class Form_infor
         Else
             vs_S_NO = Hex(FpSpread1.ActiveSheet.RowCount + 1)
         End If
-        pvi_member_cnt = vs_S_NO
+        pvs_member_cnt = vs_S_NO
 
-        Dim vs_YYYY, vs_ss As String
-        vs_YYYY = Hex(CInt(Format(DateTime.Now, "yyyy"))).Substring(0, 1)
+        Dim vs_ss As String
         vs_ss = Format(DateTime.Now, "ss")
         For i As Integer = 0 To 4 - vs_S_NO.Length - 1
             vs_S_NO_0 = vs_S_NO_0 + "0"
@@ -620,13 +618,13 @@ Public Class Form_infor
             pbs_Datas(13) = .NUD_Bef_Above_Meal.Value
             pbs_Datas(14) = .NUD_Aft2_below_Meal.Value
             pbs_Datas(15) = .NUD_Aft2_Above_Meal.Value
-            pbs_Datas(16) = .NUD_Hypo.Value       'Hypo"
+            pbs_Datas(16) = .NUD_Hypo.Value       'Hypo
         End With
         With Form_infor_Summary
             '--[17]
-            pbs_Datas(17) = .pvi_select_Table 'Tab (a,b,c)    
+            pbs_Datas(17) = .pvi_select_Table 'table: 0 meals, 1 logbook, 2 summary
             '--[18]
-            pbs_Datas(18) = Hex(.pvi_select_Chart) 'Chart(d,e,f)     
+            pbs_Datas(18) = Hex(.pvi_select_Chart) 'chart: 0 trend, 1 target range, 2 statistics
             If pbs_AGM_Model = "" Then
                 pbs_AGM_Model = 3000
             End If
@@ -634,7 +632,7 @@ Public Class Form_infor
         End With
     End Sub
 
-    Function Accept_btn() As Boolean
+    Function Chk_Name_Error() As Boolean
 
         Lab_Name_Warning.Text = ""
         With Tbx_Name
@@ -732,20 +730,20 @@ Public Class Form_infor
     End Sub
 
     Sub Save_infor_data()
-        Dim vi_cnt As Integer
+        Dim vi_row As Integer
         With Me.FpSpread1.ActiveSheet
 
             For i As Integer = 0 To .RowCount - 1
                 If .Cells(i, 3).Text = pbs_Datas(3) Then
-                    vi_cnt = i
+                    vi_row = i
                     Exit For
                 End If
             Next
-            .Cells(vi_cnt, 0).Text = Me.Tbx_Name.Text        '--[0]
+            .Cells(vi_row, 0).Text = Me.Tbx_Name.Text        '--[0]
             .SaveTextFileRange(0, 0, .RowCount, .ColumnCount, pbs_StartPath & "\Data\User_DB.dba", FarPoint.Win.Spread.TextFileFlags.None, FarPoint.Win.Spread.Model.IncludeHeaders.None, "", ",", "", System.Text.Encoding.UTF8)
 
             For i As Integer = 0 To 20
-                pbs_Datas(i) = .Cells(vi_cnt, i).Text
+                pbs_Datas(i) = .Cells(vi_row, i).Text
             Next
 
         End With
@@ -754,33 +752,33 @@ Public Class Form_infor
     End Sub
 
     Private Sub infor_temp_data()
-        Dim vi_cnt As Integer
+        Dim vi_row As Integer
         With Me.FpSpread1.ActiveSheet
 
             For i As Integer = 0 To .RowCount - 1
                 If .Cells(i, 3).Text = pbs_Datas(3) Then
-                    vi_cnt = i
+                    vi_row = i
                     Exit For
                 End If
             Next
             If Me.Cmb_Gender.SelectedIndex = -1 Then
-                .Cells(vi_cnt, 1).Text = pbs_Datas(1)
+                .Cells(vi_row, 1).Text = pbs_Datas(1)
             Else
-                .Cells(vi_cnt, 1).Text = Me.Cmb_Gender.SelectedIndex
+                .Cells(vi_row, 1).Text = Me.Cmb_Gender.SelectedIndex
             End If
 
-            .Cells(vi_cnt, 2).Text = DTP_Birth.Value.Year & "-" & DTP_Birth.Value.Month & "-" & DTP_Birth.Value.Day
+            .Cells(vi_row, 2).Text = DTP_Birth.Value.Year & "-" & DTP_Birth.Value.Month & "-" & DTP_Birth.Value.Day
 
             If Me.RBtn_mg.Checked = True Then
-                .Cells(vi_cnt, 4).Text = 0
+                .Cells(vi_row, 4).Text = 0
             ElseIf Me.RBtn_mmol.Checked = True Then
-                .Cells(vi_cnt, 4).Text = 1
+                .Cells(vi_row, 4).Text = 1
             End If
 
             If Me.Cmb_Date_Inter.SelectedIndex = -1 Then
-                .Cells(vi_cnt, 5).Text = pbs_Datas(5)
+                .Cells(vi_row, 5).Text = pbs_Datas(5)
             Else
-                .Cells(vi_cnt, 5).Text = Me.Cmb_Date_Inter.SelectedIndex
+                .Cells(vi_row, 5).Text = Me.Cmb_Date_Inter.SelectedIndex
             End If
         End With
     End Sub

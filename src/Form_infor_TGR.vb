@@ -6,8 +6,8 @@ Public Class Form_infor_TGR
 
     '*******************************************************
     '* Function Name:  chg_mg_new                          *
-    '* Comments : puts the edited member's targets (row 12-16 of Form_infor's member list,
-    '*            kept in mg/dL) on the page in the member's unit (row 4: 0 mg/dL, 1 mmol/L).
+    '* Comments : puts the edited member's targets (columns 12-16 of the member's row in Form_infor's
+    '*            member list, kept in mg/dL) on the page in the member's unit (column 4: 0 mg/dL, 1 mmol/L).
     '*******************************************************
     Public Sub chg_mg_new()
         Dim vn_NUD() As NumericUpDown = {Me.NUD_Bef_below_Meal, Me.NUD_Bef_Above_Meal, Me.NUD_Aft2_below_Meal, Me.NUD_Aft2_Above_Meal, Me.NUD_Hypo}

@@ -10,7 +10,7 @@ Partial Public Class Form_Line_chart
     Private Sub show_Chart3()
         Dim MyChart As New Steema.TeeChart.TChart
         Dim Series2 As New Steema.TeeChart.Styles.Line
-        Dim MyChart_1_1 As New Steema.TeeChart.TChart
+        Dim MyChart_Hist As New Steema.TeeChart.TChart
         Dim Series4 As New Steema.TeeChart.Styles.Histogram
         Dim Histogram_1 As New Steema.TeeChart.Functions.HistogramFunction
 
@@ -26,7 +26,7 @@ Partial Public Class Form_Line_chart
         ' right-docked histogram takes its strip before the Fill chart claims the rest, so keep
         ' this add order.
         Panel9.Controls.Add(MyChart)
-        Panel9.Controls.Add(MyChart_1_1)
+        Panel9.Controls.Add(MyChart_Hist)
 
         '************************************************************************************
         '*********************************혈당결과차트***************************************
@@ -80,7 +80,7 @@ Partial Public Class Form_Line_chart
         '*********************************혈당결과차트(히스토그램)***************************
         '************************************************************************************
 
-        With MyChart_1_1
+        With MyChart_Hist
             .Dock = DockStyle.Right
             .Aspect.View3D = ChkB_3D.Checked
             .Panel.Pen.Visible = True
@@ -119,7 +119,7 @@ Partial Public Class Form_Line_chart
             .MouseDelay = 0
         End With
 
-        Dim MarksTip2 As New Steema.TeeChart.Tools.MarksTip(MyChart_1_1.Chart)
+        Dim MarksTip2 As New Steema.TeeChart.Tools.MarksTip(MyChart_Hist.Chart)
         With MarksTip2
             .Active = True
             .MouseDelay = 0
@@ -133,7 +133,6 @@ Partial Public Class Form_Line_chart
 
         ' Non-cumulative, so each bar counts only the readings in its own bin.
         With Histogram_1
-            .Cumulative = False
             .Cumulative = False
         End With
 
@@ -223,7 +222,7 @@ M_Next:
             ' X values are read as dates, so the bottom axis shows reading times.
             .XValues.DateTime = True
             .Pointer.Visible = True
-            Dim xx As New DateTime
+            Dim date_Point As New DateTime
             For k = 0 To pbs_Last_data_cnt - 1
                 If pbs_gluc_T_data(k, 0) = "" Then Exit For
                 If pvdate_show_date(0) > CDate(pbs_gluc_T_data(k, 0)) Or _
@@ -233,7 +232,7 @@ M_Next:
                     ' The X timestamp takes the date from column 0 and the hour and minute from
                     ' column 3, with seconds set to 0. A time of 07:45:30 plots at 07:45:00 on the
                     ' column 0 date.
-                    xx = New DateTime(CInt(strYear), CDate(pbs_gluc_T_data(k, 0)).Month, CDate(pbs_gluc_T_data(k, 0)).Day, CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "HH")), CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "mm")), 0)
+                    date_Point = New DateTime(CInt(strYear), CDate(pbs_gluc_T_data(k, 0)).Month, CDate(pbs_gluc_T_data(k, 0)).Day, CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "HH")), CInt(Format(CDate(pbs_gluc_T_data(k, 3)), "mm")), 0)
 
                     If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then    ' 513 추가
                         If pbs_gluc_T_data(k, 2) = 3 Then       ' 3 식후 2시간
@@ -244,9 +243,9 @@ M_Next:
                             ' In mg/dL this pass rounds to whole numbers, while the histogram pass
                             ' keeps the stored value. So 104.6 plots as 105 but is binned as
                             ' 104.6.
-                            .Add(xx, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
+                            .Add(date_Point, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
                         Else
-                            .Add(xx, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
+                            .Add(date_Point, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
                         End If
                     ElseIf CInt(pbs_Datas(19)) = 3000 Then
                         If pbs_gluc_T_data(k, 2) = 5 Then       ' 5 당뇨부정확
@@ -254,9 +253,9 @@ M_Next:
                         End If
 
                         If pbs_Datas(4) = 0 Then
-                            .Add(xx, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
+                            .Add(date_Point, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
                         Else
-                            .Add(xx, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
+                            .Add(date_Point, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
                         End If
                     End If
 
@@ -270,15 +269,11 @@ M_Next2:
         Dim Series5 As New Steema.TeeChart.Styles.Line
         Dim Series6 As New Steema.TeeChart.Styles.Line
         Dim Series7 As New Steema.TeeChart.Styles.Line
-        Dim Series8 As New Steema.TeeChart.Styles.Line
-        Dim Series9 As New Steema.TeeChart.Styles.Line
 
         Dim Average_1 As New Steema.TeeChart.Functions.Average
         Dim TrendFunction_1 As New Steema.TeeChart.Functions.TrendFunction
-        Dim SeriesStats_1 As New Steema.TeeChart.Tools.SeriesStats
         Dim Low_1 As New Steema.TeeChart.Functions.Low
         Dim High_1 As New Steema.TeeChart.Functions.High
-        Dim Median_1 As New Steema.TeeChart.Functions.MedianFunction
 
         MyChart.Series.Add(Series3)
         MyChart.Series.Add(Series5)
@@ -286,7 +281,7 @@ M_Next2:
         MyChart.Series.Add(Series7)
 
 
-        With MyChart_1_1.Axes.Left
+        With MyChart_Hist.Axes.Left
             .Increment = 1
         End With
 
@@ -322,7 +317,6 @@ M_Next2:
         End With
 
         With Series5
-            Series3.Active = True
             .DataSource = Series2
             .Function = TrendFunction_1
             .LinePen.Width = 3
@@ -351,7 +345,6 @@ M_Next2:
         End With
 
         With Series6
-            Series3.Active = True
             .DataSource = Series2
             .Function = Low_1
             .LinePen.Width = 3
@@ -380,7 +373,6 @@ M_Next2:
         End With
 
         With Series7
-            Series3.Active = True
             .DataSource = Series2
             .Function = High_1
             .LinePen.Width = 3
@@ -434,13 +426,13 @@ M_Next2:
         Call show_Bands(MyChart)
 
         print_chart("Chart3", MyChart)
-        print_chart("Chart3_1", MyChart_1_1)
+        print_chart("Chart3_1", MyChart_Hist)
 
     End Sub
 
     ''' <summary>
-    ''' The trend chart (Button6): each reading of the period at its date and time, as show_Chart3
-    ''' draws them, with the bands that CheckBox1-3 ask for.
+    ''' The trend chart (Button6): the readings show_Chart3 picks, each at its date and time of day,
+    ''' with the bands that CheckBox1-3 ask for.
     ''' </summary>
     Private Sub Show_chart()
         Dim MyChart As New Steema.TeeChart.TChart
@@ -487,7 +479,7 @@ M_Next2:
         MarksTip1.MouseDelay = 0
 
         Dim k As Integer
-        Dim xx As DateTime
+        Dim date_Point As DateTime
         With Series1
             .Clear()
             .Pointer.Visible = True
@@ -502,11 +494,11 @@ M_Next2:
                 If (CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513) And pbs_gluc_T_data(k, 2) = 3 Then Continue For
                 If CInt(pbs_Datas(19)) = 3000 And pbs_gluc_T_data(k, 2) = 5 Then Continue For
                 If CInt(pbs_Datas(19)) <> 4000 And CInt(pbs_Datas(19)) <> 513 And CInt(pbs_Datas(19)) <> 3000 Then Continue For
-                xx = CDate(pbs_gluc_T_data(k, 0)).Date.Add(CDate(pbs_gluc_T_data(k, 3)).TimeOfDay)
+                date_Point = CDate(pbs_gluc_T_data(k, 0)).Date.Add(CDate(pbs_gluc_T_data(k, 3)).TimeOfDay)
                 If pbs_Datas(4) = 0 Then
-                    .Add(xx, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
+                    .Add(date_Point, CDbl(Format(CDbl(pbs_gluc_T_data(k, 1)), "0")))
                 Else
-                    .Add(xx, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
+                    .Add(date_Point, CDbl(Format(pbs_gluc_T_data(k, 1) / 18, "0.00")))
                 End If
             Next
             If pbs_Language = "Korean" Then
@@ -626,7 +618,8 @@ M_Next2:
                 .Axis = MyChart.Axes.Left
                 .Transparency = 90
 
-                ' The low band runs from pbs_Datas(16) down to 0, the axis minimum set above.
+                ' The low band runs from pbs_Datas(16) down to 0, the axis minimum that show_Chart3
+                ' and Show_chart set.
                 If pbs_Datas(4) = 0 Then
                     .Start = pbs_Datas(16)
                     .End = 0

@@ -66,8 +66,8 @@ Partial Public Class Form_Line_chart
     End Sub
 
     ''' <summary>
-    ''' The charts' pictures by name ("Chart1", "Chart2", "Chart3", "Chart3_1"), kept by print_chart
-    ''' for the printed report.
+    ''' The charts' pictures by name ("Chart1", "Chart2", "Chart3", "Chart3_1"), kept by print_chart;
+    ''' the printed report draws "Chart1" and "Chart2".
     ''' </summary>
     Public pvimg_Chart As New Dictionary(Of String, Image)
 
@@ -170,8 +170,8 @@ Partial Public Class Form_Line_chart
             Form_report_Logbooks.show_log_table(DTP_Lower.Value, DTP_Upper.Value)
         ElseIf sender Is Lab_Report_bt Then
             ' As on the main window: another member is chosen and opens on the meals table.
-            Dim log As Form_Find_Member = New Form_Find_Member()
-            If log.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim find_dlg As Form_Find_Member = New Form_Find_Member()
+            If find_dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.Close()
                 Form_meals.Show()
             End If

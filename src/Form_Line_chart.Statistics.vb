@@ -8,7 +8,7 @@ Partial Public Class Form_Line_chart
 
 #Region "차트출력관련 전역변수"
 
-    Dim pvi_statc(15) As String
+    Dim pvs_statc(15) As String
 
     Dim pvdate_show_date() As Date
     Dim pvdate_Last_Restore_date As Date
@@ -28,7 +28,6 @@ Partial Public Class Form_Line_chart
     Public Sub Change_Report_View()
         Dim idx, cnt_Total As Integer
         Dim cnt_Over As Integer
-        Dim arr_Count(4) As Integer
         Dim sum_Value, max_Value As Double
         Dim cnt_Target, cnt_Low, cnt_Day As Integer
         Dim date_Data As Date
@@ -229,10 +228,10 @@ Partial Public Class Form_Line_chart
                 .Cells(3, 1).Text = CStr(cnt_Day + 1)
                 .Cells(4, 1).Text = CStr(cnt_Total)
             End If
-            ' pvi_statc keeps the shown text: slots 0 to 4 hold column 1, 5 to 9 hold column 3,
+            ' pvs_statc keeps the shown text: slots 0 to 4 hold column 1, 5 to 9 hold column 3,
             ' and 10 to 14 hold column 5. It needs at least 15 slots.
             For idx = 0 To 4
-                pvi_statc(idx) = .Cells(idx, 1).Text
+                pvs_statc(idx) = .Cells(idx, 1).Text
             Next
 
             If CDbl(pbs_Datas(4)) = 0 Then
@@ -250,7 +249,7 @@ Partial Public Class Form_Line_chart
                 .Cells(4, 5).Text = ""
             End If
             For idx = 0 To 4
-                pvi_statc(idx + 10) = .Cells(idx, 5).Text
+                pvs_statc(idx + 10) = .Cells(idx, 5).Text
             Next
 
             ' This is a ratio, so it is the same in either unit. For example, min 70 and max 210
@@ -262,7 +261,7 @@ Partial Public Class Form_Line_chart
             .Cells(3, 3).Text = CStr(cnt_Total - cnt_Target)
             .Cells(4, 3).Text = CStr(cnt_Low)
             For idx = 0 To 4
-                pvi_statc(idx + 5) = .Cells(idx, 3).Text
+                pvs_statc(idx + 5) = .Cells(idx, 3).Text
             Next
         End With
     End Sub

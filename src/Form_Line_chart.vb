@@ -63,7 +63,7 @@ Partial Public Class Form_Line_chart
                 sheet.Cells(1, 4).Text = "식전목표치"
                 sheet.Cells(2, 4).Text = "식후2시간목표치"
                 sheet.Cells(3, 4).Text = "저혈당"
-                ' Every branch writes the same fourteen cells, this one as an empty string, so a
+                ' Every branch writes the same fifteen cells, this one as an empty string, so a
                 ' second call after a language change overwrites all text left by the previous
                 ' language. A label added to one branch must be added to every branch, or the old
                 ' language's text stays in that cell.

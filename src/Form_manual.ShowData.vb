@@ -152,7 +152,7 @@ Partial Public Class Form_manual
 		Dim i As Integer
 		' pbs_Datas(19) selects the meter model; only 4000, 3000 and 513 fill ComboBox1. With any
 		' other value the combo stays empty and setting SelectedIndex to 0 below raises an
-		' exception, so callers must pass one of these three.
+		' exception, so pbs_Datas(19) must hold one of these three when the form opens.
 		If CInt(pbs_Datas(19)) = 4000 Then
 			If pbs_Language = "Korean" Then
 				' For model 4000 the combo items are in code order 0 to 3, so here the selected
@@ -323,8 +323,8 @@ Partial Public Class Form_manual
 			sheet.Columns.Get(i).Locked = True
 		Next
 
-		' Setting RowCount to 0 removes the blank row loaded from an empty file. The row loop is
-		' skipped, so no conversion runs on it.
+		' Setting RowCount to 0 clears every row loaded when the first cell was empty (for an empty
+		' file, its blank row). The row loop is skipped, so no conversion runs.
 		If empty_Data Then
 			sheet.RowCount = 0
 			Exit Sub
@@ -401,7 +401,8 @@ Partial Public Class Form_manual
 					If pbs_Language = "Korean" Then
 						' The cell text is compared with integer cases, so it is converted to a
 						' number first. Non-numeric or empty text throws, which skips the rest of
-						' this row, leaving its date unconverted. Codes outside the cases show the
+						' this row, leaving its date in the yyyy/MM/dd form written above (the
+						' short-date step at the end is skipped). Codes outside the cases show the
 						' normal label.
 						Select Case sheet.Cells(i, 2).Text
 							Case 0
@@ -849,8 +850,8 @@ Partial Public Class Form_manual
 				' This re-parses the yyyy/MM/dd text written above, rebuilds the date with a fixed
 				' time of 12:14:00, and stores it as the current culture's short date.
 				' ToShortDateString drops the time, so column 0 ends up without a time part.
-				Dim day_str As String = Format(CDate(sheet.Cells(i, 0).Text), "yyyy")
-				Dim setDate As Date = New Date(CInt(day_str), CDate(sheet.Cells(i, 0).Text).Month, CDate(sheet.Cells(i, 0).Text).Day, 12, 14, 0)
+				Dim year_str As String = Format(CDate(sheet.Cells(i, 0).Text), "yyyy")
+				Dim setDate As Date = New Date(CInt(year_str), CDate(sheet.Cells(i, 0).Text).Month, CDate(sheet.Cells(i, 0).Text).Day, 12, 14, 0)
 				sheet.Cells(i, 0).Text = setDate.ToShortDateString
 			Catch ex As Exception
 

@@ -38,7 +38,7 @@ Partial Public Class Form_manual
                 ' 3000 change column 2, and any other value leaves the column as it was entered.
                 If CInt(pbs_Datas(19)) = 4000 Then
 
-                    Dim li_S As String() = New String(-1 + 5) {}
+                    Dim li_S As String() = New String(4) {}
                     ' The language name has to match exactly. Any name that is not listed falls
                     ' through to the English labels in the Else branch.
                     If pbs_Language = "Korean" Then
@@ -114,7 +114,7 @@ Partial Public Class Form_manual
                 ElseIf CInt(pbs_Datas(19)) = 513 Then
 
 
-                    Dim li_S As String() = New String(-1 + 5) {}
+                    Dim li_S As String() = New String(4) {}
                     If pbs_Language = "Korean" Then
                         li_S(0) = "보통" '위 "Not Chosen"
                         li_S(1) = "식전" '전 "PreMeal"
@@ -191,7 +191,7 @@ Partial Public Class Form_manual
 
                 ElseIf CInt(pbs_Datas(19)) = 3000 Then
 
-                    Dim li_S As String() = New String(-1 + 7) {}
+                    Dim li_S As String() = New String(6) {}
                     If pbs_Language = "Korean" Then
                         li_S(0) = "보통" '위 "Not Chosen"
                         li_S(1) = "식후"
@@ -327,7 +327,7 @@ Partial Public Class Form_manual
 
                 ' There is no Case Else. Text that matches neither label is saved exactly as it
                 ' stands.
-                Select Case .Cells(malSheetrow, 4).Text.ToString
+                Select Case .Cells(malSheetrow, 4).Text
                     Case li_S2(0)
                         .Cells(malSheetrow, 4).Text = "A"
                     Case li_S2(1)
@@ -407,130 +407,130 @@ Partial Public Class Form_manual
                         ' text written in the first pass matches. Anything else, such as "01" or
                         ' an empty cell, shows as the first label.
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "보통"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "식전"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "식후"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "주의"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "보통"
                         End Select
                     ElseIf pbs_Language = "Spanish" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Antes de comer"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Después de comer"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Atención"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Chinese" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "正常"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "餐前"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "餐后"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "注意"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "正常"
                         End Select
                     ElseIf pbs_Language = "Deutsch" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Vor dem Essen"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Nach dem Essen"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Achtung"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "French" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Avant les repas"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Après les repas"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Attention"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Portuguese" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Antes da refeição"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Após a Refeição"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Atenção"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Polish" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "nie Wybrany"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Przed posiłkiem"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "po posiłku"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Uwaga"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "nie Wybrany"
                         End Select
                     ElseIf pbs_Language = "Italian" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Non Scelto"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Prima del pasto"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Dopo il pasto"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Attenzione"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Non Scelto"
                         End Select
                     ElseIf pbs_Language = "Malaysian" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Tidak Dipilih"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Sebelum makan"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "Makan post"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Perhatian"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Tidak Dipilih"
                         End Select
                     Else
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Not Chosen"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "PreMeal"
-                            Case CStr(2)
+                            Case "2"
                                 .Cells(malSheetrow, 2).Text = "PostMeal"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Attn"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Not Chosen"
@@ -545,170 +545,170 @@ Partial Public Class Form_manual
                         Select Case .Cells(malSheetrow, 2).Text
                             ' There is no case for code 2 here. A 2 read back shows as the first
                             ' label, the same as 0 or any other text not listed.
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "보통"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "식후"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "운동"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "스트레스"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "주의"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "플라즈마"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "보통"
                         End Select
                     ElseIf pbs_Language = "Spanish" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Después de comer"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Ejercicio físico"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "estrés"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Atención"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Chinese" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "正常"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "餐后"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "运动"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "压力"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "注意"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "正常"
                         End Select
                     ElseIf pbs_Language = "Deutsch" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Nach dem Essen"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Bewegung"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "Stress"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Achtung"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "French" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Après les repas"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Exercice physique"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "Stress"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Attention"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Portuguese" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Normal"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Após a Refeição"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Exercício"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "estresse"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Atenção"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Normal"
                         End Select
                     ElseIf pbs_Language = "Polish" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "nie Wybrany"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "po posiłku"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "ćwiczenie"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "stres"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Uwaga"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "osocze"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "nie Wybrany"
                         End Select
                     ElseIf pbs_Language = "Italian" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Non Scelto"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Dopo il pasto"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Attività fisica"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "Stress"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Attenzione"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Non Scelto"
                         End Select
                     ElseIf pbs_Language = "Malaysian" Then
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Tidak Dipilih"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "Makan post"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Senaman"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "Tekanan"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Perhatian"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Tidak Dipilih"
                         End Select
                     Else
                         Select Case .Cells(malSheetrow, 2).Text
-                            Case CStr(0)
+                            Case "0"
                                 .Cells(malSheetrow, 2).Text = "Not Chosen"
-                            Case CStr(1)
+                            Case "1"
                                 .Cells(malSheetrow, 2).Text = "PostMeal"
-                            Case CStr(3)
+                            Case "3"
                                 .Cells(malSheetrow, 2).Text = "Exercise"
-                            Case CStr(4)
+                            Case "4"
                                 .Cells(malSheetrow, 2).Text = "Stress"
-                            Case CStr(5)
+                            Case "5"
                                 .Cells(malSheetrow, 2).Text = "Attn"
-                            Case CStr(6)
+                            Case "6"
                                 .Cells(malSheetrow, 2).Text = "Plazma"
                             Case Else
                                 .Cells(malSheetrow, 2).Text = "Not Chosen"
@@ -718,11 +718,11 @@ Partial Public Class Form_manual
                     ' The event list holds the 513 labels as Show_Data shows them: not chosen,
                     ' pre-meal (code 2), post-meal (code 1). Code 3 is "C/S" in every language.
                     Select Case .Cells(malSheetrow, 2).Text
-                        Case CStr(1)
+                        Case "1"
                             .Cells(malSheetrow, 2).Text = ComboBox1.Items(2)
-                        Case CStr(2)
+                        Case "2"
                             .Cells(malSheetrow, 2).Text = ComboBox1.Items(1)
-                        Case CStr(3)
+                        Case "3"
                             .Cells(malSheetrow, 2).Text = "C/S"
                         Case Else
                             .Cells(malSheetrow, 2).Text = ComboBox1.Items(0)

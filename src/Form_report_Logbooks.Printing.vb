@@ -35,7 +35,7 @@ Partial Public Class Form_report_Logbooks
         pvdate_show_date(0) = DTP_Lower.Value.Date
         pvdate_show_date(1) = DTP_Upper.Value.Date
 
-        ReDim pvi_statc(14)
+        ReDim pvs_statc(14)
         ReDim pvs_Over_Date(10)
         ReDim pvs_Over_Time(10)
         ReDim pvs_Over_Value(10)

@@ -361,7 +361,7 @@ Partial Public Class Form_report_Logbooks
                 .Rows(ir).Locked = True
             Next
 
-            ' font 변경
+            ' Fills the figures beside the labels.
             Change_Report_View()
         End With
     End Sub

@@ -129,7 +129,7 @@ Partial Public Class Form_report_Logbooks
 
 
         Dim vs_temp As String
-        Dim str As String
+        Dim vs_year As String
 
         For vi_i = 0 To pbs_Last_data_cnt - 1
             Me.Update()
@@ -146,7 +146,7 @@ Partial Public Class Form_report_Logbooks
                 GoTo Enterin
             End If
 
-            ' pbs_Datas(19) picks the event code table. Codes 4000 and 513 share a layout, and
+            ' pbs_Datas(19) picks the event code table. Meter models 4000 and 513 share a layout, and
             ' 3000 has its own. For any other value no row is added at all, so the table holds
             ' only summary rows.
             If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then
@@ -298,7 +298,7 @@ Partial Public Class Form_report_Logbooks
                         End Select
                     End If
                 Else
-                    ' For this meter code, event codes 1 and 2 have the opposite meaning from the
+                    ' For meter model 513, event codes 1 and 2 have the opposite meaning from the
                     ' 4000 branch: 2 is pre-meal and 1 is post-meal. There is no Case Else, so any
                     ' other code keeps the event text from the previous row.
                     If pbs_Language = "Korean" Then
@@ -610,7 +610,7 @@ Partial Public Class Form_report_Logbooks
             End If
 
             If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then
-                ' Rows with event code 3 are not listed for meter codes 4000 and 513. They are
+                ' Rows with event code 3 are not listed for meter models 4000 and 513. They are
                 ' therefore absent from every summary value too.
                 If pbs_gluc_T_data(vi_i, 2) = 3 Then GoTo Enterin
                 ' Each listed reading appends one row and then fills it through RowCount - 1.
@@ -697,7 +697,7 @@ Partial Public Class Form_report_Logbooks
                     End If
                 End If
             ElseIf CInt(pbs_Datas(19)) = 3000 Then
-                ' For meter code 3000, rows with event code 5 are left out of the table and the
+                ' For meter model 3000, rows with event code 5 are left out of the table and the
                 ' summary. Code 2 has no case in this branch and shows the Case Else text.
                 If pbs_gluc_T_data(vi_i, 2) = 5 Then GoTo Enterin
                 sheet.RowCount = sheet.RowCount + 1
@@ -972,7 +972,7 @@ Enterin:
                 ' the memo was saved, or the memo is not found.
                 vs_memo_file = pbs_StartPath & "\Data\" & pbs_Datas(3) & "_" & Format(CDate(sheet.Cells(vi_i, 0).Value), "yyyyMMdd") & _
                                Format(CDate(sheet.Cells(vi_i, 1).Value), "HHmm") & "_" & _
-                               Format(CDbl(sheet.Cells(vi_i, 2).Text * 18), "0") & ".dba"
+                               Format(sheet.Cells(vi_i, 2).Text * 18, "0") & ".dba"
 
                 If File.Exists(vs_memo_file) Then
                     Try
@@ -987,8 +987,8 @@ Enterin:
             ' The date cell is rebuilt from year, month and day and shown with ToShortDateString.
             ' The time part is dropped, so the cell follows the current culture's short date
             ' format.
-            str = Format(CDate(sheet.Cells(vi_i, 0).Text), "yyyy")
-            v_datetime = New Date(CInt(str), CDate(sheet.Cells(vi_i, 0).Text).Month, CDate(sheet.Cells(vi_i, 0).Text).Day, 12, 14, 0)
+            vs_year = Format(CDate(sheet.Cells(vi_i, 0).Text), "yyyy")
+            v_datetime = New Date(CInt(vs_year), CDate(sheet.Cells(vi_i, 0).Text).Month, CDate(sheet.Cells(vi_i, 0).Text).Day, 12, 14, 0)
             sheet.Cells(vi_i, 0).Text = v_datetime.ToShortDateString
 
 

@@ -88,7 +88,6 @@ Namespace FarPoint.Win.Spread
                 _columnSpan = Math.Max(1, v) : Changed()
             End Set
         End Property
-        Public Property Locked As Boolean
         Public Property ParseFormatInfo As IFormatProvider
         Public Property ParseFormatString As String
 
@@ -175,7 +174,6 @@ Namespace FarPoint.Win.Spread
         End Property
         Public Property VerticalAlignment As CellVerticalAlignment
         Public Property Locked As Boolean
-        Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles
     End Class
 

@@ -1,10 +1,10 @@
 ' Stand-in for the FarPoint Spread grid library: the enums and the designer-only style, skin and
-' renderer classes. They only hold what the designers set; NamedStyle colours are used by FpSpread's painting.
+' renderer classes. They only hold what the designers set; FpSpread's painting reads the NamedStyle
+' and SpreadSkin styles (colours, font, alignments, Parent).
 
 Namespace FarPoint.Win
     Public Enum VisualStyles
         Auto
-        [On]
         Off
     End Enum
 End Namespace
@@ -17,9 +17,6 @@ Namespace FarPoint.Win.Spread.Model
 
     Public Enum IncludeHeaders
         None
-        ColumnHeadersCustomOnly
-        RowHeadersCustomOnly
-        BothCustomOnly
     End Enum
 End Namespace
 

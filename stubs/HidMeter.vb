@@ -1,11 +1,11 @@
 ' A STAND-IN for the Windows HID API that the program calls (kernel32 CreateFile, WriteFile,
-' ReadFile; user32 RegisterDeviceNotification; the setupapi SetupDi enumeration) and for the
+' ReadFile as ReadFileManagedBuffer; user32 RegisterDeviceNotification; the setupapi SetupDi enumeration) and for the
 ' glucose meter behind it: this machine has neither. The meter is simulated from a plain text
 ' file named by the environment variable LINKDR20_METER (no variable or no file: no meter):
 '
 '   Model=3000                  3000, 4000 or 513
 '   USB=Vid_04d8&Pid_003f       Vid_04d8&Pid_003f (one byte a report) or Vid_0483&Pid_5750 (whole frame)
-'   DeviceID=P000000            the id the program writes (7 characters; "0000" at 3-6: none yet)
+'   DeviceID=P000000            the id the program writes (7 characters; "0000" at characters 4-7: none yet)
 '   User=0                      the 4000's user (1-7; 0: none)
 '   Clock=                      the clock the program sets
 '   BadRecord=                  optional: the reply for this record index carries a wrong checksum
@@ -36,9 +36,9 @@ Namespace HidMeter
             Public Reserved As IntPtr
         End Structure
 
-        Private ReadOnly HidGuid As New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
+        Friend ReadOnly HidGuid As New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
         Private ReadOnly Sets As New Dictionary(Of IntPtr, List(Of String))
-        Private pvi_next As Integer = &H4D0000
+        Private pvi_last_id As Integer = &H4D0000
         Private meter As SimMeter
 
         Public Function RegisterDeviceNotification(ByVal hRecipient As IntPtr, ByVal NotificationFilter As IntPtr, ByVal Flags As UInteger) As IntPtr
@@ -125,8 +125,8 @@ Namespace HidMeter
             If meter Is Nothing OrElse meter.Path <> path OrElse meter.Stamp <> System.IO.File.GetLastWriteTimeUtc(path) Then
                 Dim text As String = System.IO.File.ReadAllText(path)
                 If meter Is Nothing OrElse meter.Path <> path OrElse meter.Text <> text Then
-                    pvi_next += 1
-                    meter = New SimMeter(path, text, pvi_next)
+                    pvi_last_id += 1
+                    meter = New SimMeter(path, text, pvi_last_id)
                 End If
                 meter.Stamp = System.IO.File.GetLastWriteTimeUtc(path)
             End If
@@ -135,8 +135,8 @@ Namespace HidMeter
         End Function
 
         Private Function NewHandle() As IntPtr
-            pvi_next += 1
-            Return New IntPtr(pvi_next * 2)
+            pvi_last_id += 1
+            Return New IntPtr(pvi_last_id * 2)
         End Function
 
         Private Function Fail(ByVal code As Integer) As Boolean
@@ -181,11 +181,11 @@ Namespace HidMeter
             Next
         End Sub
 
-        Private Function Setting(ByVal name As String, ByVal empty As String) As String
+        Private Function Setting(ByVal name As String, ByVal fallback As String) As String
             For Each line As String In Lines
                 If line.StartsWith(name & "=") AndAlso line.Length > name.Length + 1 Then Return line.Substring(name.Length + 1).Trim()
             Next
-            Return empty
+            Return fallback
         End Function
 
         ' Keeps a value the program wrote, in the file too.
@@ -216,12 +216,6 @@ Namespace HidMeter
         Public ReadOnly Property DevicePath As String
             Get
                 Return "\\?\hid#" & Setting("USB", "Vid_04d8&Pid_003f").ToLower() & "#7&2f1c8a3&0&0000#{" & HidGuid.ToString() & "}"
-            End Get
-        End Property
-
-        Private ReadOnly Property HidGuid As Guid
-            Get
-                Return New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
             End Get
         End Property
 

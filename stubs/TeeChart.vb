@@ -90,7 +90,7 @@ Namespace Steema.TeeChart
 
                 Dim plot As New Rectangle(50, top + 6, Math.Max(Width - 50 - 14 - legendWidth, 10), Math.Max(Height - top - 6 - 40, 10))
 
-                ' Ranges from the active series' points; the left axis keeps a fixed end where asked.
+                ' Ranges from the active series' points; the left axis keeps its Minimum when AutomaticMinimum is off.
                 Dim xMin As Double = Double.MaxValue, xMax As Double = Double.MinValue
                 Dim yMin As Double = Double.MaxValue, yMax As Double = Double.MinValue
                 Dim dates As Boolean = False
@@ -204,7 +204,7 @@ Namespace Steema.TeeChart
         End Sub
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Styles.Series)
             If item.Color.IsEmpty Then item.Color = pvPalette(Count Mod pvPalette.Length)
-            item.Chart = pvChart
+            item.Owner = pvChart
             MyBase.InsertItem(index, item)
             pvChart.Invalidate()
         End Sub
@@ -279,7 +279,7 @@ Namespace Steema.TeeChart.Styles
         Public ReadOnly Property YValues As New ValueList
         Friend ReadOnly Labels As New List(Of String)
         Friend ReadOnly Colors As New List(Of Color)
-        Friend Chart As TChart
+        Friend Owner As TChart
         Private pvSource As Object
         Private pvFunction As Functions.SeriesFunction
 
@@ -329,7 +329,7 @@ Namespace Steema.TeeChart.Styles
             YValues.Values.Add(y)
             Labels.Add(text)
             Colors.Add(color)
-            If Chart IsNot Nothing Then Chart.Invalidate()
+            If Owner IsNot Nothing Then Owner.Invalidate()
             Return Count - 1
         End Function
 
@@ -338,7 +338,7 @@ Namespace Steema.TeeChart.Styles
             YValues.Values.Clear()
             Labels.Clear()
             Colors.Clear()
-            If Chart IsNot Nothing Then Chart.Invalidate()
+            If Owner IsNot Nothing Then Owner.Invalidate()
         End Sub
 
         ' The narrowest gap between neighbouring X values (1 for a single point).

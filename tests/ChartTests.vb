@@ -13,7 +13,7 @@ Public Class ChartTests
         Return f
     End Function
 
-    ' A click on a chart button, through its Handles join.
+    ' A click on a chart button, through its Handles clause.
     Private Shared Function Press(ByVal f As Form_Line_chart, ByVal b As Control) As Styles.Series
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         Return CType(f.Panel9.Controls(0), TChart).Series(0)

@@ -1,7 +1,7 @@
 Public Class MealsTests
 
-    ' A member: mg/dL (unit 0 unless given), last week, meals at 09:00, 12:00 and 18:00 unless
-    ' given, targets 80~130 before and 80~180 after a meal, hypo 70; readings newest first.
+    ' A member with the given unit (0 mg/dL, 1 mmol/L), meter model, meals and meal times; last
+    ' week, targets 80~130 before and 80~180 after a meal, hypo 70; readings newest first.
     Private Function Open_Meals(ByVal unit As String, ByVal model As String, ByVal meals As String, ByVal times As String, ByVal ParamArray lines() As String) As Form_meals
         NewStartPath()
         pbs_Language = "English"
@@ -15,7 +15,7 @@ Public Class MealsTests
     End Function
 
     ' The texts of n cells from (r, c), stepping by (dr, dc).
-    Private Shared Function Texts(ByVal sheet As Object, ByVal r As Integer, ByVal c As Integer, ByVal dr As Integer, ByVal dc As Integer, ByVal n As Integer) As String()
+    Private Shared Function Texts(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal r As Integer, ByVal c As Integer, ByVal dr As Integer, ByVal dc As Integer, ByVal n As Integer) As String()
         Dim s(n - 1) As String
         For i As Integer = 0 To n - 1
             s(i) = sheet.Cells(r + i * dr, c + i * dc).Text
@@ -37,11 +37,9 @@ Public Class MealsTests
             Assert.Equal("60", .Cells(1, 8).Text)
         End With
         ' Average, max, min, days, readings | min/max %, in target %, in, out, hypo | a day.
-        With f.FpSpread2.ActiveSheet
-            Assert.Equal({"128", "180", "60", "2", "4"}, Texts(f.FpSpread2.ActiveSheet, 0, 1, 1, 0, 5))
-            Assert.Equal({"33", "75", "3", "1", "1"}, Texts(f.FpSpread2.ActiveSheet, 0, 3, 1, 0, 5))
-            Assert.Equal({"2.00", "80~130", "80~180", "70"}, Texts(f.FpSpread2.ActiveSheet, 0, 5, 1, 0, 4))
-        End With
+        Assert.Equal({"128", "180", "60", "2", "4"}, Texts(f.FpSpread2.ActiveSheet, 0, 1, 1, 0, 5))
+        Assert.Equal({"33", "75", "3", "1", "1"}, Texts(f.FpSpread2.ActiveSheet, 0, 3, 1, 0, 5))
+        Assert.Equal({"2.00", "80~130", "80~180", "70"}, Texts(f.FpSpread2.ActiveSheet, 0, 5, 1, 0, 4))
 
         f = Open_Meals("0", "4000", "Breakfast/Lunch/Dinner", "09:00_12:00_18:00")
         Assert.Equal(0, f.FpSpread1.ActiveSheet.RowCount)

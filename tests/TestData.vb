@@ -4,7 +4,7 @@
 Public Module TestData
 
     ''' <summary>
-    ''' A fresh pbs_StartPath with an empty Data folder; returns it.
+    ''' A fresh pbs_StartPath whose Data folder holds only an empty member list (User_DB.dba), in English; returns it.
     ''' </summary>
     Public Function NewStartPath() As String
         pbs_Language = "English"

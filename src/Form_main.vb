@@ -583,7 +583,7 @@ Partial Public Class Form_main
             Me.WindowState = FormWindowState.Maximized
             Me.Show()
             Activate()
-            SaveSetting(myAsm.GetName().Name, "Notify", "Num_ck", CStr(0))
+            SaveSetting(myAsm.GetName().Name, "Notify", "Num_ck", "0")
             myAsm = Nothing
         End If
 

@@ -169,7 +169,7 @@ Partial Public Class Form_meals
         Dim vi_n As Integer = CInt(pbs_Datas(9))
         Dim vs_name() As String = Split(pbs_Datas(10), "/")
         Dim vs_meal() As String = Split(pbs_Datas(11), "_")
-        Dim vd_day As Date = Nothing
+        Dim vdate_day As Date = Nothing
         Dim vi_col As Integer
         With FpSpread1.ActiveSheet
             .RowCount = 0
@@ -193,11 +193,11 @@ Partial Public Class Form_meals
             For i As Integer = 0 To pbs_Last_data_cnt - 1
                 If Is_Listed(i) Then
                     ' Readings come newest first, so a new date starts a new row.
-                    If CDate(pbs_gluc_T_data(i, 0)) <> vd_day Then
-                        vd_day = CDate(pbs_gluc_T_data(i, 0))
+                    If CDate(pbs_gluc_T_data(i, 0)) <> vdate_day Then
+                        vdate_day = CDate(pbs_gluc_T_data(i, 0))
                         .RowCount += 1
-                        .Cells(.RowCount - 1, 0).Text = vd_day.ToString("dddd", New System.Globalization.CultureInfo(pvs_Culture))
-                        .Cells(.RowCount - 1, 1).Text = vd_day.ToShortDateString
+                        .Cells(.RowCount - 1, 0).Text = vdate_day.ToString("dddd", New System.Globalization.CultureInfo(pvs_Culture))
+                        .Cells(.RowCount - 1, 1).Text = vdate_day.ToShortDateString
                     End If
                     vi_col = Meal_Column(pbs_gluc_T_data(i, 3))
                     If .Cells(.RowCount - 1, vi_col).Text <> "" Then .Cells(.RowCount - 1, vi_col).Text &= ", "

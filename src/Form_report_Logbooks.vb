@@ -146,8 +146,8 @@ Partial Public Class Form_report_Logbooks
                 GoTo Enterin
             End If
 
-            ' pbs_Datas(19) picks the event code table. Meter models 4000 and 513 share a layout, and
-            ' 3000 has its own. For any other value no row is added at all, so the table holds
+            ' pbs_Datas(19) picks the event code table. Meter models 4000 and 513 share a layout,
+            ' and 3000 has its own. For any other value no row is added at all, so the table holds
             ' only summary rows.
             If CInt(pbs_Datas(19)) = 4000 Or CInt(pbs_Datas(19)) = 513 Then
                 If CInt(pbs_Datas(19)) = 4000 Then

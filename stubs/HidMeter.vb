@@ -1,6 +1,6 @@
 ' A STAND-IN for the Windows HID API that the program calls (kernel32 CreateFile, WriteFile,
-' ReadFile as ReadFileManagedBuffer; user32 RegisterDeviceNotification; the setupapi SetupDi enumeration) and for the
-' glucose meter behind it: this machine has neither. The meter is simulated from a plain text
+' ReadFile as ReadFileManagedBuffer; user32 RegisterDeviceNotification; the setupapi SetupDi
+' enumeration) and for the glucose meter behind it: this machine has neither. The meter is simulated from a plain text
 ' file named by the environment variable LINKDR20_METER (no variable or no file: no meter):
 '
 '   Model=3000                  3000, 4000 or 513
